@@ -1,0 +1,91 @@
+Imports System.ServiceModel
+Imports System.ServiceModel.Channels
+Imports System.ServiceModel.Description
+Imports System.Windows.Forms
+Imports EasySell.EasySellWCFService
+Imports System.IO.Compression
+
+Public Class frmRestoreDataDase
+    Private Sub frmRestoreDataDase_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim _AvailableBackUps As String
+        Dim _Split() As String
+        Dim i As Integer
+
+        Dim binding2 As New BasicHttpBinding()
+        binding2.Security.Mode = BasicHttpSecurityMode.None
+        'Устанавливаем максимальный размер принимаемого сообщения (в байтах)
+        binding2.MaxReceivedMessageSize = Integer.MaxValue
+        binding2.MaxBufferPoolSize = Integer.MaxValue
+        binding2.ReaderQuotas.MaxStringContentLength = Integer.MaxValue
+        Dim endpointAddress2 As New EndpointAddress(New Uri("http://" & Varibles.serverIP & ":" & Varibles.port & "/EasySellWCFService"), New AddressHeader() {})
+
+        'Создаем прокси-клиент
+        Dim pr2 = New EasySellWCFService.EasySellWCFServiceClient(binding2, endpointAddress2)
+        _AvailableBackUps = pr2.GetAvailableBackUps(Varibles.serverName)
+
+        _Split = Split(_AvailableBackUps, "@")
+        For i = 0 To UBound(_Split)
+            If Not String.IsNullOrWhiteSpace(_Split(i)) Then
+                lstBackUpFiles.Items.Add(My.Computer.FileSystem.GetName(_Split(i)))
+            End If
+        Next
+
+        If lstBackUpFiles.Items.Count = 0 Then btnOK.Enabled = False Else lstBackUpFiles.SelectedIndex = 0 : btnOK.Enabled = True
+
+
+    End Sub
+
+
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
+        Try
+            Me.Hide()
+            Dim result As MsgBoxResult = MsgBox("При восстановлении базы данных из резервной копии вся информация в текущей базе данных будет утрачена! Рекомендуется сделать резервную копию перед продолжением. Вы действительно хотите восстановить базу данных из копии?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+            If result = MsgBoxResult.Yes Then
+                Dim _result As String
+
+
+                Dim binding22 As New BasicHttpBinding()
+                binding22.Security.Mode = BasicHttpSecurityMode.None
+                'Устанавливаем максимальный размер принимаемого сообщения (в байтах)
+                binding22.MaxReceivedMessageSize = Integer.MaxValue
+                binding22.MaxBufferPoolSize = Integer.MaxValue
+                binding22.ReaderQuotas.MaxStringContentLength = Integer.MaxValue
+
+                Dim endpointAddress22 As New EndpointAddress(New Uri("http://" & Varibles.serverIP & ":" & Varibles.port & "/EasySellWCFService"), New AddressHeader() {})
+
+                'Создаем прокси-клиент
+                Dim pr22 = New EasySellWCFService.EasySellWCFServiceClient(binding22, endpointAddress22)
+                pr22.Endpoint.Address = endpointAddress22
+
+                pr22.DeleteDataBase(Varibles.serverName)
+
+                Dim binding2 As New BasicHttpBinding()
+                binding2.Security.Mode = BasicHttpSecurityMode.None
+                'Устанавливаем максимальный размер принимаемого сообщения (в байтах)
+                binding2.MaxReceivedMessageSize = Integer.MaxValue
+                binding2.MaxBufferPoolSize = Integer.MaxValue
+                binding2.ReaderQuotas.MaxStringContentLength = Integer.MaxValue
+
+                Dim endpointAddress2 As New EndpointAddress(New Uri("http://" & Varibles.serverIP & ":" & Varibles.port & "/EasySellWCFService"), New AddressHeader() {})
+
+                'Создаем прокси-клиент
+                Dim pr2 = New EasySellWCFService.EasySellWCFServiceClient(binding2, endpointAddress2)
+                pr2.Endpoint.Address = endpointAddress2
+
+                _result = pr2.RestoreDataBase(Varibles.serverName, lstBackUpFiles.SelectedItem.ToString())
+
+
+                If _result = "0" Then
+                    MsgBox("Операция выполнена успешно.", MsgBoxStyle.Information)
+                Else
+                    MsgBox("Не удалось выполнить операцию. Убедитесь, что база данных не занята сторонним приложением.", MsgBoxStyle.Critical)
+                End If
+
+            End If
+            Me.Close()
+        Catch ex As Exception
+            MsgBox("Не удалось выполнить операцию. Убедитесь, что база данных не занята сторонним приложением.", MsgBoxStyle.Critical)
+        End Try
+
+    End Sub
+End Class
