@@ -27,7 +27,7 @@ Module StartUp
             ElseIf Not createdNew Then
                 ' The Global\ name makes this check machine-wide, so a second instance in any
                 ' session stops here.
-                MsgBox("Допускается запуск только одного экземпляра сервера EasySellServer.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+                MsgBox("Допускается запуск только одного экземпляра сервера EasySellServer.", MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly)
                 End
             End If
             

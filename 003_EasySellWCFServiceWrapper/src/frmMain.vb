@@ -45,7 +45,11 @@ Public Class frmMain
 
         Dim smb As New ServiceMetadataBehavior()
         smb.HttpGetEnabled = True
-        smb.MetadataExporter.PolicyVersion = PolicyVersion.Default
+        Try
+            SetPolicyVersion(smb)
+        Catch ex As MissingMethodException
+            ' Под Mono свойство PolicyVersion недоступно - метаданные публикуются с версией по умолчанию
+        End Try
         host.Description.Behaviors.Add(smb)
 
         Dim smbBinding As New BasicHttpBinding
@@ -65,6 +69,8 @@ Public Class frmMain
 
         ' Опробовать ведущего.
         host.Open()
+        ' Под Mono host.Open() оставляет в потоке незавершенную транзакцию, к которой присоединились бы соединения с базой
+        System.Transactions.Transaction.Current = Nothing
 
         'Проверяем, требуется ли запускать форму первого запуска
         Dim isFirstRun As Boolean = False
@@ -97,6 +103,11 @@ Public Class frmMain
         If isFirstRun Then frmFirstRun.Show()
 
         RefreshInfo()
+    End Sub
+
+    <System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.NoInlining)>
+    Private Sub SetPolicyVersion(smb As ServiceMetadataBehavior)
+        smb.MetadataExporter.PolicyVersion = PolicyVersion.Default
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click

@@ -22,7 +22,7 @@ Public Class frmMain
             If Start = True Then
                 ' Получаем интернет-адрес из параметров
                 If My.Application.CommandLineArgs.Count > 0 Then
-                    URL = "http://obvoria.example" + My.Application.CommandLineArgs(0).Replace("_", "/") + "/repository.upd"
+                    URL = My.Settings.UpdateServer + My.Application.CommandLineArgs(0).Replace("_", "/") + "/repository.upd"
                 Else
                     End
                 End If

@@ -43,6 +43,16 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        'Адрес сервера обновлений (в UpdateSoftware.exe.config)
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://obvoria.example")>  _
+        Public ReadOnly Property UpdateServer() As String
+            Get
+                Return CType(Me("UpdateServer"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 

@@ -1,0 +1,107 @@
+Imports System.Net
+Imports System.Net.Sockets
+
+''' <summary>
+''' Запуск программ пакета (под Mono) в отдельной временной папке, как их запускает пользователь.
+''' </summary>
+Public Module TestHost
+
+    Public ReadOnly BinDir As String = Path.GetDirectoryName(New Uri(GetType(TestHost).Assembly.CodeBase).LocalPath)
+
+    Public Function FreePort() As Integer
+        Dim l As New TcpListener(IPAddress.Loopback, 0)
+        l.Start()
+        Dim p As Integer = CType(l.LocalEndpoint, IPEndPoint).Port
+        l.Stop()
+        Return p
+    End Function
+
+    ''' <summary>Новая папка с копией собранных программ (exe, dll, config).</summary>
+    Public Function NewAppFolder(ParamArray skip() As String) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "easysell-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        For Each f As String In Directory.GetFiles(BinDir)
+            Dim name As String = Path.GetFileName(f)
+            If skip.Contains(name) OrElse name.StartsWith("EasySell.Tests") OrElse name.StartsWith("xunit") OrElse name.StartsWith("testhost") Then Continue For
+            If name.EndsWith(".exe") OrElse name.EndsWith(".dll") OrElse name.EndsWith(".config") Then File.Copy(f, Path.Combine(dir, name))
+        Next
+        Return dir
+    End Function
+
+    Public Function StartMono(dir As String, exe As String, Optional args As String = "") As Process
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(dir, exe) & """ " & args)
+        psi.WorkingDirectory = dir
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        psi.RedirectStandardError = True
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables("LANG") = "ru_RU.UTF-8"
+        Dim p As Process = Process.Start(psi)
+        p.BeginOutputReadLine()
+        p.BeginErrorReadLine()
+        Return p
+    End Function
+
+    Public Sub StopProcess(p As Process)
+        Try
+            If Not p.HasExited Then p.Kill()
+            p.WaitForExit(5000)
+        Catch
+        End Try
+    End Sub
+
+    Public Function WaitFor(cond As Func(Of Boolean), Optional seconds As Integer = 60) As Boolean
+        Dim till As Date = Date.Now.AddSeconds(seconds)
+        While Date.Now < till
+            Try
+                If cond() Then Return True
+            Catch
+            End Try
+            Threading.Thread.Sleep(200)
+        End While
+        Return False
+    End Function
+
+    ''' <summary>Окно с таким заголовком показано на экране (Xvfb).</summary>
+    Public Function WindowShown(title As String) As Boolean
+        Dim psi As New ProcessStartInfo("xdotool", "search --onlyvisible --name . getwindowname %@")
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Using p As Process = Process.Start(psi)
+            Dim output As String = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return output.Split(ControlChars.Lf).Contains(title)
+        End Using
+    End Function
+
+End Module
+
+''' <summary>Сервер EasySell (003), запущенный в новой папке на 127.0.0.1 и свободном порту.</summary>
+Public Class ServerHost
+    Implements IDisposable
+
+    Public ReadOnly Dir As String
+    Public ReadOnly Port As Integer
+    Public ReadOnly Proc As Process
+
+    Public Sub New()
+        Dir = NewAppFolder("UpdateSoftware.exe", "EasySell.exe")
+        Port = FreePort()
+        File.WriteAllText(Path.Combine(Dir, "settings"), "http://127.0.0.1" & vbNewLine & Port & vbNewLine)
+        Proc = StartMono(Dir, "EasySellWCFServiceWrapper.exe")
+        If Not WaitFor(Function() New WebClient().DownloadString(Url & "?wsdl").Contains("IEasySellWCFService")) Then
+            Throw New Exception("Сервер не запустился")
+        End If
+    End Sub
+
+    Public ReadOnly Property Url As String
+        Get
+            Return "http://127.0.0.1:" & Port & "/EasySellWCFService"
+        End Get
+    End Property
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        StopProcess(Proc)
+    End Sub
+
+End Class
