@@ -18,7 +18,7 @@ Public Class ServerTests
             Dim db As String = Path.Combine(server.Dir, "sells.krm")
             Assert.True(WaitFor(Function() File.Exists(db) AndAlso Query(db, "SELECT Version FROM Settings;") = "30"))
             Assert.Equal("1", Query(db, "SELECT COUNT(*) FROM Rules WHERE Login='admin' AND Password='' AND Administrator='True' AND Auctions='True';"))
-            Assert.True(WaitFor(Function() WindowShown("Первый запуск сервера EasySell"), 20))
+            Assert.True(WaitFor(Function() WindowShown("Первый запуск сервера EasySell")))
         End Using
     End Sub
 

@@ -67,6 +67,7 @@ Public Module TestHost
         Dim psi As New ProcessStartInfo("xdotool", "search --onlyvisible --name . getwindowname %@")
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
+        psi.StandardOutputEncoding = Text.Encoding.UTF8
         Using p As Process = Process.Start(psi)
             Dim output As String = p.StandardOutput.ReadToEnd()
             p.WaitForExit()

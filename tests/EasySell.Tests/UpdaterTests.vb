@@ -1,0 +1,82 @@
+Imports System.Net
+Imports System.Text
+
+''' <summary>Программа обновления 004 против сервера обновлений на этой машине.</summary>
+Public Class UpdaterTests
+
+    ''' <summary>Папка с UpdateSoftware.exe, настроенным на http://127.0.0.1:port.</summary>
+    Private Shared Function UpdaterFolder(port As Integer) As String
+        Dim dir As String = NewAppFolder("EasySell.exe", "EasySellWCFServiceWrapper.exe")
+        Dim config As String = Path.Combine(dir, "UpdateSoftware.exe.config")
+        File.WriteAllText(config, File.ReadAllText(config).Replace("http://obvoria.example", "http://127.0.0.1:" & port))
+        Return dir
+    End Function
+
+    ''' <summary>Отдает файлы из словаря по пути запроса.</summary>
+    Private Shared Function Serve(port As Integer, files As Dictionary(Of String, String)) As HttpListener
+        Dim listener As New HttpListener()
+        listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+        listener.Start()
+        Dim loopTask = Global.System.Threading.Tasks.Task.Run(Sub()
+                                            While listener.IsListening
+                                                Try
+                                                    Dim ctx As HttpListenerContext = listener.GetContext()
+                                                    Dim body As String = Nothing
+                                                    If files.TryGetValue(ctx.Request.Url.AbsolutePath, body) Then
+                                                        Dim bytes() As Byte = Encoding.UTF8.GetBytes(body)
+                                                        ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
+                                                    Else
+                                                        ctx.Response.StatusCode = 404
+                                                    End If
+                                                    ctx.Response.Close()
+                                                Catch
+                                                End Try
+                                            End While
+                                        End Sub)
+        Return listener
+    End Function
+
+    <Fact>
+    Public Sub DownloadsChangedFilesSwapsRepositoryAndStartsTheProgram()
+        Dim port As Integer = FreePort()
+        Dim dir As String = UpdaterFolder(port)
+        Dim baseUrl As String = "http://127.0.0.1:" & port & "/Downloads/EasySell/Updates/Client/"
+        File.WriteAllText(Path.Combine(dir, "repository.upd"), baseUrl & "a.txt#1" & vbCrLf & baseUrl & "b.txt#1" & vbCrLf)
+        File.WriteAllText(Path.Combine(dir, "a.txt"), "старый")
+        File.WriteAllText(Path.Combine(dir, "App.exe"), "#!/bin/sh" & vbLf & "touch """ & dir & "/started""" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(dir, "App.exe") & """").WaitForExit()
+        Dim newRepository As String = baseUrl & "a.txt#2" & vbCrLf & baseUrl & "b.txt#1" & vbCrLf
+        Dim files As New Dictionary(Of String, String) From {
+            {"/Downloads/EasySell/Updates/Client/repository.upd", newRepository},
+            {"/Downloads/EasySell/Updates/Client/a.txt", "новый"},
+            {"/Downloads/EasySell/Updates/Client/b.txt", "не нужен"}}
+        Using listener As HttpListener = Serve(port, files)
+            Dim updater As Process = StartMono(dir, "UpdateSoftware.exe", "/Downloads_EasySell_Updates_Client")
+            Assert.True(updater.WaitForExit(60000))
+        End Using
+        Assert.Equal("новый", File.ReadAllText(Path.Combine(dir, "a.txt")))
+        Assert.False(File.Exists(Path.Combine(dir, "b.txt")))
+        Assert.Equal(newRepository, File.ReadAllText(Path.Combine(dir, "repository.upd")))
+        Assert.False(File.Exists(Path.Combine(dir, "repository.upd_")))
+        Assert.True(WaitFor(Function() File.Exists(Path.Combine(dir, "started")), 20))
+    End Sub
+
+    <Fact>
+    Public Sub MissingLocalRepositoryShowsTheErrorMessage()
+        Dim port As Integer = FreePort()
+        Dim dir As String = UpdaterFolder(port)
+        Dim files As New Dictionary(Of String, String) From {{"/Downloads/EasySell/Updates/Client/repository.upd", ""}}
+        Using listener As HttpListener = Serve(port, files)
+            Dim updater As Process = StartMono(dir, "UpdateSoftware.exe", "/Downloads_EasySell_Updates_Client")
+            Try
+                Assert.True(WaitFor(Function() File.Exists(Path.Combine(dir, "repository.upd_")), 30))
+                Assert.True(WaitFor(Function() WindowShown("UpdateSoftware"), 30))
+                Assert.False(updater.HasExited)
+                Assert.False(File.Exists(Path.Combine(dir, "repository.upd")))
+            Finally
+                StopProcess(updater)
+            End Try
+        End Using
+    End Sub
+
+End Class
