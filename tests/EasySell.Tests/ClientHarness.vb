@@ -65,6 +65,11 @@ Public Class ClientSession
     Public ReadOnly Server As New ServerHost()
     Friend ReadOnly Forms As Global.EasySell.My.MyProject.MyForms = Global.EasySell.My.MyProject.Forms
 
+    Public Sub New()
+        ' Как при запуске программы (событие Startup)
+        Global.EasySell.My.MyApplication.PrepareServiceCalls()
+    End Sub
+
     ''' <summary>Вход под login/password; окно активации отвечает «продолжить в демонстрационном режиме».</summary>
     Public Function LogIn(Optional userLogin As String = "admin", Optional userPassword As String = "") As Form
         Dim f As frmStartUp = Forms.frmStartUp

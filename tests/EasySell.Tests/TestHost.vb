@@ -28,7 +28,7 @@ Public Module TestHost
         Return dir
     End Function
 
-    Public Function StartMono(dir As String, exe As String, Optional args As String = "") As Process
+    Public Function StartMono(dir As String, exe As String, Optional args As String = "", Optional home As String = Nothing) As Process
         Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(dir, exe) & """ " & args)
         psi.WorkingDirectory = dir
         psi.UseShellExecute = False
@@ -36,6 +36,7 @@ Public Module TestHost
         psi.RedirectStandardError = True
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
         psi.EnvironmentVariables("LANG") = "ru_RU.UTF-8"
+        If home IsNot Nothing Then psi.EnvironmentVariables("HOME") = home
         Dim p As Process = Process.Start(psi)
         p.BeginOutputReadLine()
         p.BeginErrorReadLine()
@@ -62,18 +63,48 @@ Public Module TestHost
         Return False
     End Function
 
-    ''' <summary>Окно с таким заголовком показано на экране (Xvfb).</summary>
-    Public Function WindowShown(title As String) As Boolean
-        Dim psi As New ProcessStartInfo("xdotool", "search --onlyvisible --name . getwindowname %@")
+    Private Function XDoTool(args As String) As String
+        Dim psi As New ProcessStartInfo("xdotool", args)
         psi.UseShellExecute = False
         psi.RedirectStandardOutput = True
         psi.StandardOutputEncoding = Text.Encoding.UTF8
         Using p As Process = Process.Start(psi)
             Dim output As String = p.StandardOutput.ReadToEnd()
             p.WaitForExit()
-            Return output.Split(ControlChars.Lf).Contains(title)
+            Return output
         End Using
     End Function
+
+    ''' <summary>Идентификатор видимого окна с таким заголовком или Nothing.</summary>
+    Public Function FindWindow(title As String) As String
+        For Each id As String In XDoTool("search --onlyvisible --name .").Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+            If XDoTool("getwindowname " & id).TrimEnd(ControlChars.Lf) = title Then Return id
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Заголовки видимых окон (для сообщений об ошибках).</summary>
+    Public Function Windows() As String
+        Return XDoTool("search --onlyvisible --name . getwindowname %@").Replace(ControlChars.Lf, " | ")
+    End Function
+
+    ''' <summary>Окно с таким заголовком показано на экране (Xvfb).</summary>
+    Public Function WindowShown(title As String) As Boolean
+        Return XDoTool("search --onlyvisible --name . getwindowname %@").Split(ControlChars.Lf).Contains(title)
+    End Function
+
+    ''' <summary>Ввод с клавиатуры в окно: текст (поле очищается) или клавиши в фигурных скобках, например {Tab}.</summary>
+    Public Sub TypeInto(window As String, ParamArray keys() As String)
+        XDoTool("windowfocus --sync " & window)
+        For Each k As String In keys
+            If k.StartsWith("{") Then
+                XDoTool("key " & k.Trim("{"c, "}"c))
+            Else
+                XDoTool("key ctrl+a BackSpace")
+                XDoTool("type --delay 20 """ & k & """")
+            End If
+        Next
+    End Sub
 
 End Module
 
@@ -90,10 +121,22 @@ Public Class ServerHost
         Port = FreePort()
         File.WriteAllText(Path.Combine(Dir, "settings"), "http://127.0.0.1" & vbNewLine & Port & vbNewLine)
         Proc = StartMono(Dir, "EasySellWCFServiceWrapper.exe")
-        If Not WaitFor(Function() New WebClient().DownloadString(Url & "?wsdl").Contains("IEasySellWCFService")) Then
+        ' Сервер готов, когда служба отвечает и новая база обновлена до версии 30
+        If Not WaitFor(Function() New WebClient().DownloadString(Url & "?wsdl").Contains("IEasySellWCFService") AndAlso Query("SELECT Version FROM Settings;") = "30") Then
             Throw New Exception("Сервер не запустился")
         End If
     End Sub
+
+    ''' <summary>Первое значение запроса к базе сервера sells.krm.</summary>
+    Public Function Query(sql As String) As String
+        Using cnn As New Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Dir, "sells.krm") & ";")
+            cnn.Open()
+            Using cmd As Data.SQLite.SQLiteCommand = cnn.CreateCommand()
+                cmd.CommandText = sql
+                Return Convert.ToString(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
 
     Public ReadOnly Property Url As String
         Get
