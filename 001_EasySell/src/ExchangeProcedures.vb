@@ -4,6 +4,8 @@ Imports EasySell.EasySellWCFService
 Module ExchangeProcedures
 #Region "Параметры"
     Dim wait As Boolean = False
+    'Номер последнего запроса: окно прогресса ждет только свой запрос
+    Dim request As Integer = 0
 #End Region
     ''' <summary>
     ''' Метод обратного вывода
@@ -14,7 +16,7 @@ Module ExchangeProcedures
         'Запускаем окно прогресса по истечению 3 секунд
         Dim flag As Boolean = False
         Dim t1 As Date = Now
-        While wait = True
+        While wait = True And e.Argument = request
             Dim delta As TimeSpan = Now.Subtract(t1)
             If delta.Seconds > 3 And flag = False Then
                 flag = True
@@ -44,7 +46,8 @@ Module ExchangeProcedures
         AddHandler bw.DoWork, AddressOf bw_DoWork
         AddHandler bw.RunWorkerCompleted, AddressOf bw_RunWorkerCompleted
         wait = True
-        bw.RunWorkerAsync()
+        request += 1
+        bw.RunWorkerAsync(request)
         Dim basicHttpBinding = New BasicHttpBinding()
         basicHttpBinding.Security.Mode = BasicHttpSecurityMode.None
         basicHttpBinding.MaxReceivedMessageSize = 2147483647

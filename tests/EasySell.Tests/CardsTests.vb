@@ -1,0 +1,89 @@
+Imports System.Data.SQLite
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports EasySell
+
+''' <summary>Окно «Продажи» (frmMain): загрузка данных с сервера, выход, карточки организаций и клиентов, группы, поиск, флажки.</summary>
+<Collection("Client")>
+Public Class CardsTests
+
+    Private Shared Function Query(db As String, sql As String) As String
+        Using cnn As New SQLiteConnection("Data Source=" & db & ";")
+            cnn.Open()
+            Using cmd As SQLiteCommand = cnn.CreateCommand()
+                cmd.CommandText = sql
+                Return Convert.ToString(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>База сервера, когда он её создал (версия 30).</summary>
+    Private Shared Function Db(session As ClientSession) As String
+        Dim file As String = Path.Combine(session.Server.Dir, "sells.krm")
+        Assert.True(WaitFor(Function() IO.File.Exists(file) AndAlso Query(file, "SELECT Version FROM Settings;") = "30"))
+        Return file
+    End Function
+
+    ''' <summary>Вход администратора и «Модули - Продажи» в окне администрирования; проверка лицензии frmMain - демо-режим.</summary>
+    Private Shared Function OpenSales(session As ClientSession) As frmMain
+        'Под Mono ответ WCF, пришедший не сразу, ставится в очередь окон, а поток окон ждёт его в SendCommand:
+        'без контекста синхронизации WinForms вызовы сервера не зависают при нагрузке на машину
+        WindowsFormsSynchronizationContext.AutoInstall = False
+        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+        session.LogIn()
+        UI.Answer(Of frmActivation)(Sub(a)
+                                        a.CheckBox1.Checked = True
+                                        a.Close()
+                                    End Sub)
+        session.Forms.frmMainAdmin.ПродажиToolStripMenuItem.PerformClick()
+        Return session.Forms.frmMain
+    End Function
+
+    ''' <summary>Отвечать «Да» на каждое сообщение MsgBox, запоминая его текст в UI.Messages.</summary>
+    Private Shared Function AnswerYes() As Timer
+        UI.Messages.Clear()
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                     If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                         UI.Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                                         f.DialogResult = DialogResult.Yes
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+        Return tmr
+    End Function
+
+    <Fact>
+    Public Sub SalesWindowLoadsDataFromServerAndQuitClosesProgram()
+        Using session As New ClientSession()
+            Dim file As String = Db(session)
+            Query(file, "INSERT INTO Groups VALUES ('Опт');")
+            Query(file, "INSERT INTO Types VALUES ('Бумага');")
+            Query(file, "INSERT INTO Cards (ID, Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES (7, 'ООО Ромашка', 'Москва######', '', '', '4', 'Опт', 0);")
+            Query(file, "INSERT INTO Cards (ID, Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES (8, 'PRIVATEPERSON', '######', '', '', '4', 'Опт', 0);")
+            Query(file, "INSERT INTO Contacts (Surname, Name, OrganizationID) VALUES ('Петров', 'Иван', 8);")
+            Query(file, "INSERT INTO Services (Name, Price, Time, Type, Store, Resources) VALUES ('Доставка', '100', '30', '', '', '');")
+            Query(file, "INSERT INTO Discounts (ProductOrService, ProductOrServiceID, Discount, Amount, StartDate, EndDate, CardID) VALUES ('Services', 1, 5, 1, '01.01.2020', '01.01.2030', 0);")
+
+            Dim f As frmMain = OpenSales(session)
+            Assert.True(f.Visible, "frmMain")
+            Assert.False(session.Forms.frmMainAdmin.Visible)
+            Assert.Equal("ООО Ромашка", f.lstOrganizationCards.Items(0).SubItems(1).Text)
+            Assert.Equal("Петров Иван ", f.lstPrivatePersonCards.Items(0).SubItems(1).Text)
+            Assert.Equal("Опт", myGroups.Single().Name)
+            Assert.Equal("Бумага", myTypes.Single().Name)
+            Assert.Equal("Доставка", f.lstServices.Items(0).SubItems(1).Text)
+            Assert.Equal(5D, myDiscounts.Single().Discount)
+
+            'Файл - Выход, «Да»: закрывается главная форма приложения frmStartUp
+            Dim startUp As frmStartUp = session.Forms.frmStartUp
+            Dim answers As Timer = AnswerYes()
+            f.mnuQuit.PerformClick()
+            answers.Stop()
+            Assert.True(startUp.IsDisposed, String.Join("|", UI.Messages))
+        End Using
+    End Sub
+
+End Class
