@@ -65,6 +65,8 @@ Module MainProcedures
             myTypes.Clear()
             myServiceTypes.Clear()
             myServices.Clear()
+            frmMain.lstServices.Items.Clear()
+            myDiscounts.Clear()
             If My.Computer.FileSystem.FileExists(appPath & "\sells.krm") Then
 ttt:
                 Dim sqlQuery As String = "SELECT * FROM Tasks;"
@@ -442,6 +444,8 @@ ttt:
         For Each i As Integer In frmMain.lstOrganizationCards.SelectedIndices
             Dim ID As Integer = GetCardIndexByCardID(frmMain.lstOrganizationCards.Items(i).SubItems(0).Text)
             selectedOrganizationID = myCards(ID).ID
+            'Вложения карточки загружаются и открываются по myCards(selectedCardIndex)
+            selectedCardIndex = ID
             With frmOrganizationCard
                 .txtOrganization.Text = myCards(ID).Organization
                 ' The address is one "#"-joined string of seven parts in the order city, street,

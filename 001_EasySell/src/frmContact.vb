@@ -21,8 +21,10 @@ Public Class frmContact
         ' The mode comes from the caption, which the caller must set to exactly one of these two
         ' strings; any other caption saves nothing, yet the form still closes.
         If Me.Text = "Новый контакт" Then
-            myContacts.Add(newContact)
             AddContactToDataBase(newContact)
+            'Заново читаем контакты, чтобы новый получил свой ID из базы
+            myContacts.Clear()
+            SendCommand("SELECT * FROM Contacts;")
             RefreshContactList(selectedOrganizationID)
         End If
         If Me.Text = "Редактирование контакта" Then

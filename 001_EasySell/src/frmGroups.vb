@@ -37,7 +37,7 @@ Public Class frmGroups
         ' On the add page, Cancel returns to the list page instead of closing.
         If WizardPages1.SelectedIndex <> 0 Then
             WizardPages1.SelectedIndex = 0
-            RefreshTaskList()
+            RefreshGroupList()
         ElseIf WizardPages1.SelectedIndex = 0 Then
             Me.Close()
         End If

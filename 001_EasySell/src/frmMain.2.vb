@@ -213,8 +213,9 @@ Partial Public Class frmMain
         ' from a previous card remains.
         frmOrganizationCard.Dispose()
         frmOrganizationCard.Text = "Новая карточка"
-        ' A card that is not yet saved gets no contacts and no second toolbar.
+        ' A card that is not yet saved has no ID, so it gets no contacts and no documents.
         frmOrganizationCard.ToolStrip2.Enabled = False
+        frmOrganizationCard.ToolStrip1.Enabled = False
         frmOrganizationCard.lstContacts.Enabled = False
 
         frmOrganizationCard.cmbGroup.Items.Clear()
@@ -225,7 +226,7 @@ Partial Public Class frmMain
         frmOrganizationCard.ShowDialog()
     End Sub
     Private Sub btnDelete_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDelete.Click
-        If myRules.PrivatePersonDelete = False Then
+        If (TabControl1.SelectedIndex = 0 And myRules.OrganizationDelete = False) Or (TabControl1.SelectedIndex = 1 And myRules.PrivatePersonDelete = False) Then
             MsgBox("Ваша учетная запись не позволяет выполнить это действие.", MsgBoxStyle.Exclamation)
             Exit Sub
         End If

@@ -319,30 +319,35 @@ Partial Public Class frmMain
         End If
     End Sub
     ''' <summary>
-    ''' Flag values are 0 black, 1 yellow, 2 red, 3 blue and 4 green. selectedCardIndex must point
-    ''' at a card in myCards.
+    ''' Flag values are 0 black, 1 yellow, 2 red, 3 blue and 4 green. selectedCardIndex is taken
+    ''' again from the list of the tab shown, since both lists set it.
     ''' </summary>
     Private Sub btnGreen_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGreen.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 4
         UpdateCardInDataBase()
         RefreshCardList()
     End Sub
     Private Sub btnBlue_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBlue.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 3
         UpdateCardInDataBase()
         RefreshCardList()
     End Sub
     Private Sub btnRed_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRed.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 2
         UpdateCardInDataBase()
         RefreshCardList()
     End Sub
     Private Sub btnYellow_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYellow.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 1
         UpdateCardInDataBase()
         RefreshCardList()
     End Sub
     Private Sub btnBlack_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBlack.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 0
         UpdateCardInDataBase()
         RefreshCardList()

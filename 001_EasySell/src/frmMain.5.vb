@@ -143,7 +143,7 @@ Partial Public Class frmMain
             icoEasySell.Visible = False
             icoEasySell.Dispose()
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Getting Rules" & vbNewLine, System.Text.Encoding.UTF8)
-            SendCommand("SELECT * FROM Rules WHERE Login='" & login & "' AND Password='" & password & "';")
+            SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Hide StartUp Form" & vbNewLine, System.Text.Encoding.UTF8)
             Me.Hide()
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Show Finance Main Form" & vbNewLine, System.Text.Encoding.UTF8)
@@ -159,7 +159,7 @@ Partial Public Class frmMain
             icoEasySell.Visible = False
             icoEasySell.Dispose()
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Getting Rules" & vbNewLine, System.Text.Encoding.UTF8)
-            SendCommand("SELECT * FROM Rules WHERE Login='" & login & "' AND Password='" & password & "';")
+            SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Hide StartUp Form" & vbNewLine, System.Text.Encoding.UTF8)
             Me.Hide()
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Show Statistic Main Form" & vbNewLine, System.Text.Encoding.UTF8)
@@ -175,7 +175,7 @@ Partial Public Class frmMain
             icoEasySell.Visible = False
             icoEasySell.Dispose()
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Getting Rules" & vbNewLine, System.Text.Encoding.UTF8)
-            SendCommand("SELECT * FROM Rules WHERE Login='" & login & "' AND Password='" & password & "';")
+            SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Hide StartUp Form" & vbNewLine, System.Text.Encoding.UTF8)
             Me.Hide()
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Show Store Main Form" & vbNewLine, System.Text.Encoding.UTF8)
@@ -191,7 +191,7 @@ Partial Public Class frmMain
             icoEasySell.Visible = False
             icoEasySell.Dispose()
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Getting Rules" & vbNewLine, System.Text.Encoding.UTF8)
-            SendCommand("SELECT * FROM Rules WHERE Login='" & login & "' AND Password='" & password & "';")
+            SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Hide StartUp Form" & vbNewLine, System.Text.Encoding.UTF8)
             Me.Hide()
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] Show Auctions Main Form" & vbNewLine, System.Text.Encoding.UTF8)

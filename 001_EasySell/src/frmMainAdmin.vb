@@ -272,7 +272,7 @@ Public Class frmMainAdmin
             File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Hide StartUp Form" & vbNewLine, Encoding.UTF8)
             Me.Hide()
 
-            File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Show Admin Main Form" & vbNewLine, Encoding.UTF8)
+            File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Show Sells Main Form" & vbNewLine, Encoding.UTF8)
             frmMain.Dispose()
             frmMain.Show()
         Else

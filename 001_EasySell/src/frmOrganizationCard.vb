@@ -240,7 +240,7 @@ Public Class frmOrganizationCard
                         frmContact.txtPhone.Text = .Phone
                         frmContact.txtRank.Text = .Rank
                         frmContact.txtSite.Text = .Site
-                        frmContact.txtSkype.Text = .Site
+                        frmContact.txtSkype.Text = .Skype
                         selectedContactID = myContacts.Item(iCounter).ID
                     End With
                 End If

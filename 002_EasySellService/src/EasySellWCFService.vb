@@ -532,7 +532,7 @@ Public Class EasySellWCFService
         Dim buffer(0) As Byte
         Try
             Dim fstr As System.IO.FileStream = System.IO.File.OpenRead(My.Application.Info.DirectoryPath & "\Files\" & serverName & "\" & CardID & "_" & fileName)
-            ReDim buffer(fstr.Length)
+            ReDim buffer(fstr.Length - 1)
             Dim lPos As Long = 0
             Dim bytedat As Integer = 0
             While bytedat <> -1
@@ -597,7 +597,7 @@ Public Class EasySellWCFService
         Dim buffer(0) As Byte
         Try
             Dim fstr As System.IO.FileStream = System.IO.File.OpenRead(My.Application.Info.DirectoryPath & "\Images\" & serverName & "\" & GoodID & "_" & fileName)
-            ReDim buffer(fstr.Length)
+            ReDim buffer(fstr.Length - 1)
             Dim lPos As Long = 0
             Dim bytedat As Integer = 0
             While bytedat <> -1

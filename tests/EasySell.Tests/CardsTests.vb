@@ -55,6 +55,20 @@ Public Class CardsTests
         Return tmr
     End Function
 
+    ''' <summary>Когда откроется окно выбора файла dlg, выбрать в нём файл fileName и нажать «Открыть».</summary>
+    Private Shared Sub AnswerFileDialog(dlg As FileDialog, fileName As String)
+        Dim tmr As New Timer With {.Interval = 100}
+        AddHandler tmr.Tick, Sub()
+                                 If Application.OpenForms.Cast(Of Form)().Any(Function(w) w.GetType().Name = "DialogForm" AndAlso w.Visible) Then
+                                     tmr.Stop()
+                                     Dim field = Function(name As String) GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dlg)
+                                     CType(field("fileNameComboBox"), ComboBox).Text = fileName
+                                     CType(field("openSaveButton"), Button).PerformClick()
+                                 End If
+                             End Sub
+        tmr.Start()
+    End Sub
+
     <Fact>
     Public Sub SalesWindowLoadsDataFromServerAndQuitClosesProgram()
         Using session As New ClientSession()
@@ -83,6 +97,82 @@ Public Class CardsTests
             f.mnuQuit.PerformClick()
             answers.Stop()
             Assert.True(startUp.IsDisposed, String.Join("|", UI.Messages))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OrganizationCardWithContactAndDocumentIsKeptOnServer()
+        Using session As New ClientSession()
+            Dim file As String = Db(session)
+            Query(file, "INSERT INTO Groups VALUES ('Опт');")
+            Query(file, "INSERT INTO Cards (ID, Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES (3, 'PRIVATEPERSON', '######', '', '', '4', '', 0);")
+            Dim doc As String = Path.Combine(Path.GetTempPath(), "договор-" & Guid.NewGuid().ToString("N") & ".txt")
+            IO.File.WriteAllText(doc, "Договор поставки")
+            Dim answers As Timer = AnswerYes()
+            Dim f As frmMain = OpenSales(session)
+
+            'Новая карточка: контакты и документы - только у сохранённой
+            Dim documentsInNewCard As Boolean = True
+            UI.Answer(Of frmOrganizationCard)(Sub(c)
+                                                  documentsInNewCard = c.ToolStrip1.Enabled
+                                                  c.txtOrganization.Text = "ООО Ромашка"
+                                                  c.txtCity.Text = "Москва"
+                                                  c.cmbGroup.SelectedItem = "Опт"
+                                                  c.btnOK.PerformClick()
+                                              End Sub)
+            f.btnNewCard.PerformClick()
+            Assert.False(documentsInNewCard)
+            Dim id As String = Query(file, "SELECT ID FROM Cards WHERE Organization='ООО Ромашка' AND Address='Москва######' AND GroupName='Опт';")
+            Assert.Equal(id, f.lstOrganizationCards.Items(0).Text)
+
+            'Пользователь смотрел клиентов и вернулся к организациям
+            f.TabControl1.SelectedIndex = 1
+            f.lstPrivatePersonCards.SelectedItems.Clear()
+            f.lstPrivatePersonCards.Items(0).Selected = True
+            f.TabControl1.SelectedIndex = 0
+
+            'Правка: контакт через frmContact, затем его правка; документ загружается на сервер и открывается
+            Dim skypeShown As String = ""
+            UI.Answer(Of frmOrganizationCard)(Sub(c)
+                                                  c.txtComments.Text = "VIP"
+                                                  UI.Answer(Of frmContact)(Sub(k)
+                                                                               k.txtSurname.Text = "Иванов"
+                                                                               k.txtName.Text = "Пётр"
+                                                                               k.txtSkype.Text = "ivanov"
+                                                                               k.txtSite.Text = "romashka.example"
+                                                                               k.btnOK.PerformClick()
+                                                                           End Sub)
+                                                  c.btnAddContact.PerformClick()
+                                                  c.lstContacts.Items(0).Selected = True
+                                                  UI.Answer(Of frmContact)(Sub(k)
+                                                                               skypeShown = k.txtSkype.Text
+                                                                               k.txtPhone.Text = "123"
+                                                                               k.btnOK.PerformClick()
+                                                                           End Sub)
+                                                  c.btnEditContact.PerformClick()
+                                                  AnswerFileDialog(c.OpenFileDialog1, doc)
+                                                  c.btnAddDocument.PerformClick()
+                                                  c.lstAttachments.Items(0).Selected = True
+                                                  c.btnViewDocument.PerformClick()
+                                                  c.btnOK.PerformClick()
+                                              End Sub)
+            f.btnEditCard.PerformClick()
+            Assert.Equal("ivanov", skypeShown)
+            Dim name As String = Path.GetFileName(doc)
+            Assert.Equal("Договор поставки", IO.File.ReadAllText(Path.Combine(session.Server.Dir, "Files", "sells.krm", id & "_" & name)))
+            Assert.Equal(IO.File.ReadAllBytes(doc), IO.File.ReadAllBytes(appPath & "\Files\" & id & "_" & name))
+            Assert.Equal("VIP", Query(file, "SELECT Comment FROM Cards WHERE ID=" & id & ";"))
+            Assert.EndsWith("#" & name & "#", Query(file, "SELECT Attachment FROM Cards WHERE ID=" & id & ";"))
+            Assert.Equal("Иванов Пётр 123 ivanov romashka.example", Query(file, "SELECT Surname || ' ' || Name || ' ' || Phone || ' ' || Skype || ' ' || Site FROM Contacts WHERE OrganizationID=" & id & ";"))
+
+            'Флажок и удаление
+            f.lstOrganizationCards.Items(0).Selected = True
+            f.btnRed.PerformClick()
+            Assert.Equal("2", Query(file, "SELECT Flag FROM Cards WHERE ID=" & id & ";"))
+            f.btnDelete.PerformClick()
+            answers.Stop()
+            Assert.Equal("0", Query(file, "SELECT COUNT(*) FROM Cards WHERE ID=" & id & ";"))
+            Assert.Empty(f.lstOrganizationCards.Items)
         End Using
     End Sub
 
