@@ -25,11 +25,17 @@ Public Class CardsTests
     End Function
 
     ''' <summary>Вход администратора и «Модули - Продажи» в окне администрирования; проверка лицензии frmMain - демо-режим.</summary>
-    Private Shared Function OpenSales(session As ClientSession) As frmMain
-        'Под Mono ответ WCF, пришедший не сразу, ставится в очередь окон, а поток окон ждёт его в SendCommand:
-        'без контекста синхронизации WinForms вызовы сервера не зависают при нагрузке на машину
+    ''' <summary>
+    ''' Под Mono ответ WCF, пришедший не сразу, ставится в очередь окон, а поток окон ждёт его в SendCommand:
+    ''' без контекста синхронизации WinForms вызовы сервера не зависают при нагрузке на машину.
+    ''' </summary>
+    Private Shared Sub WithoutFormsContext()
         WindowsFormsSynchronizationContext.AutoInstall = False
         Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+    End Sub
+
+    Private Shared Function OpenSales(session As ClientSession) As frmMain
+        WithoutFormsContext()
         session.LogIn()
         UI.Answer(Of frmActivation)(Sub(a)
                                         a.CheckBox1.Checked = True
@@ -173,6 +179,125 @@ Public Class CardsTests
             answers.Stop()
             Assert.Equal("0", Query(file, "SELECT COUNT(*) FROM Cards WHERE ID=" & id & ";"))
             Assert.Empty(f.lstOrganizationCards.Items)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PrivatePersonCardIsKeptOnServer()
+        Using session As New ClientSession()
+            Dim file As String = Db(session)
+            Query(file, "INSERT INTO Groups VALUES ('Розница');")
+            Query(file, "INSERT INTO Services (Name, Price, Time, Type, Store, Resources) VALUES ('Доставка', '100', '30', '', '', '');")
+            Query(file, "INSERT INTO Discounts (ProductOrService, ProductOrServiceID, Discount, Amount, StartDate, EndDate, CardID) VALUES ('Services', 1, 5, 1, '01.01.2020', '01.01.2030', 0);")
+            Dim answers As Timer = AnswerYes()
+            Dim f As frmMain = OpenSales(session)
+            f.TabControl1.SelectedIndex = 1
+
+            UI.Answer(Of frmPrivatePersonCard)(Sub(c)
+                                                   c.txtSurname.Text = "Петров"
+                                                   c.txtName.Text = "Иван"
+                                                   c.txtPhone.Text = "555"
+                                                   c.cmbGroup.SelectedItem = "Розница"
+                                                   c.btnOK.PerformClick()
+                                               End Sub)
+            f.btnNewPerson.PerformClick()
+            Dim id As String = Query(file, "SELECT ID FROM Cards WHERE Organization='PRIVATEPERSON' AND GroupName='Розница';")
+            Assert.Equal("Петров Иван 555", Query(file, "SELECT Surname || ' ' || Name || ' ' || Phone FROM Contacts WHERE OrganizationID=" & id & ";"))
+            Assert.Equal("Петров Иван ", f.lstPrivatePersonCards.Items(0).SubItems(1).Text)
+            'Данные, перечитанные после добавления карточки, не двоятся
+            Assert.Equal(1, f.lstServices.Items.Count)
+            Assert.Single(myDiscounts)
+
+            f.lstPrivatePersonCards.Items(0).Selected = True
+            UI.Answer(Of frmPrivatePersonCard)(Sub(c)
+                                                   c.txtPhone.Text = "777"
+                                                   c.txtComments.Text = "постоянный"
+                                                   c.btnOK.PerformClick()
+                                               End Sub)
+            f.ToolStripButton3.PerformClick()
+            Assert.Equal("постоянный 777", Query(file, "SELECT Comment || ' ' || Phone FROM Cards JOIN Contacts ON OrganizationID = Cards.ID WHERE Cards.ID=" & id & ";"))
+
+            f.ToolStripButton16.PerformClick()
+            Assert.Equal("2", Query(file, "SELECT Flag FROM Cards WHERE ID=" & id & ";"))
+            f.ToolStripButton6.PerformClick()
+            answers.Stop()
+            Assert.Equal("0", Query(file, "SELECT COUNT(*) FROM Cards WHERE ID=" & id & ";"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GroupsQuickSearchAndSearchOptions()
+        Using session As New ClientSession()
+            Dim file As String = Db(session)
+            Query(file, "INSERT INTO Groups VALUES ('Опт');")
+            Query(file, "INSERT INTO Cards (Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES ('ООО Ромашка', '######', '', '', '4', '', 0);")
+            Query(file, "INSERT INTO Cards (Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES ('ЗАО Лютик', '######', '', '', '4', '', 0);")
+            Query(file, "INSERT INTO Services (Name, Price, Time, Type, Store, Resources) VALUES ('Доставка', '100', '30', '', '', '');")
+            Dim answers As Timer = AnswerYes()
+            Dim f As frmMain = OpenSales(session)
+
+            UI.Answer(Of frmGroups)(Sub(g)
+                                        g.btnAddGroup.PerformClick()
+                                        g.txtName.Text = "Розница"
+                                        g.btnOK.PerformClick()
+                                        g.lstGroups.Items(0).Selected = True
+                                        g.btnDeleteGroup.PerformClick()
+                                        g.btnOK.PerformClick()
+                                    End Sub)
+            f.btnGroups.PerformClick()
+            answers.Stop()
+            Assert.Equal("Розница", Query(file, "SELECT group_concat(Name) FROM Groups;"))
+
+            'Быстрый поиск выделяет найденные организации
+            f.ToolStripTextBox1.Text = "лют"
+            GetType(ToolStripControlHost).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ToolStripTextBox1, {New KeyEventArgs(Keys.T)})
+            Assert.Equal({"ЗАО Лютик"}, f.lstOrganizationCards.SelectedItems.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+
+            'Поиск с вкладки «Услуги» ищет в услугах и остаётся на ней
+            session.Forms.frmSearchOptions.Dispose()
+            f.TabControl1.SelectedIndex = 3
+            Dim region As Integer = -1
+            UI.Answer(Of frmSearchOptions)(Sub(o)
+                                               region = o.cmbRegion.SelectedIndex
+                                               o.txtSearch.Text = "достав"
+                                               o.btnOK.PerformClick()
+                                           End Sub)
+            f.ToolStripButton25.PerformClick()
+            Assert.Equal(4, region)
+            Assert.Equal(3, f.TabControl1.SelectedIndex)
+            Assert.True(f.lstServices.Items(0).Selected)
+
+            'Параметры поиска: в списке организаций остаются только найденные
+            UI.Answer(Of frmSearchOptions)(Sub(o)
+                                               o.cmbRegion.SelectedIndex = 1
+                                               o.txtSearch.Text = "ромашка"
+                                               o.chkRemoveElse.Checked = True
+                                               o.btnOK.PerformClick()
+                                           End Sub)
+            f.btnSearch.PerformClick()
+            Assert.Equal(0, f.TabControl1.SelectedIndex)
+            Assert.Equal({"ООО Ромашка"}, f.lstOrganizationCards.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CardDeleteChecksTheRightOfItsTab()
+        Using session As New ClientSession()
+            Dim file As String = Db(session)
+            'Менеджер продаж: удаляет организации, но не клиентов
+            Query(file, "INSERT INTO Rules VALUES ('o''neil', '', 'True', 'True', 'True', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'True', 'False', 'False', 'True', 'True', 'False', 'False', 'False');")
+            Query(file, "INSERT INTO Cards (Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES ('ООО Ромашка', '######', '', '', '4', '', 0);")
+            Query(file, "INSERT INTO Cards (Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES ('PRIVATEPERSON', '######', '', '', '4', '', 0);")
+            WithoutFormsContext()
+            Dim f As frmMain = CType(session.LogIn("o'neil"), frmMain)
+
+            Dim answers As Timer = AnswerYes()
+            f.btnDelete.PerformClick()
+            f.TabControl1.SelectedIndex = 1
+            f.ToolStripButton6.PerformClick()
+            answers.Stop()
+            Assert.Equal("PRIVATEPERSON", Query(file, "SELECT group_concat(Organization) FROM Cards;"))
+            Assert.Equal({"Удалить выделенные контакты безвозвратно?", "Ваша учетная запись не позволяет выполнить это действие."}, UI.Messages)
         End Using
     End Sub
 
