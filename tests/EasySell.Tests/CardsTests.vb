@@ -29,13 +29,7 @@ Public Class CardsTests
     ''' Под Mono ответ WCF, пришедший не сразу, ставится в очередь окон, а поток окон ждёт его в SendCommand:
     ''' без контекста синхронизации WinForms вызовы сервера не зависают при нагрузке на машину.
     ''' </summary>
-    Private Shared Sub WithoutFormsContext()
-        WindowsFormsSynchronizationContext.AutoInstall = False
-        Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
-    End Sub
-
     Private Shared Function OpenSales(session As ClientSession) As frmMain
-        WithoutFormsContext()
         session.LogIn()
         UI.Answer(Of frmActivation)(Sub(a)
                                         a.CheckBox1.Checked = True
@@ -49,6 +43,7 @@ Public Class CardsTests
     Private Shared Function AnswerYes() As Timer
         UI.Messages.Clear()
         Dim tmr As New Timer With {.Interval = 100}
+        UI.Timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                      If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
@@ -288,8 +283,7 @@ Public Class CardsTests
             Query(file, "INSERT INTO Rules VALUES ('o''neil', '', 'True', 'True', 'True', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'True', 'False', 'False', 'True', 'True', 'False', 'False', 'False');")
             Query(file, "INSERT INTO Cards (Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES ('ООО Ромашка', '######', '', '', '4', '', 0);")
             Query(file, "INSERT INTO Cards (Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES ('PRIVATEPERSON', '######', '', '', '4', '', 0);")
-            WithoutFormsContext()
-            Dim f As frmMain = CType(session.LogIn("o'neil"), frmMain)
+                Dim f As frmMain = CType(session.LogIn("o'neil"), frmMain)
 
             Dim answers As Timer = AnswerYes()
             f.btnDelete.PerformClick()

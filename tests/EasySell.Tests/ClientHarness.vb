@@ -10,9 +10,13 @@ Public Module UI
     ''' <summary>Тексты сообщений (MsgBox), которые тест закрыл.</summary>
     Public ReadOnly Messages As New List(Of String)
 
+    ''' <summary>Таймеры ответов; ClientSession останавливает их в конце теста.</summary>
+    Public ReadOnly Timers As New List(Of Timer)
+
     ''' <summary>Когда появится окно типа T, выполнить с ним action (один раз).</summary>
     Public Sub Answer(Of T As Form)(action As Action(Of T))
         Dim tmr As New Timer With {.Interval = 100}
+        Timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                      If TypeOf f Is T AndAlso f.Visible Then
@@ -29,6 +33,7 @@ Public Module UI
     Public Function AnswerMessages() As Timer
         Messages.Clear()
         Dim tmr As New Timer With {.Interval = 100}
+        Timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                      If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
@@ -88,6 +93,10 @@ Public Class ClientSession
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each tmr As Timer In UI.Timers
+            tmr.Dispose()
+        Next
+        UI.Timers.Clear()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
