@@ -79,11 +79,13 @@ Module Charts
                     ' "12.5" × "4" gives 50, "12,5" is read as 12, and non-numeric text counts as
                     ' 0.
                     SellsQuantity(Exist) += Val(mySells(i).Price) * Val(mySells(i).Quantity)
+                    CountSells(Exist) += 1
                 Else
                     ReDim Preserve CountSells(UBound(CountSells) + 1)
                     ReDim Preserve SellsQuantity(UBound(SellsQuantity) + 1)
                     ReDim Preserve Names(UBound(Names) + 1)
                     SellsQuantity(UBound(SellsQuantity)) = Val(mySells(i).Price) * Val(mySells(i).Quantity)
+                    CountSells(UBound(CountSells)) = 1
                     Names(UBound(Names)) = GetOrganizationNameByID(mySells(i).OrganizationID)
                 End If
             End If
@@ -158,11 +160,13 @@ Module Charts
             If GetCardTypeByID(mySells(i).OrganizationID) = "PRIVATEPERSON" Then
                 If IsExist = True Then
                     SellsQuantity(Exist) += Val(mySells(i).Price) * Val(mySells(i).Quantity)
+                    CountSells(Exist) += 1
                 Else
                     ReDim Preserve CountSells(UBound(CountSells) + 1)
                     ReDim Preserve SellsQuantity(UBound(SellsQuantity) + 1)
                     ReDim Preserve Names(UBound(Names) + 1)
                     SellsQuantity(UBound(SellsQuantity)) = Val(mySells(i).Price) * Val(mySells(i).Quantity)
+                    CountSells(UBound(CountSells)) = 1
                     Names(UBound(Names)) = GetOrganizationNameByID(mySells(i).OrganizationID)
                 End If
             End If

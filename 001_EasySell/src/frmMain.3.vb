@@ -413,41 +413,6 @@ Partial Public Class frmMain
     Private Sub btnRedirectRSS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRedirectRSS.Click
         lstRSS_DoubleClick(sender, e)
     End Sub
-    ''' <summary>
-    ''' Disposing the default instance makes the next ShowDialog build a fresh form.
-    ''' </summary>
-    Private Sub btnGoodGroups_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frmTypes.Dispose()
-        frmTypes.ShowDialog()
-    End Sub
-    Private Sub btnNewGood_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not myRules.GoodsAdd Then
-            MsgBox("Ваша учетная запись не позволяет выполнить это действие.", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-        ' In demo mode at most 15 goods can be added, unless the server is localhost.
-        If Demo And myGoods.Count >= 15 And LCase(serverIP) <> "localhost" Then
-            MsgBox("Вы работаете в демонстрационном режиме. Максимальное число товаров равно пятнадцати. Приобретите программу, чтобы снять это ограничение.", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-        Dim i, j As Integer
-        ' Disposed first so the combo boxes are filled on a new form instance.
-        frmGood.Dispose()
-        frmGood.cmbGroup.Items.Clear()
-        If Not myTypes Is Nothing Then
-            For i = 0 To myTypes.Count - 1
-                frmGood.cmbGroup.Items.Add(myTypes.Item(i).Name)
-            Next
-        End If
-        frmGood.cmbStore.Items.Clear()
-        If Not myStores Is Nothing Then
-            For j = 0 To myStores.Count - 1
-                frmGood.cmbStore.Items.Add(myStores.Item(j).Name)
-            Next
-        End If
-        frmGood.Text = "Новый товар"
-        Call frmGood.ShowDialog()
-    End Sub
 
     ''' <summary>
     ''' Sales are loaded on the first visit to tab 2, and again only while the list is empty.
@@ -456,15 +421,6 @@ Partial Public Class frmMain
         If TabControl1.SelectedIndex = 2 AndAlso lstSells.Items.Count = 0 Then RefreshSellList()
     End Sub
 
-    Private Sub btnDeleteGood_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not myRules.GoodsDelete Then
-            MsgBox("Ваша учетная запись не позволяет выполнить это действие.", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-        DeleteGoodFromDataBase()
-    End Sub
-    Private Sub lstGoods_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    End Sub
     Private Sub btnNewSell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSell.Click
         If Not myRules.SellsAdd Then
             MsgBox("Ваша учетная запись не позволяет выполнить это действие.", MsgBoxStyle.Exclamation)
@@ -533,9 +489,6 @@ Partial Public Class frmMain
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshOrganizations.Click
         RefreshCards()
-    End Sub
-    Private Sub btnRefersh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RefreshGoodList()
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         RefreshSellList()

@@ -1,7 +1,110 @@
+Imports System.IO
+Imports System.Text
+
 ''' <summary>
 ''' Модуль "Финансы". Открывается из frmMain и frmMainAdmin (Dispose, Show);
 ''' ListView3 (выручка по филиалам) заполняет frmRangeFinance, ListView2 (вознаграждение сотрудников) - frmRangeReward.
 ''' </summary>
 Public Class frmMainFinances
+
+    Private Sub frmMainFinances_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Dim EndApp As MsgBoxResult
+        EndApp = MsgBox("Вы действительно хотите закрыть приложение?", 4 + 16 + 32)
+        If EndApp = MsgBoxResult.No Then
+            e.Cancel = True
+        Else
+            frmStartUp.Close()
+        End If
+    End Sub
+
+    Private Sub frmMainFinances_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadSettings()
+        EmailLic = GetSetting("EasySell - ObvoRia", "Interface", "E-mail", "")
+        If My.Computer.FileSystem.FileExists(appPath & "\lic") Then
+            Dim numb As Integer = FreeFile()
+            FileOpen(numb, appPath & "\lic", OpenMode.Input)
+            Dim Lic As String = LineInput(numb)
+            FileClose(numb)
+            If isLicensed(Lic) = 1 Then
+                My.Computer.FileSystem.DeleteFile(appPath & "\lic")
+                End
+            End If
+        Else
+            frmActivation.ShowDialog()
+            If Not frmActivation.CheckBox1.Checked Then End Else Demo = True
+        End If
+
+        Me.Text &= " [" & serverName & "]"
+        Me.Text &= String.Format(". Версия {0}.{1:00}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
+
+        'Диапазон по умолчанию, как в frmMain: последние 30 дней (его показывают frmRangeFinance и frmRangeReward)
+        rangeStart = Today.AddDays(-30)
+        rangeEnd = Today.AddDays(1).AddSeconds(-1)
+        'Сотрудники, их вознаграждения и услуги (вознаграждение за услугу ищется по ее имени)
+        RefreshStores()
+        RefreshStaff()
+        RefreshStaffReward()
+        myServices.Clear()
+        SendCommand("SELECT * FROM Services;")
+    End Sub
+
+    Private Sub btnRangeFinance_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRangeFinance.Click
+        frmRangeFinance.Dispose()
+        frmRangeFinance.ShowDialog()
+    End Sub
+
+    Private Sub btnRangeReward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRangeReward.Click
+        frmRangeReward.Dispose()
+        frmRangeReward.ShowDialog()
+    End Sub
+
+    Private Sub btnPreviewReward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPreviewReward.Click
+        isPrintNeeded = False
+        GenerateReport("RewardList.frx")
+    End Sub
+
+    Private Sub btnPrintReward_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintReward.Click
+        isPrintNeeded = True
+        GenerateReport("RewardList.frx")
+    End Sub
+
+    Private Sub mnuQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Переход в другой модуль, как в frmMainAdmin: права перечитываются, это окно скрывается.
+    ''' </summary>
+    Private Function LeaveModule(ByVal allowed As Boolean) As Boolean
+        If Not allowed Then
+            MsgBox("У Вас отсутствуют права, необходимые для запуска модуля.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+            Return False
+        End If
+        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Getting Rules" & vbNewLine, Encoding.UTF8)
+        SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
+        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Hide Finance Main Form" & vbNewLine, Encoding.UTF8)
+        Me.Hide()
+        Return True
+    End Function
+
+    Private Sub ПродажиToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ПродажиToolStripMenuItem.Click
+        If LeaveModule(myRules.Sells) Then frmMain.Dispose() : frmMain.Show()
+    End Sub
+
+    Private Sub СкладToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles СкладToolStripMenuItem.Click
+        If LeaveModule(myRules.Store) Then frmMainStore.Dispose() : frmMainStore.Show()
+    End Sub
+
+    Private Sub АукционыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles АукционыToolStripMenuItem.Click
+        If LeaveModule(myRules.Auctions) Then frmMainAuctions.Dispose() : frmMainAuctions.Show()
+    End Sub
+
+    Private Sub СтатистикаToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles СтатистикаToolStripMenuItem.Click
+        If LeaveModule(myRules.Statistic) Then frmMainStatistic.Dispose() : frmMainStatistic.Show()
+    End Sub
+
+    Private Sub АдминистрированиеToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles АдминистрированиеToolStripMenuItem.Click
+        If LeaveModule(myRules.Administrator) Then frmMainAdmin.Dispose() : frmMainAdmin.Show()
+    End Sub
 
 End Class

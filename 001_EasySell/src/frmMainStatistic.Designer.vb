@@ -49,6 +49,23 @@ Partial Class frmMainStatistic
         Dim ChartArea9 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
         Dim Legend9 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
         Dim Title9 As System.Windows.Forms.DataVisualization.Charting.Title = New System.Windows.Forms.DataVisualization.Charting.Title()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.mnuFile = New System.Windows.Forms.ToolStripMenuItem()
+        Me.СменитьМодульToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ПродажиToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.СкладToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.АукционыToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ФинансыToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.АдминистрированиеToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator33 = New System.Windows.Forms.ToolStripSeparator()
+        Me.mnuQuit = New System.Windows.Forms.ToolStripMenuItem()
+        Me.Panel1 = New System.Windows.Forms.Panel()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.dtpStart = New System.Windows.Forms.DateTimePicker()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.dtpEnd = New System.Windows.Forms.DateTimePicker()
+        Me.btnRefresh = New System.Windows.Forms.Button()
+        Me.Panel2 = New System.Windows.Forms.Panel()
         Me.chrOrganizationsByGroups = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.chrOrganizationsBySells = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.chrClientsByGroups = New System.Windows.Forms.DataVisualization.Charting.Chart()
@@ -67,7 +84,148 @@ Partial Class frmMainStatistic
         CType(Me.chrGoodsByCount, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chrServicesByGroups, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.chrServicesBySells, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MenuStrip1.SuspendLayout()
+        Me.Panel1.SuspendLayout()
+        Me.Panel2.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuFile})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(921, 24)
+        Me.MenuStrip1.TabIndex = 0
+        Me.MenuStrip1.Text = "MenuStrip1"
+        '
+        'mnuFile
+        '
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.СменитьМодульToolStripMenuItem, Me.ToolStripSeparator33, Me.mnuQuit})
+        Me.mnuFile.Name = "mnuFile"
+        Me.mnuFile.Size = New System.Drawing.Size(48, 20)
+        Me.mnuFile.Text = "Файл"
+        '
+        'СменитьМодульToolStripMenuItem
+        '
+        Me.СменитьМодульToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ПродажиToolStripMenuItem, Me.СкладToolStripMenuItem, Me.АукционыToolStripMenuItem, Me.ФинансыToolStripMenuItem, Me.АдминистрированиеToolStripMenuItem})
+        Me.СменитьМодульToolStripMenuItem.Name = "СменитьМодульToolStripMenuItem"
+        Me.СменитьМодульToolStripMenuItem.Size = New System.Drawing.Size(152, 22)
+        Me.СменитьМодульToolStripMenuItem.Text = "Модули"
+        '
+        'ПродажиToolStripMenuItem
+        '
+        Me.ПродажиToolStripMenuItem.Name = "ПродажиToolStripMenuItem"
+        Me.ПродажиToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.ПродажиToolStripMenuItem.Text = "Продажи"
+        '
+        'СкладToolStripMenuItem
+        '
+        Me.СкладToolStripMenuItem.Name = "СкладToolStripMenuItem"
+        Me.СкладToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.СкладToolStripMenuItem.Text = "Склад"
+        '
+        'АукционыToolStripMenuItem
+        '
+        Me.АукционыToolStripMenuItem.Name = "АукционыToolStripMenuItem"
+        Me.АукционыToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.АукционыToolStripMenuItem.Text = "Аукционы"
+        '
+        'ФинансыToolStripMenuItem
+        '
+        Me.ФинансыToolStripMenuItem.Name = "ФинансыToolStripMenuItem"
+        Me.ФинансыToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.ФинансыToolStripMenuItem.Text = "Финансы"
+        '
+        'АдминистрированиеToolStripMenuItem
+        '
+        Me.АдминистрированиеToolStripMenuItem.Name = "АдминистрированиеToolStripMenuItem"
+        Me.АдминистрированиеToolStripMenuItem.Size = New System.Drawing.Size(192, 22)
+        Me.АдминистрированиеToolStripMenuItem.Text = "Администрирование"
+        '
+        'ToolStripSeparator33
+        '
+        Me.ToolStripSeparator33.Name = "ToolStripSeparator33"
+        Me.ToolStripSeparator33.Size = New System.Drawing.Size(149, 6)
+        '
+        'mnuQuit
+        '
+        Me.mnuQuit.Name = "mnuQuit"
+        Me.mnuQuit.Size = New System.Drawing.Size(152, 22)
+        Me.mnuQuit.Text = "Выход"
+        '
+        'Panel1
+        '
+        Me.Panel1.Controls.Add(Me.btnRefresh)
+        Me.Panel1.Controls.Add(Me.dtpEnd)
+        Me.Panel1.Controls.Add(Me.Label2)
+        Me.Panel1.Controls.Add(Me.dtpStart)
+        Me.Panel1.Controls.Add(Me.Label1)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Top
+        Me.Panel1.Location = New System.Drawing.Point(0, 24)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(921, 32)
+        Me.Panel1.TabIndex = 1
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(6, 9)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(60, 13)
+        Me.Label1.TabIndex = 0
+        Me.Label1.Text = "Период с:"
+        '
+        'dtpStart
+        '
+        Me.dtpStart.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpStart.Location = New System.Drawing.Point(72, 5)
+        Me.dtpStart.Name = "dtpStart"
+        Me.dtpStart.Size = New System.Drawing.Size(100, 20)
+        Me.dtpStart.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(180, 9)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(22, 13)
+        Me.Label2.TabIndex = 2
+        Me.Label2.Text = "по:"
+        '
+        'dtpEnd
+        '
+        Me.dtpEnd.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpEnd.Location = New System.Drawing.Point(208, 5)
+        Me.dtpEnd.Name = "dtpEnd"
+        Me.dtpEnd.Size = New System.Drawing.Size(100, 20)
+        Me.dtpEnd.TabIndex = 3
+        '
+        'btnRefresh
+        '
+        Me.btnRefresh.Location = New System.Drawing.Point(318, 4)
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(90, 23)
+        Me.btnRefresh.TabIndex = 4
+        Me.btnRefresh.Text = "Обновить"
+        Me.btnRefresh.UseVisualStyleBackColor = True
+        '
+        'Panel2
+        '
+        Me.Panel2.AutoScroll = True
+        Me.Panel2.Controls.Add(Me.chrServicesBySells)
+        Me.Panel2.Controls.Add(Me.chrServicesByGroups)
+        Me.Panel2.Controls.Add(Me.chrGoodsByCount)
+        Me.Panel2.Controls.Add(Me.chrGoodsBySells)
+        Me.Panel2.Controls.Add(Me.chrGoodsByGroups)
+        Me.Panel2.Controls.Add(Me.chrClientsBySells)
+        Me.Panel2.Controls.Add(Me.chrClientsByGroups)
+        Me.Panel2.Controls.Add(Me.chrOrganizationsBySells)
+        Me.Panel2.Controls.Add(Me.chrOrganizationsByGroups)
+        Me.Panel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel2.Location = New System.Drawing.Point(0, 56)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(921, 681)
+        Me.Panel2.TabIndex = 2
         '
         'chrOrganizationsByGroups
         '
@@ -199,16 +357,11 @@ Partial Class frmMainStatistic
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(921, 681)
-        Me.Controls.Add(Me.chrServicesBySells)
-        Me.Controls.Add(Me.chrServicesByGroups)
-        Me.Controls.Add(Me.chrGoodsByCount)
-        Me.Controls.Add(Me.chrGoodsBySells)
-        Me.Controls.Add(Me.chrGoodsByGroups)
-        Me.Controls.Add(Me.chrClientsBySells)
-        Me.Controls.Add(Me.chrClientsByGroups)
-        Me.Controls.Add(Me.chrOrganizationsBySells)
-        Me.Controls.Add(Me.chrOrganizationsByGroups)
+        Me.ClientSize = New System.Drawing.Size(921, 737)
+        Me.Controls.Add(Me.Panel2)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.Name = "frmMainStatistic"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "EasySell - Статистика"
@@ -221,9 +374,32 @@ Partial Class frmMainStatistic
         CType(Me.chrGoodsByCount, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chrServicesByGroups, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.chrServicesBySells, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel1.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents СменитьМодульToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ПродажиToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents СкладToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents АукционыToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ФинансыToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents АдминистрированиеToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator33 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuQuit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents dtpStart As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents dtpEnd As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnRefresh As System.Windows.Forms.Button
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
     Friend WithEvents chrOrganizationsByGroups As System.Windows.Forms.DataVisualization.Charting.Chart
     Friend WithEvents chrOrganizationsBySells As System.Windows.Forms.DataVisualization.Charting.Chart
     Friend WithEvents chrClientsByGroups As System.Windows.Forms.DataVisualization.Charting.Chart

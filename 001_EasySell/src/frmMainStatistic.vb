@@ -1,7 +1,109 @@
+Imports System.IO
+Imports System.Text
+
 ''' <summary>
 ''' Модуль "Статистика": 9 диаграмм. Открывается из frmMain и frmMainAdmin (Dispose, Show);
 ''' диаграммы заполняет Module Charts (charts.vb).
 ''' </summary>
 Public Class frmMainStatistic
+
+    Private Sub frmMainStatistic_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        Dim EndApp As MsgBoxResult
+        EndApp = MsgBox("Вы действительно хотите закрыть приложение?", 4 + 16 + 32)
+        If EndApp = MsgBoxResult.No Then
+            e.Cancel = True
+        Else
+            frmStartUp.Close()
+        End If
+    End Sub
+
+    Private Sub frmMainStatistic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        LoadSettings()
+        EmailLic = GetSetting("EasySell - ObvoRia", "Interface", "E-mail", "")
+        If My.Computer.FileSystem.FileExists(appPath & "\lic") Then
+            Dim numb As Integer = FreeFile()
+            FileOpen(numb, appPath & "\lic", OpenMode.Input)
+            Dim Lic As String = LineInput(numb)
+            FileClose(numb)
+            If isLicensed(Lic) = 1 Then
+                My.Computer.FileSystem.DeleteFile(appPath & "\lic")
+                End
+            End If
+        Else
+            frmActivation.ShowDialog()
+            If Not frmActivation.CheckBox1.Checked Then End Else Demo = True
+        End If
+
+        Me.Text &= " [" & serverName & "]"
+        Me.Text &= String.Format(". Версия {0}.{1:00}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
+
+        'Диапазон по умолчанию, как в frmMain: последние 30 дней
+        dtpStart.Value = Today.AddDays(-30)
+        dtpEnd.Value = Today
+        btnRefresh_Click(sender, e)
+    End Sub
+
+    Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
+        'Диапазон целыми днями: продажи отбираются еще и на клиенте по rangeStart..rangeEnd
+        rangeStart = dtpStart.Value.Date
+        rangeEnd = dtpEnd.Value.Date.AddDays(1).AddSeconds(-1)
+        'Карточки и контакты нужны диаграммам по группам и для имен покупателей
+        myContacts.Clear()
+        SendCommand("SELECT * FROM Contacts;")
+        myCards.Clear()
+        SendCommand("SELECT * FROM Cards;")
+        Try
+            OrganizationsByGroup()
+            OrganizationsBySells()
+            PrivatePersonsByGroup()
+            PrivatePersonsBySells()
+            GoodsByGroup()
+            GoodsBySells()
+            GoodsByCount()
+            ServicesByGroup()
+            ServicesBySells()
+        Catch ex As Exception
+            MsgBox("Не удалось построить диаграммы." & vbNewLine & "Исключение: " & ex.Message, MsgBoxStyle.Exclamation)
+        End Try
+    End Sub
+
+    Private Sub mnuQuit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Переход в другой модуль, как в frmMainAdmin: права перечитываются, это окно скрывается.
+    ''' </summary>
+    Private Function LeaveModule(ByVal allowed As Boolean) As Boolean
+        If Not allowed Then
+            MsgBox("У Вас отсутствуют права, необходимые для запуска модуля.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+            Return False
+        End If
+        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Getting Rules" & vbNewLine, Encoding.UTF8)
+        SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
+        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Hide Statistic Main Form" & vbNewLine, Encoding.UTF8)
+        Me.Hide()
+        Return True
+    End Function
+
+    Private Sub ПродажиToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ПродажиToolStripMenuItem.Click
+        If LeaveModule(myRules.Sells) Then frmMain.Dispose() : frmMain.Show()
+    End Sub
+
+    Private Sub СкладToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles СкладToolStripMenuItem.Click
+        If LeaveModule(myRules.Store) Then frmMainStore.Dispose() : frmMainStore.Show()
+    End Sub
+
+    Private Sub АукционыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles АукционыToolStripMenuItem.Click
+        If LeaveModule(myRules.Auctions) Then frmMainAuctions.Dispose() : frmMainAuctions.Show()
+    End Sub
+
+    Private Sub ФинансыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ФинансыToolStripMenuItem.Click
+        If LeaveModule(myRules.Finances) Then frmMainFinances.Dispose() : frmMainFinances.Show()
+    End Sub
+
+    Private Sub АдминистрированиеToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles АдминистрированиеToolStripMenuItem.Click
+        If LeaveModule(myRules.Administrator) Then frmMainAdmin.Dispose() : frmMainAdmin.Show()
+    End Sub
 
 End Class

@@ -86,7 +86,7 @@ Public Class frmRangeReward
     ''' The service is looked up by name, and the first name match supplies the ID.
     ''' </summary>
     Private Function CountServiceSellReward(ByVal staffID As Integer, ByVal sell As serviceSell) As Decimal
-        Dim ID As Integer = 0
+        Dim ID As Integer = -1
         Dim i, j As Integer
         For i = 0 To myServices.Count - 1
             If myServices(i).Name = sell.Name Then
