@@ -4,6 +4,7 @@ Imports EasySell.EasySellWCFService
 Module ExchangeProcedures
 #Region "Параметры"
     Dim wait As Boolean = False
+    Dim request As Integer = 0 'номер текущего запроса: окно ожидания прежнего запроса не ждет следующий
 #End Region
     ''' <summary>
     ''' Метод обратного вывода
@@ -14,7 +15,7 @@ Module ExchangeProcedures
         'Запускаем окно прогресса по истечению 3 секунд
         Dim flag As Boolean = False
         Dim t1 As Date = Now
-        While wait = True
+        While wait = True And CInt(e.Argument) = request
             Dim delta As TimeSpan = Now.Subtract(t1)
             If delta.Seconds > 3 And flag = False Then
                 flag = True
@@ -43,8 +44,9 @@ Module ExchangeProcedures
         Dim bw As New System.ComponentModel.BackgroundWorker
         AddHandler bw.DoWork, AddressOf bw_DoWork
         AddHandler bw.RunWorkerCompleted, AddressOf bw_RunWorkerCompleted
+        request += 1
         wait = True
-        bw.RunWorkerAsync()
+        bw.RunWorkerAsync(request)
         Dim basicHttpBinding = New BasicHttpBinding()
         basicHttpBinding.Security.Mode = BasicHttpSecurityMode.None
         basicHttpBinding.MaxReceivedMessageSize = 2147483647
@@ -58,13 +60,18 @@ Module ExchangeProcedures
         Dim pluginEndpoint As New System.ServiceModel.EndpointAddress(pluginURL)
         Dim myservice As New EasySellWCFServiceClient(basicHttpBinding, pluginEndpoint)
         Dim result As String = ""
+        Dim context As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
         Try
+            'Под Mono ответ WCF иначе может ждать поток окон, занятый этим же вызовом
+            Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
             result = myservice.ExecuteSQLTransation(Varibles.serverName, message)
             myservice.Close()
         Catch ex As Exception
             wait = False
             MsgBox("Не удалось соединиться с сервером." & vbNewLine & "Исключение: " & ex.Message, MsgBoxStyle.Critical)
             Exit Sub
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(context)
         End Try
         If result = "1" And UCase(message).Contains("RULES") Then
             wait = False

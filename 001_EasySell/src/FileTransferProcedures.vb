@@ -103,6 +103,7 @@ Module FileTransferProcedures
     End Function
     Public Sub UploadImage(userfile As UserFile, GoodID As String, fileName As String)
         Dim DownloadSuccessfull As Boolean = False
+        Dim context As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
 
         Try
             'Create own binding
@@ -123,6 +124,8 @@ Module FileTransferProcedures
             'Create a client
             Dim client As New EasySellWCFServiceClient(binding, endpoint)
 
+            'Под Mono ответ WCF иначе может ждать поток окон, занятый этим же вызовом (как в SendCommand)
+            Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
             DownloadSuccessfull = client.UploadImage(serverName, userfile, GoodID, fileName)
 
             'Close client
@@ -130,6 +133,8 @@ Module FileTransferProcedures
 
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical)
+        Finally
+            Threading.SynchronizationContext.SetSynchronizationContext(context)
         End Try
 
         If DownloadSuccessfull = False Then
