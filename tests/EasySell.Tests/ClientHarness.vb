@@ -100,6 +100,11 @@ Public Class ClientSession
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
+        'Окна по умолчанию, созданные скрытыми (их заполняет ParseDataSet), закрываются здесь, а не сборщиком мусора в чужом потоке
+        For Each field As Reflection.FieldInfo In Forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim hidden As Form = TryCast(field.GetValue(Forms), Form)
+            If hidden IsNot Nothing Then hidden.Dispose()
+        Next
         Server.Dispose()
     End Sub
 
