@@ -617,8 +617,8 @@ ttt:
                                         tempTemplate = tempTemplate.Replace("[OrganizationBIK]", myCards(ID).BankBIK)
                                         tempTemplate = tempTemplate.Replace("[OrganizationRS]", myCards(ID).BankRS)
                                         tempTemplate = tempTemplate.Replace("[OrganizationKS]", myCards(ID).BankKS)
-                                        tempTemplate = tempTemplate.Replace("[OrganizationSWIFT]", myCards(ID).SWIFT)
-                                        tempTemplate = tempTemplate.Replace("[OrganizationIBAN]", myCards(ID).IBAN)
+                                        tempTemplate = tempTemplate.Replace("[OrganizationBankSWIFT]", myCards(ID).SWIFT)
+                                        tempTemplate = tempTemplate.Replace("[OrganizationBankIBAN]", myCards(ID).IBAN)
                                         tempTemplate = tempTemplate.Replace("[OrganizationCode]", myCards(ID).Code)
 
                                         SendMail(Email, myContacts(k).Email, Theme, tempTemplate, MailServer, True, Port, attachments, Email, Password, UseSSL)
@@ -672,8 +672,8 @@ ttt:
                                         tempTemplate = tempTemplate.Replace("[OrganizationBIK]", myCards(ID).BankBIK)
                                         tempTemplate = tempTemplate.Replace("[OrganizationRS]", myCards(ID).BankRS)
                                         tempTemplate = tempTemplate.Replace("[OrganizationKS]", myCards(ID).BankKS)
-                                        tempTemplate = tempTemplate.Replace("[OrganizationSWIFT]", myCards(ID).SWIFT)
-                                        tempTemplate = tempTemplate.Replace("[OrganizationIBAN]", myCards(ID).IBAN)
+                                        tempTemplate = tempTemplate.Replace("[OrganizationBankSWIFT]", myCards(ID).SWIFT)
+                                        tempTemplate = tempTemplate.Replace("[OrganizationBankIBAN]", myCards(ID).IBAN)
                                         tempTemplate = tempTemplate.Replace("[OrganizationCode]", myCards(ID).Code)
 
                                         SendMail(Email, myContacts(k).Email, Theme, tempTemplate, MailServer, True, Port, attachments, Email, Password, UseSSL)

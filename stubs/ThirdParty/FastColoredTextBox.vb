@@ -30,6 +30,8 @@ Namespace Global.FastColoredTextBoxNS
             Me.WordWrap = False
             Me.AcceptsTab = True
             Me.AllowDrop = True
+            ' Длина текста не ограничена, как у настоящего редактора (картинки вставляются строкой base64)
+            Me.MaxLength = Integer.MaxValue
         End Sub
 
         ' Свойства оформления: пока только хранятся.
@@ -59,8 +61,10 @@ Namespace Global.FastColoredTextBoxNS
 
         Protected Overrides Sub OnDragDrop(ByVal drgevent As DragEventArgs)
             MyBase.OnDragDrop(drgevent)
-            ' Перетащенный текст вставляется в позицию курсора
+            ' Перетащенный текст вставляется туда, где его отпустили
             If drgevent.Data.GetDataPresent(DataFormats.Text) Then
+                Me.SelectionStart = Me.GetCharIndexFromPosition(Me.PointToClient(New Point(drgevent.X, drgevent.Y)))
+                Me.SelectionLength = 0
                 Me.SelectedText = CStr(drgevent.Data.GetData(DataFormats.Text))
             End If
         End Sub
