@@ -207,9 +207,9 @@ Partial Class frmSendMail
         '
         'txtEmail
         '
-        Me.txtEmail.Location = New System.Drawing.Point(74, 19)
+        Me.txtEmail.Location = New System.Drawing.Point(90, 19)
         Me.txtEmail.Name = "txtEmail"
-        Me.txtEmail.Size = New System.Drawing.Size(200, 20)
+        Me.txtEmail.Size = New System.Drawing.Size(184, 20)
         Me.txtEmail.TabIndex = 1
         '
         'Label5

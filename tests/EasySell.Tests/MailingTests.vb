@@ -11,6 +11,9 @@ Imports EasySell
 <Collection("Client")>
 Public Class MailingTests
 
+    ''' <summary>Папка шаблонов писем рядом с программой (сборка клиента может быть теневой копией).</summary>
+    Private Shared ReadOnly MyTemplates As String = Global.EasySell.My.MyProject.Application.Info.DirectoryPath & "\MyTemplates"
+
     ''' <summary>Карточка 1 «ООО Ромашка»: два контакта с почтой и телефоном и приемная без них; карточка 2 «ЗАО Лютик»: один контакт.</summary>
     Private Shared Sub AddCards()
         SendCommand("INSERT INTO Cards VALUES (NULL, 'ООО Ромашка', 'Москва', '', '', '4', '', '0', '7701000001', 'Банк', '', '', '', '', 'ROMARUMM', 'RU0044525225', '');")
@@ -43,10 +46,10 @@ Public Class MailingTests
     Public Sub MailGoesToEachContactOfSelectedCardWithTemplateAndAttachment()
         Dim maildir As String = Path.Combine(Path.GetTempPath(), "easysell-mail-" & Guid.NewGuid().ToString("N"))
         Dim templateName As String = "Цены-" & Guid.NewGuid().ToString("N") & ".est"
-        Dim templatePath As String = Path.Combine(BinDir & "\MyTemplates", templateName)
+        Dim templatePath As String = Path.Combine(MyTemplates, templateName)
         Dim attachment As String = Path.Combine(Path.GetTempPath(), "Прайс-лист " & Guid.NewGuid().ToString("N").Substring(0, 6) & ".txt")
         File.WriteAllText(attachment, "Прайс")
-        Directory.CreateDirectory(BinDir & "\MyTemplates")
+        Directory.CreateDirectory(MyTemplates)
         File.WriteAllText(templatePath, "<html><body><p>Здравствуйте, [ContactName] [ContactSurname]!</p>[Content]<p>[OrganizationName]: SWIFT [OrganizationBankSWIFT], IBAN [OrganizationBankIBAN]</p></body></html>")
         Dim smtpPort As Integer = FreePort()
         Dim smtp As Process = StartSmtp(smtpPort, maildir)
@@ -85,6 +88,7 @@ Public Class MailingTests
             Next
         Finally
             StopProcess(smtp)
+            If Directory.Exists(maildir) Then Directory.Delete(maildir, True)
             File.Delete(templatePath)
             File.Delete(attachment)
         End Try
@@ -134,7 +138,7 @@ Public Class MailingTests
 
     <Fact>
     Public Sub TemplateEditorStartsFromEachTemplateInsertsPartsSavesOpensAndMailingOffersIt()
-        Dim templatePath As String = Path.Combine(BinDir & "\MyTemplates", "Шаблон-" & Guid.NewGuid().ToString("N") & ".est")
+        Dim templatePath As String = Path.Combine(MyTemplates, "Шаблон-" & Guid.NewGuid().ToString("N") & ".est")
         Dim picture As String = Path.Combine(Path.GetTempPath(), "logo-" & Guid.NewGuid().ToString("N") & ".png")
         Using bmp As New Drawing.Bitmap(4, 4)
             bmp.Save(picture, Drawing.Imaging.ImageFormat.Png)
@@ -180,8 +184,9 @@ Public Class MailingTests
                         reopened = d.FastColoredTextBox1.Text
                         d.Close()
                     End Sub)
-                Dim item As ListViewItem = admin.lstPanel.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "Редактор шаблонов писем")
-                item.Selected = True
+                For Each item As ListViewItem In admin.lstPanel.Items
+                    item.Selected = (item.Text = "Редактор шаблонов писем")
+                Next
                 GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(admin.lstPanel, {EventArgs.Empty})
 
                 UI.Answer(Of frmSendMail)(Sub(f)
@@ -236,26 +241,11 @@ Public Class MailingTests
                             End Function, 30))
     End Sub
 
-    ''' <summary>Тексты частей письма, декодированные из base64 и quoted-printable.</summary>
+    ''' <summary>Письмо с декодированными частями base64 (так Mono передает текст и вложения).</summary>
     Private Shared Function DecodeParts(letter As String) As String
         Dim result As New StringBuilder(letter)
         For Each m As Match In Regex.Matches(letter, "Content-Transfer-Encoding: base64\r?\n(?:[^\r\n]+\r?\n)*\r?\n([A-Za-z0-9+/=\r\n]+)", RegexOptions.IgnoreCase)
             result.Append(Encoding.UTF8.GetString(Convert.FromBase64String(m.Groups(1).Value.Replace(vbCr, "").Replace(vbLf, ""))))
-        Next
-        For Each m As Match In Regex.Matches(letter, "Content-Transfer-Encoding: quoted-printable\r?\n(?:[^\r\n]+\r?\n)*\r?\n([\s\S]*?)(?:\r?\n--|$)", RegexOptions.IgnoreCase)
-            Dim qp As String = Regex.Replace(m.Groups(1).Value, "=\r?\n", "")
-            Dim bytes As New List(Of Byte)
-            Dim i As Integer = 0
-            While i < qp.Length
-                If qp(i) = "="c AndAlso i + 2 < qp.Length + 0 AndAlso Uri.IsHexDigit(qp(i + 1)) AndAlso Uri.IsHexDigit(qp(i + 2)) Then
-                    bytes.Add(Convert.ToByte(qp.Substring(i + 1, 2), 16))
-                    i += 3
-                Else
-                    bytes.AddRange(Encoding.UTF8.GetBytes(qp(i)))
-                    i += 1
-                End If
-            End While
-            result.Append(Encoding.UTF8.GetString(bytes.ToArray()))
         Next
         Return result.ToString()
     End Function
