@@ -1,7 +1,25 @@
 ' Заглушка (stand-in) стороннего генератора отчетов FastReport: этот продукт не отдает
 ' ни один реестр пакетов. Здесь только те члены, которые вызывает EasySell
-' (ReportProcedures.vb, frmEditReports.vb, frmReportWizard.vb). Построение, просмотр,
-' печать и дизайнер отчета будут дописаны позже.
+' (ReportProcedures.vb, frmEditReports.vb, frmReportWizard.vb), и они делают настоящую работу
+' в простом виде:
+'  * шаблон .frx - небольшой XML:
+'      <Report Title="Заголовок окна и задания печати">
+'        <Text Size="12" Bold="True">Текст с параметрами: [CompanyOfficialName]</Text>
+'        <Data Source="DataSet" Size="8">
+'          <Column Width="60" Caption="№">[DataSet.ID]</Column>   (ширина в сотых долях дюйма)
+'        </Data>
+'      </Report>
+'    Text - строка текста; Data - таблица: по строке на каждую строку таблицы набора данных
+'    (строка 0 у EasySell - заголовки столбцов; Caption, если есть, дает строку заголовков
+'    над таблицей). [Имя] заменяется значением параметра,
+'    [Таблица.Поле] - полем текущей строки; неизвестное имя остается как написано;
+'  * Prepare раскладывает строки, Show показывает страницы в окне просмотра (модально),
+'    PrintPrepared печатает через System.Drawing.Printing на принтер по умолчанию,
+'    Design открывает текст шаблона для правки и сохраняет его в тот же файл.
+
+Imports System.Drawing.Printing
+Imports System.Text.RegularExpressions
+Imports System.Xml.Linq
 
 Namespace Global.FastReport
 
@@ -21,10 +39,17 @@ Namespace Global.FastReport
     Public Class Report
         Implements IDisposable
 
+        ' Страница просмотра: A4 при 100 точках на дюйм, поля по дюйму, как у принтера по умолчанию
+        Private Shared ReadOnly PageBounds As New Rectangle(0, 0, 827, 1169)
+        Private Shared ReadOnly MarginBounds As New Rectangle(100, 100, 627, 969)
+
         Private mFileName As String = ""
+        Private mTemplate As XDocument
         Private mDataSet As DataSet
         Private mParameters As New Dictionary(Of String, Object)
         Private mPrintSettings As New PrintSettings
+        Private mPrepared As New List(Of PreparedLine)
+        Private mPrintIndex As Integer
 
         ''' <summary>
         ''' Путь к загруженному шаблону отчета.
@@ -42,10 +67,30 @@ Namespace Global.FastReport
         End Property
 
         ''' <summary>
+        ''' Заголовок отчета (атрибут Title шаблона, иначе имя файла).
+        ''' </summary>
+        Friend ReadOnly Property Title As String
+            Get
+                Dim t As String = If(mTemplate Is Nothing, Nothing, mTemplate.Root.@Title)
+                Return If(String.IsNullOrEmpty(t), IO.Path.GetFileNameWithoutExtension(mFileName), t)
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Текст построенного отчета: строка на строку, ячейки через табуляцию.
+        ''' </summary>
+        Friend ReadOnly Property PreparedText As String
+            Get
+                Return String.Join(vbNewLine, mPrepared.Select(Function(l) String.Join(vbTab, l.Cells.Select(Function(c) c.Text))))
+            End Get
+        End Property
+
+        ''' <summary>
         ''' Загружает шаблон отчета из файла.
         ''' </summary>
         Public Sub Load(ByVal fileName As String)
             If Not IO.File.Exists(fileName) Then Throw New IO.FileNotFoundException("Файл отчета отсутствует!", fileName)
+            mTemplate = XDocument.Load(fileName)
             mFileName = fileName
         End Sub
 
@@ -64,38 +109,259 @@ Namespace Global.FastReport
         End Sub
 
         ''' <summary>
-        ''' Строит отчет. Пока не реализовано.
+        ''' Строит отчет: строки Text и по строке таблицы Data на каждую строку данных.
         ''' </summary>
         Public Function Prepare() As Boolean
-            Throw New NotImplementedException("Построение отчета пока не реализовано.")
+            ClearPrepared()
+            For Each el As XElement In mTemplate.Root.Elements()
+                If el.Name.LocalName = "Text" Then
+                    Dim line As New PreparedLine(el, False)
+                    line.Cells.Add(New PreparedCell With {.Text = Fill(el.Value, Nothing)})
+                    mPrepared.Add(line)
+                ElseIf el.Name.LocalName = "Data" AndAlso mDataSet IsNot Nothing AndAlso mDataSet.Tables.Contains(el.@Source) Then
+                    If el.Elements("Column").Any(Function(c) c.@Caption IsNot Nothing) Then
+                        Dim header As New PreparedLine(el, True, True)
+                        Dim x As Integer = 0
+                        For Each col As XElement In el.Elements("Column")
+                            header.Cells.Add(New PreparedCell With {.Text = col.@Caption, .Left = x, .Width = CInt(Val(col.@Width))})
+                            x += header.Cells.Last().Width
+                        Next
+                        mPrepared.Add(header)
+                    End If
+                    For Each row As DataRow In mDataSet.Tables(el.@Source).Rows
+                        Dim line As New PreparedLine(el, True)
+                        Dim x As Integer = 0
+                        For Each col As XElement In el.Elements("Column")
+                            Dim w As Integer = CInt(Val(col.@Width))
+                            line.Cells.Add(New PreparedCell With {.Text = Fill(col.Value, row), .Left = x, .Width = w})
+                            x += w
+                        Next
+                        mPrepared.Add(line)
+                    Next
+                End If
+            Next
+            Return True
+        End Function
+
+        ' Подстановка [Параметр] и [Таблица.Поле]
+        Private Function Fill(ByVal text As String, ByVal row As DataRow) As String
+            Return Regex.Replace(text, "\[([^\[\]]+)\]",
+                Function(m As Match) As String
+                    Dim name As String = m.Groups(1).Value
+                    If row IsNot Nothing AndAlso name.StartsWith(row.Table.TableName & ".") AndAlso row.Table.Columns.Contains(name.Substring(row.Table.TableName.Length + 1)) Then
+                        Return row(name.Substring(row.Table.TableName.Length + 1)).ToString()
+                    End If
+                    If mParameters.ContainsKey(name) Then Return If(mParameters(name), "").ToString()
+                    Return m.Value
+                End Function)
         End Function
 
         ''' <summary>
-        ''' Печатает построенный отчет. Пока не реализовано.
+        ''' Печатает построенный отчет на принтер по умолчанию (или выбранный в диалоге).
         ''' </summary>
         Public Sub PrintPrepared()
-            Throw New NotImplementedException("Печать отчета пока не реализована.")
+            Using doc As New PrintDocument
+                doc.DocumentName = Title
+                AddHandler doc.BeginPrint, Sub() mPrintIndex = 0
+                AddHandler doc.PrintPage, AddressOf PrintPage
+                If mPrintSettings.ShowDialog Then
+                    Using dlg As New PrintDialog With {.Document = doc}
+                        If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
+                    End Using
+                End If
+                ' Без окна "Идет печать"
+                doc.PrintController = New StandardPrintController
+                doc.Print()
+            End Using
+        End Sub
+
+        ' Одна страница: строки с текущей, пока помещаются между полями
+        Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+            Dim y As Single = e.MarginBounds.Top
+            While mPrintIndex < mPrepared.Count
+                Dim line As PreparedLine = mPrepared(mPrintIndex)
+                Dim h As Single = line.Height(e.Graphics, e.MarginBounds.Width)
+                If y + h > e.MarginBounds.Bottom AndAlso y > e.MarginBounds.Top Then
+                    e.HasMorePages = True
+                    Exit Sub
+                End If
+                line.Draw(e.Graphics, e.MarginBounds.Left, y, e.MarginBounds.Width, h)
+                y += h
+                mPrintIndex += 1
+            End While
+            e.HasMorePages = False
         End Sub
 
         ''' <summary>
-        ''' Показывает построенный отчет (модально). Пока не реализовано.
+        ''' Страницы построенного отчета картинками (для окна просмотра).
+        ''' </summary>
+        Friend Function RenderPages() As List(Of Bitmap)
+            Dim pages As New List(Of Bitmap)
+            mPrintIndex = 0
+            Dim more As Boolean = True
+            While more
+                Dim page As New Bitmap(PageBounds.Width, PageBounds.Height)
+                page.SetResolution(100, 100)
+                Using g As Graphics = Graphics.FromImage(page)
+                    g.Clear(Color.White)
+                    Dim e As New PrintPageEventArgs(g, MarginBounds, PageBounds, Nothing)
+                    PrintPage(Me, e)
+                    more = e.HasMorePages
+                End Using
+                pages.Add(page)
+            End While
+            Return pages
+        End Function
+
+        ''' <summary>
+        ''' Показывает построенный отчет в окне просмотра (модально).
         ''' </summary>
         Public Sub Show()
-            Throw New NotImplementedException("Просмотр отчета пока не реализован.")
+            Using f As New PreviewForm(Me)
+                f.ShowDialog()
+            End Using
         End Sub
 
         ''' <summary>
-        ''' Открывает дизайнер отчета (modal = True - модально). Пока не реализовано.
+        ''' Открывает шаблон в дизайнере (modal = True - модально); дизайнер сохраняет его в тот же файл.
         ''' </summary>
         Public Sub Design(ByVal modal As Boolean)
-            Throw New NotImplementedException("Дизайнер отчетов пока не реализован.")
+            Dim f As New DesignerForm(Me)
+            If modal Then
+                f.ShowDialog()
+                f.Dispose()
+            Else
+                f.Show()
+            End If
+        End Sub
+
+        Private Sub ClearPrepared()
+            For Each line As PreparedLine In mPrepared
+                line.Font.Dispose()
+            Next
+            mPrepared.Clear()
         End Sub
 
         Public Sub Dispose() Implements IDisposable.Dispose
+            ClearPrepared()
             mDataSet = Nothing
             mParameters.Clear()
         End Sub
 
+    End Class
+
+    ''' <summary>
+    ''' Ячейка построенной строки: текст, отступ и ширина (0 - вся строка).
+    ''' </summary>
+    Friend Class PreparedCell
+        Public Text As String
+        Public Left As Integer
+        Public Width As Integer
+    End Class
+
+    ''' <summary>
+    ''' Строка построенного отчета: ячейки, шрифт (атрибуты Size и Bold элемента), рамки у таблиц.
+    ''' </summary>
+    Friend Class PreparedLine
+        Public ReadOnly Cells As New List(Of PreparedCell)
+        Public ReadOnly Font As Font
+        Public ReadOnly Border As Boolean
+
+        Public Sub New(ByVal el As XElement, ByVal border As Boolean, Optional ByVal bold As Boolean = False)
+            Dim size As Single = If(el.@Size Is Nothing, If(border, 8, 9), CSng(Val(el.@Size)))
+            Font = New Font(FontFamily.GenericSansSerif, size, If(bold OrElse el.@Bold = "True", FontStyle.Bold, FontStyle.Regular))
+            Me.Border = border
+        End Sub
+
+        Private Function CellWidth(ByVal cell As PreparedCell, ByVal width As Integer) As Integer
+            Return If(cell.Width = 0, width, cell.Width)
+        End Function
+
+        Public Function Height(ByVal g As Graphics, ByVal width As Integer) As Single
+            Dim h As Single = Font.GetHeight(g) + 4
+            For Each cell As PreparedCell In Cells
+                h = Math.Max(h, g.MeasureString(cell.Text, Font, CellWidth(cell, width) - 4).Height + 4)
+            Next
+            Return h
+        End Function
+
+        Public Sub Draw(ByVal g As Graphics, ByVal left As Single, ByVal top As Single, ByVal width As Integer, ByVal h As Single)
+            For Each cell As PreparedCell In Cells
+                Dim w As Integer = CellWidth(cell, width)
+                g.DrawString(cell.Text, Font, Brushes.Black, New RectangleF(left + cell.Left + 2, top + 2, w - 4, h - 4))
+                If Border Then g.DrawRectangle(Pens.Black, left + cell.Left, top, w, h)
+            Next
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Окно просмотра: страницы построенного отчета и кнопки "Печать" и "Закрыть".
+    ''' </summary>
+    Friend Class PreviewForm
+        Inherits Form
+
+        Friend ReadOnly Report As Report
+
+        Public Sub New(ByVal report As Report)
+            Me.Report = report
+            Me.Text = "Предварительный просмотр - " & report.Title
+            Me.Size = New Size(900, 700)
+            Me.StartPosition = FormStartPosition.CenterScreen
+            Dim pages As New FlowLayoutPanel With {.Dock = DockStyle.Fill, .AutoScroll = True, .FlowDirection = FlowDirection.TopDown, .WrapContents = False, .BackColor = Color.Gray}
+            For Each page As Bitmap In report.RenderPages()
+                pages.Controls.Add(New PictureBox With {.Image = page, .Size = page.Size, .Margin = New Padding(10)})
+            Next
+            Dim tools As New ToolStrip
+            tools.Items.Add("Печать", Nothing, Sub() report.PrintPrepared())
+            tools.Items.Add("Закрыть", Nothing, Sub() Me.Close())
+            Me.Controls.Add(pages)
+            Me.Controls.Add(tools)
+        End Sub
+
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing Then
+                For Each box As PictureBox In Me.Controls.OfType(Of FlowLayoutPanel).First().Controls
+                    box.Image.Dispose()
+                Next
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' Дизайнер отчета: текст шаблона для правки; "Сохранить" записывает его в файл шаблона.
+    ''' </summary>
+    Friend Class DesignerForm
+        Inherits Form
+
+        Friend ReadOnly txtTemplate As New TextBox With {.Multiline = True, .ScrollBars = ScrollBars.Both, .WordWrap = False, .AcceptsTab = True, .Dock = DockStyle.Fill, .Font = New Font(FontFamily.GenericMonospace, 10)}
+        Friend ReadOnly btnSave As New ToolStripButton("Сохранить")
+        Private ReadOnly mReport As Report
+
+        Public Sub New(ByVal report As Report)
+            mReport = report
+            Me.Text = "Дизайнер отчета - " & IO.Path.GetFileName(report.FileName)
+            Me.Size = New Size(800, 600)
+            Me.StartPosition = FormStartPosition.CenterScreen
+            txtTemplate.Text = IO.File.ReadAllText(report.FileName)
+            AddHandler btnSave.Click, AddressOf btnSave_Click
+            Dim tools As New ToolStrip
+            tools.Items.Add(btnSave)
+            tools.Items.Add("Закрыть", Nothing, Sub() Me.Close())
+            Me.Controls.Add(txtTemplate)
+            Me.Controls.Add(tools)
+        End Sub
+
+        Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs)
+            Try
+                XDocument.Parse(txtTemplate.Text)
+            Catch ex As Exception
+                MsgBox("Шаблон не сохранен: " & ex.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End Try
+            IO.File.WriteAllText(mReport.FileName, txtTemplate.Text)
+            mReport.Load(mReport.FileName)
+        End Sub
     End Class
 
 End Namespace
