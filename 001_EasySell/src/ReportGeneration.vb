@@ -1442,12 +1442,13 @@ Module ReportGeneration
                             price(1) = price(1) + "0"
                         End If
                         newRow("PriceKOP") = price(1)
-                        ' Kopecks are totalled on their own and never carried into rubles.
-                        ' Example: 150.50 × 3 gives PriceRUBTotal 450 and PriceKOPTotal 150.
-                        newRow("PriceRUBTotal") = (Val(price(0)) * Val(frmMain.lstSells.Items(II).SubItems(8).Text)).ToString.Replace(",", ".")
+                        ' Whole rubles of the kopecks are carried into rubles. Example: 150.50 × 3
+                        ' gives PriceRUBTotal 451 and PriceKOPTotal 50.
+                        Dim kop As Integer = Val(price(1)) * Val(frmMain.lstSells.Items(II).SubItems(8).Text)
+                        newRow("PriceRUBTotal") = (Val(price(0)) * Val(frmMain.lstSells.Items(II).SubItems(8).Text) + kop \ 100).ToString.Replace(",", ".")
                         totalRUB += Val(price(0)) * Val(frmMain.lstSells.Items(II).SubItems(8).Text)
-                        newRow("PriceKOPTotal") = (Val(price(1)) * Val(frmMain.lstSells.Items(II).SubItems(8).Text)).ToString.Replace(",", ".")
-                        totalKOP += Val(price(1)) * Val(frmMain.lstSells.Items(II).SubItems(8).Text)
+                        newRow("PriceKOPTotal") = (kop Mod 100).ToString
+                        totalKOP += kop
                         newRow("Quantity") = frmMain.lstSells.Items(II).SubItems(8).Text
                         myTable.Tables("DataSet").Rows.Add(newRow)
 
@@ -1465,9 +1466,9 @@ Module ReportGeneration
             ' sale at the last selected index.
             ReDim Preserve fieldsToText(6), fieldsText(6)
             fieldsToText(0) = "TotalRUB"
-            fieldsText(0) = totalRUB.ToString
+            fieldsText(0) = (totalRUB + totalKOP \ 100).ToString
             fieldsToText(1) = "TotalKOP"
-            fieldsText(1) = totalKOP.ToString
+            fieldsText(1) = (totalKOP Mod 100).ToString
             fieldsToText(2) = "Day"
             fieldsText(2) = mydate(0)
             fieldsToText(3) = "Month"
@@ -1542,8 +1543,8 @@ Module ReportGeneration
                         newRow("SumWithNDS") = ((Val(frmMain.lstSells.Items(II).SubItems(4).Text) * Val(frmMain.lstSells.Items(II).SubItems(8).Text)) + Val(frmMain.lstSells.Items(II).SubItems(4).Text) * Val(frmMain.lstSells.Items(II).SubItems(8).Text) * myOrganizationCredits.NDS / 100).ToString.Replace(",", ".")
                         TotalSumWithNDS += (Val(frmMain.lstSells.Items(II).SubItems(4).Text) * Val(frmMain.lstSells.Items(II).SubItems(8).Text) + Val(frmMain.lstSells.Items(II).SubItems(4).Text) * Val(frmMain.lstSells.Items(II).SubItems(8).Text) * myOrganizationCredits.NDS / 100)
                         newRow("NDS") = myOrganizationCredits.NDS.ToString.Replace(",", ".")
-                        newRow("NDSSum") = (Val(frmMain.lstSells.Items(II).SubItems(4).Text) * myOrganizationCredits.NDS / 100).ToString.Replace(",", ".")
-                        TotalNDSSum += Val(frmMain.lstSells.Items(II).SubItems(4).Text) * myOrganizationCredits.NDS / 100
+                        newRow("NDSSum") = (Val(frmMain.lstSells.Items(II).SubItems(4).Text) * Val(frmMain.lstSells.Items(II).SubItems(8).Text) * myOrganizationCredits.NDS / 100).ToString.Replace(",", ".")
+                        TotalNDSSum += Val(frmMain.lstSells.Items(II).SubItems(4).Text) * Val(frmMain.lstSells.Items(II).SubItems(8).Text) * myOrganizationCredits.NDS / 100
                         newRow("Quantity") = frmMain.lstSells.Items(II).SubItems(8).Text
                         ' Count sums quantities, unlike CountGoods in the movement documents.
                         ' Lines of 2 and 3 units give 5.

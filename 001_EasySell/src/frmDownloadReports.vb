@@ -18,8 +18,8 @@ Public Class frmDownloadReports
       Dim fil() As String
 
       Try
-         If My.Computer.Network.Ping("updates.example") = False Then
-            MsgBox("Сайт updates.example не доступен. Проверьте соединение с Интернет.", MsgBoxStyle.Critical)
+         If My.Computer.Network.Ping(New Uri(My.Settings.ReportsServer).Host) = False Then
+            MsgBox("Сайт " & New Uri(My.Settings.ReportsServer).Host & " не доступен. Проверьте соединение с Интернет.", MsgBoxStyle.Critical)
             Exit Sub
          End If
 
@@ -28,7 +28,7 @@ Public Class frmDownloadReports
             Exit Sub
         End Try
 
-      Dim str As String = "http://updates.example/Downloads/EasySell/Updates/Client/reports.upd"
+      Dim str As String = My.Settings.ReportsServer & "/Downloads/EasySell/Updates/Client/reports.upd"
 
       If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\" & My.Computer.FileSystem.GetName(str)) Then My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\" & My.Computer.FileSystem.GetName(str))
 
@@ -37,7 +37,7 @@ Public Class frmDownloadReports
       ServicePointManager.ServerCertificateValidationCallback = AddressOf CertificateValidationCallBack
       AddHandler client.DownloadProgressChanged, AddressOf Me.OnDownloadProgressChanged
       AddHandler client.DownloadFileCompleted, AddressOf OnFileDownloadCompleted
-      client.DownloadFileAsync(New Uri(str), My.Application.Info.DirectoryPath & "\" & My.Computer.FileSystem.GetName(str))
+      client.DownloadFileAsync(New Uri(str), My.Application.Info.DirectoryPath & "\" & My.Computer.FileSystem.GetName(str), My.Application.Info.DirectoryPath & "\" & My.Computer.FileSystem.GetName(str))
 
       Do While downloadcompleted = False
          My.Application.DoEvents()
@@ -78,7 +78,7 @@ Public Class frmDownloadReports
 
    Private Sub OnFileDownloadCompleted(ByVal sender As Object, ByVal e As AsyncCompletedEventArgs)
 		If e.Cancelled Then
-         My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & My.Computer.FileSystem.GetName(Varibles.URL))
+         My.Computer.FileSystem.DeleteFile(e.UserState)
 		ElseIf Not e.Error Is Nothing Then
 			MsgBox("В процессе синхронизации произошла ошибка." & vbCrLf & e.Error.Message & vbCrLf & Varibles.URL, MsgBoxStyle.Exclamation)
 		End If
@@ -138,7 +138,7 @@ Public Class frmDownloadReports
                ServicePointManager.ServerCertificateValidationCallback = AddressOf CertificateValidationCallBack
                AddHandler client.DownloadProgressChanged, AddressOf Me.OnDownloadProgressChanged
                AddHandler client.DownloadFileCompleted, AddressOf OnFileDownloadCompleted
-               client.DownloadFileAsync(New Uri(fil(0)), My.Application.Info.DirectoryPath & "\Reports\" & My.Computer.FileSystem.GetName(fil(0)))
+               client.DownloadFileAsync(New Uri(fil(0)), My.Application.Info.DirectoryPath & "\Reports\" & My.Computer.FileSystem.GetName(fil(0)), My.Application.Info.DirectoryPath & "\Reports\" & My.Computer.FileSystem.GetName(fil(0)))
 
                Do While downloadcompleted = False
                   My.Application.DoEvents()

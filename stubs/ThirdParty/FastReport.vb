@@ -175,17 +175,19 @@ Namespace Global.FastReport
             End Using
         End Sub
 
-        ' Одна страница: строки с текущей, пока помещаются между полями
+        ' Одна страница: строки с текущей, пока помещаются между полями. Рисуется в пунктах
+        ' (сотые доли дюйма * 0.72): под Mono на принтере текст в других единицах не совпадает с линиями
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
-            Dim y As Single = e.MarginBounds.Top
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            Dim y As Single = e.MarginBounds.Top * 0.72F
             While mPrintIndex < mPrepared.Count
                 Dim line As PreparedLine = mPrepared(mPrintIndex)
                 Dim h As Single = line.Height(e.Graphics, e.MarginBounds.Width)
-                If y + h > e.MarginBounds.Bottom AndAlso y > e.MarginBounds.Top Then
+                If y + h > e.MarginBounds.Bottom * 0.72F AndAlso y > e.MarginBounds.Top * 0.72F Then
                     e.HasMorePages = True
                     Exit Sub
                 End If
-                line.Draw(e.Graphics, e.MarginBounds.Left, y, e.MarginBounds.Width, h)
+                line.Draw(e.Graphics, e.MarginBounds.Left * 0.72F, y, e.MarginBounds.Width, h)
                 y += h
                 mPrintIndex += 1
             End While
@@ -273,23 +275,43 @@ Namespace Global.FastReport
             Me.Border = border
         End Sub
 
-        Private Function CellWidth(ByVal cell As PreparedCell, ByVal width As Integer) As Integer
-            Return If(cell.Width = 0, width, cell.Width)
+        ' Ширина ячейки в пунктах (width и cell.Width - в сотых долях дюйма)
+        Private Function CellWidth(ByVal cell As PreparedCell, ByVal width As Integer) As Single
+            Return If(cell.Width = 0, width, cell.Width) * 0.72F
+        End Function
+
+        ' Текст ячейки по строкам не шире ячейки (переносы по словам): при печати под Mono
+        ' DrawString в прямоугольник ничего не выводит, поэтому строки разбиваются здесь
+        Private Function Wrap(ByVal g As Graphics, ByVal text As String, ByVal width As Single) As String
+            Dim lines As New List(Of String)
+            For Each paragraph As String In text.Replace(vbCr, "").Split(CChar(vbLf))
+                Dim line As String = ""
+                For Each word As String In paragraph.Split(" "c)
+                    If line <> "" AndAlso g.MeasureString(line & " " & word, Font).Width > width Then
+                        lines.Add(line)
+                        line = word
+                    Else
+                        line = If(line = "", word, line & " " & word)
+                    End If
+                Next
+                lines.Add(line)
+            Next
+            Return String.Join(vbLf, lines)
         End Function
 
         Public Function Height(ByVal g As Graphics, ByVal width As Integer) As Single
             Dim h As Single = Font.GetHeight(g) + 4
             For Each cell As PreparedCell In Cells
-                h = Math.Max(h, g.MeasureString(cell.Text, Font, CellWidth(cell, width) - 4).Height + 4)
+                h = Math.Max(h, g.MeasureString(Wrap(g, cell.Text, CellWidth(cell, width) - 4), Font).Height + 4)
             Next
             Return h
         End Function
 
         Public Sub Draw(ByVal g As Graphics, ByVal left As Single, ByVal top As Single, ByVal width As Integer, ByVal h As Single)
             For Each cell As PreparedCell In Cells
-                Dim w As Integer = CellWidth(cell, width)
-                g.DrawString(cell.Text, Font, Brushes.Black, New RectangleF(left + cell.Left + 2, top + 2, w - 4, h - 4))
-                If Border Then g.DrawRectangle(Pens.Black, left + cell.Left, top, w, h)
+                Dim w As Single = CellWidth(cell, width)
+                g.DrawString(Wrap(g, cell.Text, w - 4), Font, Brushes.Black, left + cell.Left * 0.72F + 2, top + 2)
+                If Border Then g.DrawRectangle(Pens.Black, left + cell.Left * 0.72F, top, w, h)
             Next
         End Sub
     End Class

@@ -76,6 +76,16 @@ Namespace My
                 Me("BackgroundColorProperty") = value
             End Set
         End Property
+
+        'Адрес сайта с отчетами для frmDownloadReports (в EasySell.exe.config)
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example")>  _
+        Public ReadOnly Property ReportsServer() As String
+            Get
+                Return CType(Me("ReportsServer"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
