@@ -18,20 +18,6 @@ Public Class ReportsTests
         UI.AnswerMessages()
     End Sub
 
-    ''' <summary>
-    ''' Окно входа создает общие списки программы (frmStartUp_Load); с admin = True открывается окно
-    ''' администратора, как после входа. Отчетам сервер не нужен: без вызовов WCF, которые под Mono иногда не возвращаются.
-    ''' </summary>
-    Private Shared Sub Start(session As ClientSession, Optional admin As Boolean = False)
-        session.Forms.frmStartUp.Show()
-        If Not admin Then Exit Sub
-        UI.Answer(Of frmActivation)(Sub(a)
-                                        a.CheckBox1.Checked = True
-                                        a.Close()
-                                    End Sub)
-        session.Forms.frmMainAdmin.Show()
-    End Sub
-
     ''' <summary>Ответ сервера на SELECT: таблица, затем строки из значений (список окна очищают, как Refresh*List).</summary>
     Private Shared Sub Feed(table As String, ParamArray rows()() As String)
         ParseDataSet(table & "<TNS>" & String.Concat(rows.Select(Function(r) String.Concat(r.Select(Function(v) v & "<IS>")) & "<RS>")))
@@ -74,7 +60,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub OrganizationListPreviewShowsTheSelectedCards()
         Using session As New ClientSession()
-            Start(session)
+            session.LogIn()
             Feed("Cards", {"1", "ООО Ромашка", "Москва#Ленина#1#2#101000#МО#Россия", "", "", "4", "", "0", "", "", "", "", "", "", "", "", ""},
                           {"2", "ООО Лютик", "Тула#Мира#3#4#300000#ТО#Россия", "", "", "4", "", "0", "", "", "", "", "", "", "", "", ""})
             Dim list As ListView = OnScreen(session.Forms.frmMain.lstOrganizationCards)
@@ -93,7 +79,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub ReportListFollowsTheCallersListOnEveryShow()
         Using session As New ClientSession()
-            Start(session)
+            session.LogIn()
             Dim dialog As frmSelectReportToPrint = session.Forms.frmSelectReportToPrint
             Dim files As New List(Of String)
             For Each tag As String In {"Tasks", "Cards"}
@@ -111,7 +97,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub GoodsDocShowsTheWholeSaleWithCompanyDetailsAndVatPerLine()
         Using session As New ClientSession()
-            Start(session)
+            session.LogIn()
             rangeStart = Today.AddDays(-30) : rangeEnd = Today.AddDays(1)
             FeedCompany()
             Feed("Cards", {"1", "ООО Покупатель", "Тула#Мира#3#4#300000#ТО#Россия", "", "", "4", "", "0", "", "", "", "", "", "", "", "", ""})
@@ -134,7 +120,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub GoodsTicketCarriesKopecksIntoRoubles()
         Using session As New ClientSession()
-            Start(session)
+            session.LogIn()
             rangeStart = Today.AddDays(-30) : rangeEnd = Today.AddDays(1)
             FeedCompany()
             Feed("Sells", {"1", "778", "5", "Чайник", "150.50", "шт", "", "", "3", "", Today.ToShortDateString, "", "", "1"})
@@ -154,7 +140,7 @@ Public Class ReportsTests
         Directory.CreateDirectory(pdfDir)
         Dim before As Integer = Directory.GetFiles(pdfDir).Length
         Using session As New ClientSession()
-            Start(session)
+            session.LogIn()
             session.Forms.frmMain.lstServices.Items.Clear()
             Feed("Services", {"1", "Стрижка", "500", "30", "Парикмахерская", "", "", ""})
             OnScreen(session.Forms.frmMain.lstServices)
@@ -168,7 +154,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub IncomingGoodsDocumentForTheSelectedGoods()
         Using session As New ClientSession()
-            Start(session)
+            session.LogIn()
             FeedCompany()
             session.Forms.frmMainStore.lstGoods.Items.Clear()
             Feed("Goods", {"1", "Чайник", "100", "150", "шт", "Посуда", "ООО Завод", "4", "", "Склад", "", "", ""},
@@ -196,7 +182,7 @@ Public Class ReportsTests
     Public Sub WizardReportIsListedAndPrintedWithTheGoods()
         Dim name As String = "Товары " & Guid.NewGuid().ToString("N").Substring(0, 6)
         Using session As New ClientSession()
-            Start(session, True)
+            session.LogIn()
             Try
                 UI.Answer(Of frmReportWizard)(Sub(w)
                                                   w.RadioButton3.Checked = True
@@ -234,7 +220,7 @@ Public Class ReportsTests
         Dim template As String = Path.Combine(AppDir, "Reports", "TasksList.frx")
         Dim original As String = File.ReadAllText(template)
         Using session As New ClientSession()
-            Start(session, True)
+            session.LogIn()
             Try
                 UI.Answer(Of frmEditReports)(Sub(f)
                                                  f.lstReports.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(1).Text = "TasksList.frx").Selected = True
@@ -276,7 +262,7 @@ Public Class ReportsTests
                                                      End While
                                                  End Sub)
             Using session As New ClientSession()
-                Start(session, True)
+                session.LogIn()
                 Global.EasySell.My.MySettings.Default("ReportsServer") = site
                 Try
                     UI.Answer(Of frmDownloadReports)(Sub(f)
@@ -297,7 +283,7 @@ Public Class ReportsTests
     <Fact>
     Public Sub RewardListShowsTheEmployeesRewardsForThePeriod()
         Using session As New ClientSession()
-            Start(session)
+            session.LogIn()
             rangeStart = New Date(2026, 11, 1) : rangeEnd = New Date(2026, 11, 30)
             session.Forms.frmMainFinances.ListView2.Items.Clear()
             Dim item As ListViewItem = session.Forms.frmMainFinances.ListView2.Items.Add("3")
