@@ -15,7 +15,23 @@ Public Class ReportsTests
         ' Шаблоны лежат рядом с программой (My.Application.Info.DirectoryPath), а точка входа в тесте - testhost
         Dim info = GetType(ApplicationServices.ApplicationBase).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(f) f.FieldType Is GetType(ApplicationServices.AssemblyInfo))
         info.SetValue(Global.EasySell.My.MyProject.Application, New ApplicationServices.AssemblyInfo(GetType(frmMain).Assembly))
-        UI.AnswerMessages()
+    End Sub
+
+    ''' <summary>Окна, которые тест заполнял не показывая, не переходят в следующие тесты.</summary>
+    Private Shared Sub Forget(session As ClientSession)
+        For Each f As Form In {session.Forms.frmMain, session.Forms.frmMainStore, session.Forms.frmMainFinances, session.Forms.frmSelectReportToPrint}
+            f.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>Выполнить действие, закрывая сообщения MsgBox (их тексты - в UI.Messages).</summary>
+    Private Shared Sub Answering(action As Action)
+        Dim answers As Timer = UI.AnswerMessages()
+        Try
+            action()
+        Finally
+            answers.Stop()
+        End Try
     End Sub
 
     ''' <summary>Ответ сервера на SELECT: таблица, затем строки из значений (список окна очищают, как Refresh*List).</summary>
@@ -38,7 +54,7 @@ Public Class ReportsTests
                                                                                       End Sub)
                                                  f.btnOK.PerformClick()
                                              End Sub)
-        click()
+        Answering(click)
         Return shown
     End Function
 
@@ -73,6 +89,7 @@ Public Class ReportsTests
             Assert.Contains("№" & vbTab & "Наименование организации", shown)
             Assert.Contains("2" & vbTab & "ООО Лютик" & vbTab & "Тула Мира 3 4 300000 ТО Россия", shown)
             Assert.DoesNotContain("Ромашка", shown)
+            Forget(session)
         End Using
     End Sub
 
@@ -91,6 +108,7 @@ Public Class ReportsTests
                 dialog.ShowDialog()
             Next
             Assert.Equal({"TasksList.frx", "OrganizationList.frx,OrganizationCard.frx"}, files)
+            Forget(session)
         End Using
     End Sub
 
@@ -114,6 +132,7 @@ Public Class ReportsTests
             Assert.Contains("Чайник" & vbTab & "шт" & vbTab & "3" & vbTab & "100" & vbTab & "300" & vbTab & "20" & vbTab & "60" & vbTab & "360", shown)
             Assert.Contains("Кружка" & vbTab & "шт" & vbTab & "2" & vbTab & "50" & vbTab & "100" & vbTab & "20" & vbTab & "20" & vbTab & "120", shown)
             Assert.Contains("Всего отпущено 5 ед. на сумму 400, НДС 80, с НДС 480", shown)
+            Forget(session)
         End Using
     End Sub
 
@@ -130,6 +149,7 @@ Public Class ReportsTests
 
             Assert.Contains("1. Чайник" & vbTab & "3" & vbTab & "150 руб. 50 коп." & vbTab & "451 руб. 50 коп.", shown)
             Assert.Contains("Итого: 451 руб. 50 коп.", shown)
+            Forget(session)
         End Using
     End Sub
 
@@ -145,8 +165,9 @@ Public Class ReportsTests
             Feed("Services", {"1", "Стрижка", "500", "30", "Парикмахерская", "", "", ""})
             OnScreen(session.Forms.frmMain.lstServices)
             UI.Answer(Of frmSelectReportToPrint)(Sub(f) f.btnOK.PerformClick())
-            session.Forms.frmMain.ToolStripButton22.PerformClick()
+            Answering(Sub() session.Forms.frmMain.ToolStripButton22.PerformClick())
             Assert.Empty(UI.Messages)
+            Forget(session)
         End Using
         Assert.True(WaitFor(Function() Directory.GetFiles(pdfDir).Length > before, 30))
     End Sub
@@ -175,6 +196,7 @@ Public Class ReportsTests
             Assert.Contains("2" & vbTab & "Кружка" & vbTab & "50" & vbTab & "10" & vbTab & "шт" & vbTab & "500", shown)
             Assert.DoesNotContain("Ложка", shown)
             Assert.Contains("Итого с НДС: 1080", shown)
+            Forget(session)
         End Using
     End Sub
 
@@ -192,7 +214,7 @@ Public Class ReportsTests
                                                   UI.Answer(Of FastReport.DesignerForm)(Sub(d) d.Close())
                                                   w.btnNext.PerformClick()
                                               End Sub)
-                AdminPanel(session, "Новый отчет")
+                Answering(Sub() AdminPanel(session, "Новый отчет"))
                 Assert.Equal("Good", File.ReadAllText(Path.Combine(AppDir, "MyReports", name & ".type")))
 
                 FeedCompany()
@@ -212,6 +234,7 @@ Public Class ReportsTests
                     File.Delete(f)
                 Next
             End Try
+            Forget(session)
         End Using
     End Sub
 
@@ -231,11 +254,12 @@ Public Class ReportsTests
                                                                                        End Sub)
                                                  f.btnOK.PerformClick()
                                              End Sub)
-                AdminPanel(session, "Редактировать отчеты")
+                Answering(Sub() AdminPanel(session, "Редактировать отчеты"))
                 Assert.Contains(">Задачи на неделю<", File.ReadAllText(template))
             Finally
                 File.WriteAllText(template, original)
             End Try
+            Forget(session)
         End Using
     End Sub
 
@@ -269,12 +293,13 @@ Public Class ReportsTests
                                                          UI.Until(Function() f.lstReports.Items.Count > 0)
                                                          f.btnOK.PerformClick()
                                                      End Sub)
-                    AdminPanel(session, "Установить новые отчеты")
+                    Answering(Sub() AdminPanel(session, "Установить новые отчеты"))
                     Assert.Equal({"Установка отчетов успешно завершена."}, UI.Messages)
                     Assert.Equal(content, File.ReadAllText(installed))
                 Finally
                     If File.Exists(installed) Then File.Delete(installed)
                 End Try
+                Forget(session)
             End Using
             listener.Stop()
         End Using
@@ -294,10 +319,11 @@ Public Class ReportsTests
                                                      p.Close()
                                                  End Sub)
             isPrintNeeded = False
-            GenerateReport("RewardList.frx")
+            Answering(Sub() GenerateReport("RewardList.frx"))
 
             Assert.Contains("За период с 01.11.2026 по 30.11.2026", shown)
             Assert.Contains("3" & vbTab & "Иванов Иван" & vbTab & "1000" & vbTab & "500" & vbTab & "200.5", shown)
+            Forget(session)
         End Using
     End Sub
 
