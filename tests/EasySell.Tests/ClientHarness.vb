@@ -10,9 +10,13 @@ Public Module UI
     ''' <summary>Тексты сообщений (MsgBox), которые тест закрыл.</summary>
     Public ReadOnly Messages As New List(Of String)
 
+    ''' <summary>Таймеры ответов; ClientSession останавливает их в конце теста.</summary>
+    Public ReadOnly Timers As New List(Of Timer)
+
     ''' <summary>Когда появится окно типа T, выполнить с ним action (один раз).</summary>
     Public Sub Answer(Of T As Form)(action As Action(Of T))
         Dim tmr As New Timer With {.Interval = 100}
+        Timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                      If TypeOf f Is T AndAlso f.Visible Then
@@ -29,6 +33,7 @@ Public Module UI
     Public Function AnswerMessages() As Timer
         Messages.Clear()
         Dim tmr As New Timer With {.Interval = 100}
+        Timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                      If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
@@ -88,8 +93,17 @@ Public Class ClientSession
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        For Each tmr As Timer In UI.Timers
+            tmr.Dispose()
+        Next
+        UI.Timers.Clear()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
+        Next
+        'Окна по умолчанию, созданные скрытыми (их заполняет ParseDataSet), закрываются здесь, а не сборщиком мусора в чужом потоке
+        For Each field As Reflection.FieldInfo In Forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim hidden As Form = TryCast(field.GetValue(Forms), Form)
+            If hidden IsNot Nothing Then hidden.Dispose()
         Next
         Server.Dispose()
     End Sub
