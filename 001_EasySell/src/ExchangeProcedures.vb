@@ -59,8 +59,16 @@ Module ExchangeProcedures
         Dim myservice As New EasySellWCFServiceClient(basicHttpBinding, pluginEndpoint)
         Dim result As String = ""
         Try
-            result = myservice.ExecuteSQLTransation(Varibles.serverName, message)
-            myservice.Close()
+            ' Под Mono ответ службы возвращается через контекст синхронизации потока, а поток окна занят ожиданием
+            ' этого ответа: без контекста вызов не зависает
+            Dim windowContext As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
+            Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
+            Try
+                result = myservice.ExecuteSQLTransation(Varibles.serverName, message)
+                myservice.Close()
+            Finally
+                Threading.SynchronizationContext.SetSynchronizationContext(windowContext)
+            End Try
         Catch ex As Exception
             wait = False
             MsgBox("Не удалось соединиться с сервером." & vbNewLine & "Исключение: " & ex.Message, MsgBoxStyle.Critical)
