@@ -4,4 +4,53 @@
 ''' </summary>
 Public Class frmTasks
 
+    Private Sub frmTasks_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        dtpDate.Value = Now
+        dtpTime.Value = Now
+        RefreshTaskList()
+    End Sub
+
+    Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
+        'Срок записывается так же, как его пишет frmRemind: "дата время#дата время"
+        Dim due As Date = dtpDate.Value.Date + dtpTime.Value.TimeOfDay
+        Dim newTask As New task
+        With newTask
+            .ID = myCards(selectedCardIndex).ID.ToString
+            .DateTime = due.ToString & "#" & due.ToString
+            .Type = cmbType.Text
+            .Task = txtTask.Text
+            .Remember = nudRemember.Value.ToString
+            .Finished = False
+        End With
+        'Список задач строится из myTasks, поэтому задача попадает туда до записи в базу
+        myTasks.Add(newTask)
+        AddTaskToDataBase(newTask)
+    End Sub
+
+    Private Sub btnDelete_Click(sender As System.Object, e As System.EventArgs) Handles btnDelete.Click
+        DeleteTaskFromDataBase()
+
+        'DeleteTaskFromDataBase очищает myTasks: перечитываем задачи из локальной базы
+        myTasks.Clear()
+        Dim sqlDataSet As New DataSet()
+        Dim sqlDataAdapter As New Data.SQLite.SQLiteDataAdapter("SELECT * FROM Tasks;", "Data Source=" & appPath & "\sells.krm;")
+        sqlDataAdapter.Fill(sqlDataSet)
+        For i As Integer = 0 To sqlDataSet.Tables(0).Rows.Count - 1
+            Dim newTask As New task
+            With newTask
+                .ID = sqlDataSet.Tables(0).Rows(i)(0).ToString
+                .DateTime = sqlDataSet.Tables(0).Rows(i)(1).ToString
+                .Type = sqlDataSet.Tables(0).Rows(i)(2).ToString
+                .Task = sqlDataSet.Tables(0).Rows(i)(3).ToString
+                .Remember = sqlDataSet.Tables(0).Rows(i)(4).ToString
+                .Finished = (sqlDataSet.Tables(0).Rows(i)(5).ToString = "True")
+            End With
+            myTasks.Add(newTask)
+        Next
+        RefreshTaskList()
+    End Sub
+
+    Private Sub btnClose_Click(sender As System.Object, e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
 End Class
