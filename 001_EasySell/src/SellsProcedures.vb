@@ -100,16 +100,21 @@ Module SellsProcedures
         Dim sure1 As MsgBoxResult = MsgBox("Удалить выделенные продажи безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation)
         If sure1 <> MsgBoxResult.Yes Then Exit Sub
 
-        ' Column 0 of each selected row must hold the sale ID and column 8 the quantity returned
-        ' to stock.
+        ' Column 0 of each selected row must hold the sale ID. The DELETE below removes every row
+        ' of that sale, so each good of the sale gets back its own quantity, once per sale. The
+        ' goods are read anew, so the stock returned is added to the current stock.
+        RefreshGoodList()
+        Dim deletedSells As New List(Of String)
         For Each SelectedSell As Integer In frmMain.lstSells.SelectedIndices
+            If deletedSells.Contains(frmMain.lstSells.Items.Item(SelectedSell).SubItems(0).Text) Then Continue For
+            deletedSells.Add(frmMain.lstSells.Items.Item(SelectedSell).SubItems(0).Text)
 
             Dim sure As Boolean = False
             For j As Integer = 0 To myGoods.Count - 1
                 For i As Integer = 0 To mySells.Count - 1
                     If Val(frmMain.lstSells.Items.Item(SelectedSell).SubItems(0).Text) = mySells(i).ID Then
                         If mySells(i).GoodID = myGoods(j).ID Then
-                            myGoods(j).Quantity += Val(frmMain.lstSells.Items.Item(SelectedSell).SubItems(8).Text)
+                            myGoods(j).Quantity += Val(mySells(i).Quantity)
                             sure = True
                             UpdateGoodInDataBase(myGoods(j))
                             Exit For

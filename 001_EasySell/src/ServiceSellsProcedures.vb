@@ -55,7 +55,14 @@ Module ServiceSellsProcedures
         Dim sure1 As MsgBoxResult = MsgBox("Удалить выделенные продажи безвозвратно? Удаление связанных продаж товаров будет выполнено и товары будут возвращены на склад.", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation)
         If sure1 <> MsgBoxResult.Yes Then Exit Sub
 
+        ' The goods sells of the sale and the goods are read anew; every row of a sale shares its
+        ' ID, so a sale is handled once however many of its rows are selected.
+        RefreshSellList()
+        RefreshGoodList()
+        Dim deletedSells As New List(Of String)
         For Each SelectedSell As Integer In frmMain.lstServiceSells.SelectedIndices
+            If deletedSells.Contains(frmMain.lstServiceSells.Items.Item(SelectedSell).SubItems(0).Text) Then Continue For
+            deletedSells.Add(frmMain.lstServiceSells.Items.Item(SelectedSell).SubItems(0).Text)
 
             Dim sure As Boolean = False
             For j As Integer = 0 To myGoods.Count - 1

@@ -106,6 +106,7 @@ Partial Public Class frmMain
         RefreshStaffReward()
         ' The rss file holds one URL per line; blank or whitespace-only lines are skipped, but
         ' stored URLs are not trimmed.
+        myRSSs.Clear()
         If My.Computer.FileSystem.FileExists(appPath & "\rss") Then
             Dim RSSs As String = My.Computer.FileSystem.ReadAllText(appPath & "\rss")
             Dim myRSS() As String = Split(RSSs, vbNewLine)

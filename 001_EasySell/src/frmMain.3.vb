@@ -194,9 +194,9 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Dim i As Integer
-        ' The news list is rebuilt only while tab 3 is not showing, so a list the user is reading
-        ' is not cleared under them.
-        If myRSSContent.Count > 0 And TabControl1.SelectedIndex <> 3 Then
+        ' The news list is rebuilt only while the RSS tab (5) is not showing, so a list the user is
+        ' reading is not cleared under them.
+        If myRSSContent.Count > 0 And TabControl1.SelectedIndex <> 5 Then
             Dim currentRSSTitle As String = ""
             Dim newRSSTitle As String = ""
             ' A change is detected by comparing all titles joined together. A new description
@@ -394,14 +394,13 @@ Partial Public Class frmMain
         ToolTip.Text = ""
     End Sub
     ''' <summary>
-    ''' Reads descriptions by list position, so this relies on lstRSS rows being in myRSSContent
-    ''' order.
+    ''' Reads the description from the row itself, so it stays right after the list is sorted.
     ''' </summary>
     Private Sub lstRSS_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstRSS.SelectedIndexChanged
         On Error Resume Next
         Dim selectedRSSMsg As Integer
         For Each selectedRSSMsg In lstRSS.SelectedIndices
-            txtViewRSS.Text = myRSSContent(selectedRSSMsg).Description
+            txtViewRSS.Text = lstRSS.Items(selectedRSSMsg).SubItems(1).Text
         Next
     End Sub
     Private Sub mnuRSS_Click()

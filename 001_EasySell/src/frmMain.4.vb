@@ -231,6 +231,10 @@ Partial Public Class frmMain
         btnDelete_Click(sender, e)
     End Sub
 
+    Private Sub lstPrivatePersonCards_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lstPrivatePersonCards.ColumnClick
+        SortMyListView(lstPrivatePersonCards, e.Column, False, True)
+    End Sub
+
     Private Sub lstPrivatePersonCards_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles lstPrivatePersonCards.MouseDoubleClick
         ToolStripButton3_Click(sender, e)
     End Sub

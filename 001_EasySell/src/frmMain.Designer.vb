@@ -773,6 +773,7 @@ Partial Class frmMain
         '
         'ColumnHeader29
         '
+        Me.ColumnHeader29.Tag = "Date"
         Me.ColumnHeader29.Text = "Дата"
         '
         'ColumnHeader30
@@ -1508,6 +1509,7 @@ Partial Class frmMain
         '
         'ColumnHeader13
         '
+        Me.ColumnHeader13.Tag = "Date"
         Me.ColumnHeader13.Text = "Дата"
         Me.ColumnHeader13.Width = 90
         '
@@ -2177,7 +2179,6 @@ Partial Class frmMain
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.lstServiceSells.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader27, Me.ColumnHeader34, Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader39, Me.ColumnHeader41, Me.ColumnHeader43, Me.ColumnHeader45, Me.ColumnHeader46})
-        Me.lstServiceSells.ContextMenuStrip = Me.ContextMenuStrip4
         Me.lstServiceSells.FullRowSelect = True
         Me.lstServiceSells.GridLines = True
         Me.lstServiceSells.HideSelection = False
@@ -2199,6 +2200,7 @@ Partial Class frmMain
         '
         'ColumnHeader36
         '
+        Me.ColumnHeader36.Tag = "Date"
         Me.ColumnHeader36.Text = "Дата"
         Me.ColumnHeader36.Width = 90
         '

@@ -58,7 +58,7 @@ Public Class frmRemind
         ' The row is keyed by its old DateTime, the same value the in-memory lists are matched on.
         mySqlCom.CommandText = "UPDATE Tasks SET DateTime = @newDateTime, Finished = @finished WHERE DateTime = @oldDateTime;"
         mySqlCom.Parameters.AddWithValue("@newDateTime", Now.ToString + "#" + Now.ToString)
-        mySqlCom.Parameters.AddWithValue("@finished", myActualTasks(index).Finished.ToString)
+        mySqlCom.Parameters.AddWithValue("@finished", True.ToString)
         mySqlCom.Parameters.AddWithValue("@oldDateTime", Me.lblTime.Tag)
         mySqlCom.ExecuteNonQuery()
         mySqlCom.Dispose()

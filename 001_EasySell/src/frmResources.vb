@@ -5,7 +5,8 @@ Public Class frmResources
             Dim gd As good = myGoods.Item(i)
             lstGoods.Items.Add(gd.ID)
             lstGoods.Items(lstGoods.Items.Count - 1).SubItems.Add(gd.Name)
-            ' Every row starts at zero, so rows the user never edits are skipped on OK.
+            ' Every row starts at zero (or at the quantity the service already has, set below), so
+            ' rows the user never edits are skipped on OK.
             lstGoods.Items(lstGoods.Items.Count - 1).SubItems.Add("0")
             gd = Nothing
         Next
@@ -21,6 +22,16 @@ Public Class frmResources
                 lstServices.Items(lstServices.Items.Count - 1).SubItems.Add("0")
             End If
             sv = Nothing
+        Next
+
+        'Количества ресурсов, которые у услуги уже есть (tempResources: ID<RESITEM>название<RESITEM>количество<RESITEM>Товар|Услуга<RESROW>)
+        For Each resRow As String In Split(tempResources, "<RESROW>")
+            Dim resItem() As String = Split(resRow, "<RESITEM>")
+            If resItem.Length < 4 Then Continue For
+            Dim lst As ListView = If(resItem(3) = "Товар", lstGoods, lstServices)
+            For i = 0 To lst.Items.Count - 1
+                If lst.Items(i).SubItems(0).Text = resItem(0) Then lst.Items(i).SubItems(2).Text = resItem(2)
+            Next
         Next
     End Sub
 

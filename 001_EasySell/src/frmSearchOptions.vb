@@ -16,7 +16,7 @@ Public Class frmSearchOptions
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Me.Hide()
-        ' Regions 1 to 5 open tab pages 0, 1, 3, 4 and 5 and run the search for that region.
+        ' Regions 1 to 5 open tab pages 0 to 4 and run the search for that region.
         ' Region 0 only copies the word into the search boxes and runs no search here. Other
         ' indices, including -1, only close the dialog.
         Select Case cmbRegion.SelectedIndex
@@ -37,15 +37,15 @@ Public Class frmSearchOptions
                 frmMain.ToolStripLabel5.Text = txtSearch.Text
                 SearchPrivatePersons()
             Case 3
-                frmMain.TabControl1.SelectedTab = frmMain.TabControl1.TabPages(3)
+                frmMain.TabControl1.SelectedTab = frmMain.TabControl1.TabPages(2)
                 frmMain.txtSearchSells.Text = txtSearch.Text
                 SearchSells()
             Case 4
-                frmMain.TabControl1.SelectedTab = frmMain.TabControl1.TabPages(4)
+                frmMain.TabControl1.SelectedTab = frmMain.TabControl1.TabPages(3)
                 frmMain.txtSearchServices.Text = txtSearch.Text
                 SearchServices()
             Case 5
-                frmMain.TabControl1.SelectedTab = frmMain.TabControl1.TabPages(5)
+                frmMain.TabControl1.SelectedTab = frmMain.TabControl1.TabPages(4)
                 frmMain.txtSearchServiceSells.Text = txtSearch.Text
                 SearchServiceSells()
         End Select
@@ -257,10 +257,12 @@ again:
                 cmbRegion.SelectedIndex = 1
             Case 1
                 cmbRegion.SelectedIndex = 2
-            Case 3
+            Case 2
                 cmbRegion.SelectedIndex = 3
-            Case 4
+            Case 3
                 cmbRegion.SelectedIndex = 4
+            Case 4
+                cmbRegion.SelectedIndex = 5
         End Select
     End Sub
 End Class

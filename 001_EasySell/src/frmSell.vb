@@ -351,9 +351,9 @@ Public Class frmSell
 
     Private Sub TextBox1_LostFocus(sender As Object, e As EventArgs) Handles TextBox1.LostFocus
         For Each i As Integer In lstGoods.SelectedIndices
-            ' A quantity above the shown remaining stock is replaced by the full stock of the
-            ' good. The stock column is updated here even when the edit is cancelled.
-            If Val(TextBox1.Text) > Val(lstGoods.Items(i).SubItems(3).Text) Then
+            ' A quantity above the stock of the good is replaced by the full stock. The stock
+            ' column is updated here even when the edit is cancelled.
+            If Val(TextBox1.Text) > Val(myGoods(i).Quantity) Then
                 TextBox1.Text = myGoods(i).Quantity
             End If
             lstGoods.Items(i).SubItems(3).Text = (Val(myGoods(i).Quantity) - Val(TextBox1.Text)).ToString.Replace(",", ".")

@@ -1,6 +1,7 @@
 Public Class frmServiceCard
 
     Private Sub btnAddResource_Click(sender As System.Object, e As System.EventArgs) Handles btnAddResource.Click
+        frmResources.Dispose()
         frmResources.ShowDialog()
         ' The list is rebuilt from tempResources, so it shows the full set after the dialog, not
         ' only new rows.
@@ -60,11 +61,11 @@ Public Class frmServiceCard
             End With
             UpdateServiceInDataBase(EditService)
             RefreshServiceList()
-            For g As Integer = 0 To frmMainStore.lstGoods.Items.Count - 1
+            For g As Integer = 0 To frmMain.lstServices.Items.Count - 1
                 ' The first column holds the service ID, and only the first match is selected.
-                If frmMainStore.lstGoods.Items(g).SubItems(0).Text = selectedServiceID.ToString Then
-                    frmMainStore.lstGoods.Items(g).Selected = True
-                    frmMainStore.lstGoods.Items(g).EnsureVisible()
+                If frmMain.lstServices.Items(g).SubItems(0).Text = selectedServiceID.ToString Then
+                    frmMain.lstServices.Items(g).Selected = True
+                    frmMain.lstServices.Items(g).EnsureVisible()
                     Exit For
                 End If
             Next

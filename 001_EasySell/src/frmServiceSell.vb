@@ -87,7 +87,7 @@ Public Class frmServiceSell
 
         RefreshGoodList()
         LastCard = 0
-        Do While myServices.Count = 0
+        Do While myGoods.Count = 0
             LastCard += 1
             Application.DoEvents()
             If LastCard > 10000 Then
@@ -190,33 +190,9 @@ Public Class frmServiceSell
                     .Provider = SellGood.Provider
                     .Type = SellGood.Type
                     .URL = SellGood.URL
-                    Dim result As Decimal
-                    ' The card discount is taken off the catalog price first. Each matching
-                    ' time-limited discount below then subtracts its percentage of the original
-                    ' price, not of the already reduced one, so the percentages add up. Example:
-                    ' price 200, card 10%, one active 10% discount gives 200 - 20 - 20 = 160.
-                    result = Val(lstGoodsSummary.Items.Item(counter).SubItems(3).Text) - (Val(lstGoodsSummary.Items.Item(counter).SubItems(3).Text) * myCards.Item(LocaleIndex).Discount) / 100
-                    Dim counter3 As Integer
-                    For counter3 = 0 To myDiscounts.Count - 1
-                        If myDiscounts.Item(counter3).ProductOrService = "Goods" Then
-                            If (myDiscounts.Item(counter3).CardID = 0) Or (myDiscounts.Item(counter3).CardID = j) Then
-                                If myDiscounts.Item(counter3).ProductOrServiceID = Val(lstGoodsSummary.Items.Item(counter).SubItems(0).Text) Then
-                                    ' A time-limited discount applies only once the quantity in
-                                    ' column 2 reaches its Amount.
-                                    If myDiscounts.Item(counter3).Amount <= Val(lstGoodsSummary.Items.Item(counter).SubItems(2).Text) Then
-                                        Dim StartDate As Date = myDiscounts.Item(counter3).StartDate
-                                        Dim EndDate As Date = myDiscounts.Item(counter3).EndDate
-                                        ' Both ends of the period are inclusive. They are compared
-                                        ' with today's date, not with the date chosen in
-                                        ' dtpServiceSellDateTime.
-                                        If StartDate <= Now.Date And Now.Date <= EndDate Then
-                                            result -= (Val(lstGoodsSummary.Items.Item(counter).SubItems(3).Text) * myDiscounts.Item(counter3).Discount) / 100
-                                        End If
-                                    End If
-                                End If
-                            End If
-                        End If
-                    Next
+                    ' The summary price (column 3) already has the card discount and the
+                    ' active discounts taken off.
+                    Dim result As Decimal = Val(lstGoodsSummary.Items.Item(counter).SubItems(3).Text)
                     result = Math.Round(result, 2)
                     ' The price is stored as text with two decimals and a dot separator whatever
                     ' the culture, e.g. 179.999 becomes "180.00".
@@ -253,23 +229,7 @@ Public Class frmServiceSell
                     .OrganizationID = j
                     .Name = SellService.Name
                     .Type = SellService.Type
-                    Dim result As Decimal
-                    result = Val(lstServicesSummary.Items.Item(counter).SubItems(3).Text) - (Val(lstServicesSummary.Items.Item(counter).SubItems(3).Text) * myCards.Item(LocaleIndex).Discount) / 100
-                    Dim counter3 As Integer
-                    For counter3 = 0 To myDiscounts.Count - 1
-                        If myDiscounts.Item(counter3).ProductOrService = "Services" Then
-                            If myDiscounts.Item(counter3).ProductOrServiceID = Val(lstServicesSummary.Items.Item(counter).SubItems(0).Text) Then
-                                If myDiscounts.Item(counter3).Amount <= Val(lstServicesSummary.Items.Item(counter).SubItems(2).Text) Then
-                                    Dim StartDate As Date = myDiscounts.Item(counter3).StartDate
-                                    Dim EndDate As Date = myDiscounts.Item(counter3).EndDate
-                                    If StartDate <= Now.Date And Now.Date <= EndDate Then
-                                        result -= (Val(lstServicesSummary.Items.Item(counter).SubItems(3).Text) * myDiscounts.Item(counter3).Discount) / 100
-                                    End If
-                                End If
-                            End If
-                        End If
-                    Next
-
+                    Dim result As Decimal = Val(lstServicesSummary.Items.Item(counter).SubItems(3).Text)
                     result = Math.Round(result, 2)
                     .Price = result.ToString("0.00").Replace(",", ".")
                     .Quantity = lstServicesSummary.Items.Item(counter).SubItems(2).Text
@@ -277,7 +237,7 @@ Public Class frmServiceSell
                     .DateTime = dtpServiceSellDateTime.Value.ToShortDateString
                     .Comment = txtComment.Text
                     .Store = SellService.Store
-                    .Time = dtpServiceSellDateTime.Value.ToShortDateString
+                    .Time = SellService.Time
                     .EmployeeID = GetIDFromTag(cmbEmployee.SelectedIndex, cmbEmployee.Tag)
                 End With
                 myServiceSells.Add(NewServiceSell)
@@ -302,22 +262,7 @@ Public Class frmServiceSell
                     .OrganizationID = j
                     .Name = SellService.Name
                     .Type = SellService.Type
-                    Dim result As Decimal
-                    result = Val(lstServices.Items.Item(counter).SubItems(3).Text) - (Val(lstServices.Items.Item(counter).SubItems(3).Text) * myCards.Item(LocaleIndex).Discount) / 100
-                    Dim counter3 As Integer
-                    For counter3 = 0 To myDiscounts.Count - 1
-                        If myDiscounts.Item(counter3).ProductOrService = "Services" Then
-                            If myDiscounts.Item(counter3).ProductOrServiceID = Val(lstServices.Items.Item(counter).SubItems(0).Text) Then
-                                If myDiscounts.Item(counter3).Amount <= Val(lstServices.Items.Item(counter).SubItems(2).Text) Then
-                                    Dim StartDate As Date = myDiscounts.Item(counter3).StartDate
-                                    Dim EndDate As Date = myDiscounts.Item(counter3).EndDate
-                                    If StartDate <= Now.Date And Now.Date <= EndDate Then
-                                        result -= (Val(lstServices.Items.Item(counter).SubItems(3).Text) * myDiscounts.Item(counter3).Discount) / 100
-                                    End If
-                                End If
-                            End If
-                        End If
-                    Next
+                    Dim result As Decimal = Val(lstSubServicesSummary.Items.Item(counter).SubItems(3).Text)
                     result = Math.Round(result, 2)
                     .Price = result.ToString("0.00").Replace(",", ".")
                     .Quantity = lstSubServicesSummary.Items.Item(counter).SubItems(2).Text
@@ -325,7 +270,7 @@ Public Class frmServiceSell
                     .DateTime = dtpServiceSellDateTime.Value.ToShortDateString
                     .Comment = txtComment.Text
                     .Store = SellService.Store
-                    .Time = dtpServiceSellDateTime.Value.ToShortDateString
+                    .Time = SellService.Time
                     .EmployeeID = GetIDFromTag(cmbEmployee.SelectedIndex, cmbEmployee.Tag)
                 End With
                 myServiceSells.Add(NewServiceSell)
@@ -363,7 +308,7 @@ Public Class frmServiceSell
                             Dim result As Decimal = Val(lstServices.Items.Item(counter).SubItems(3).Text) - (Val(lstServices.Items.Item(counter).SubItems(3).Text) * myCards.Item(i).Discount) / 100
                             Dim counter3 As Integer
                             For counter3 = 0 To myDiscounts.Count - 1
-                                If myDiscounts.Item(counter3).ProductOrService = "Services" Then
+                                If myDiscounts.Item(counter3).ProductOrService = "Services" And ((myDiscounts.Item(counter3).CardID = 0) Or (myDiscounts.Item(counter3).CardID = myCards.Item(i).ID)) Then
                                     If myDiscounts.Item(counter3).ProductOrServiceID = Val(lstServices.Items.Item(counter).SubItems(0).Text) Then
                                         If myDiscounts.Item(counter3).Amount <= Val(lstServices.Items.Item(counter).SubItems(2).Text) Then
                                             Dim StartDate As Date = myDiscounts.Item(counter3).StartDate
@@ -410,7 +355,7 @@ Public Class frmServiceSell
                                                         Dim Serv As service = GetServiceByID(mas2(0))
                                                         Dim resres As Decimal = Val(Serv.Price) - (Val(Serv.Price) * myCards.Item(i).Discount) / 100
                                                         For counter3 = 0 To myDiscounts.Count - 1
-                                                            If myDiscounts.Item(counter3).ProductOrService = "Services" AndAlso myDiscounts.Item(counter3).ProductOrServiceID = Val(lstServicesSummary.Items.Item(lstServicesSummary.Items.Count - 1).SubItems(0).Text) AndAlso myDiscounts.Item(counter3).Amount <= Val(lstServicesSummary.Items.Item(lstServicesSummary.Items.Count - 1).SubItems(2).Text) Then
+                                                            If myDiscounts.Item(counter3).ProductOrService = "Services" AndAlso ((myDiscounts.Item(counter3).CardID = 0) Or (myDiscounts.Item(counter3).CardID = myCards.Item(i).ID)) AndAlso myDiscounts.Item(counter3).ProductOrServiceID = Serv.ID AndAlso myDiscounts.Item(counter3).Amount <= Val(.Items.Item(.Items.Count - 1).SubItems(2).Text) Then
                                                                 Dim sd As Date = myDiscounts.Item(counter3).StartDate
                                                                 Dim ed As Date = myDiscounts.Item(counter3).EndDate
                                                                 If sd <= Now.Date And Now.Date <= ed Then
@@ -436,11 +381,11 @@ Public Class frmServiceSell
                                                         Dim ResGood As good = GetGoodsByID(mas2(0))
                                                         Dim resres As Decimal = Val(ResGood.SellPrice) - (Val(ResGood.SellPrice) * myCards.Item(i).Discount) / 100
                                                         For counter3 = 0 To myDiscounts.Count - 1
-                                                            If myDiscounts.Item(counter3).ProductOrService = "Goods" AndAlso myDiscounts.Item(counter3).ProductOrServiceID = Val(lstGoodsSummary.Items.Item(lstGoodsSummary.Items.Count - 1).SubItems(0).Text) AndAlso myDiscounts.Item(counter3).Amount <= Val(lstGoodsSummary.Items.Item(lstGoodsSummary.Items.Count - 1).SubItems(2).Text) Then
+                                                            If myDiscounts.Item(counter3).ProductOrService = "Goods" AndAlso ((myDiscounts.Item(counter3).CardID = 0) Or (myDiscounts.Item(counter3).CardID = myCards.Item(i).ID)) AndAlso myDiscounts.Item(counter3).ProductOrServiceID = Val(lstGoodsSummary.Items.Item(lstGoodsSummary.Items.Count - 1).SubItems(0).Text) AndAlso myDiscounts.Item(counter3).Amount <= Val(lstGoodsSummary.Items.Item(lstGoodsSummary.Items.Count - 1).SubItems(2).Text) Then
                                                                 Dim sd As Date = myDiscounts.Item(counter3).StartDate
                                                                 Dim ed As Date = myDiscounts.Item(counter3).EndDate
                                                                 If sd <= Now.Date And Now.Date <= ed Then
-                                                                    resres -= (Val(ResGood.Price) * myDiscounts.Item(counter3).Discount) / 100
+                                                                    resres -= (Val(ResGood.SellPrice) * myDiscounts.Item(counter3).Discount) / 100
                                                                 End If
                                                             End If
                                                         Next
