@@ -125,13 +125,13 @@ Partial Public Class frmMain
             mySQLiteCommand.Dispose()
             mySQLiteConnection.Close()
             For i = 0 To myActualTasks.Count - 1
-                If myActualTasks.Item(i).ID = CInt(lstTasks.Items.Item(objTaskForMarkAsFinished).Subitems.Item(0).Text) Then myActualTasks.Item(i).Finished = True
+                If myActualTasks.Item(i).ID = CInt(lstTasks.Items.Item(objTaskForMarkAsFinished).Subitems.Item(0).Text) AndAlso myActualTasks.Item(i).DateTime = CStr(lstTasks.Items.Item(objTaskForMarkAsFinished).Tag) Then myActualTasks.Item(i).Finished = True
             Next
             For i = 0 To myTasks.Count - 1
-                If myTasks.Item(i).ID = CInt(lstTasks.Items.Item(objTaskForMarkAsFinished).Subitems.Item(0).Text) Then myTasks.Item(i).Finished = True
+                If myTasks.Item(i).ID = CInt(lstTasks.Items.Item(objTaskForMarkAsFinished).Subitems.Item(0).Text) AndAlso myTasks.Item(i).DateTime = CStr(lstTasks.Items.Item(objTaskForMarkAsFinished).Tag) Then myTasks.Item(i).Finished = True
             Next
             For i = 0 To myRemindedTasks.Count - 1
-                If myRemindedTasks.Item(i).ID = CInt(lstTasks.Items.Item(objTaskForMarkAsFinished).Subitems.Item(0).Text) Then myRemindedTasks.Item(i).Finished = True
+                If myRemindedTasks.Item(i).ID = CInt(lstTasks.Items.Item(objTaskForMarkAsFinished).Subitems.Item(0).Text) AndAlso myRemindedTasks.Item(i).DateTime = CStr(lstTasks.Items.Item(objTaskForMarkAsFinished).Tag) Then myRemindedTasks.Item(i).Finished = True
             Next
         Next
         If btnTodayTasks.Checked Then GetActualTasks()

@@ -232,9 +232,253 @@ Public Class SellsTests
             Assert.True(main.lstServices.Items(0).Selected)
             Assert.Equal("1<RESITEM>Чай<RESITEM>1<RESITEM>Товар<RESROW>2<RESITEM>Кофе<RESITEM>2<RESITEM>Товар<RESROW>", myServices(0).Resources)
 
+            Dim region As Integer = -1
+            SellsUI.Answer(Of frmSearchOptions)(Sub(f)
+                                                    region = f.cmbRegion.SelectedIndex
+                                                    f.txtSearch.Text = "стриж"
+                                                    f.btnOK.PerformClick()
+                                                End Sub)
+            main.lstServices.SelectedItems.Clear()
+            main.ToolStripButton25.PerformClick()
+            SellsUI.Check()
+            Assert.Equal("Услуги", main.TabControl1.SelectedTab.Text)
+            Assert.Equal(4, region)
+            Assert.True(main.lstServices.Items(0).Selected)
+
             SellsUI.AnswerYes()
             main.ToolStripButton21.PerformClick()
             Assert.Empty(main.lstServices.Items)
+        End Using
+    End Sub
+
+    Private Shared Sub AddTask(f As frmTasks, due As Date, text As String, rememberDays As Integer)
+        f.dtpDate.Value = due
+        f.dtpTime.Value = due
+        f.txtTask.Text = text
+        f.cmbType.Text = "Звонок"
+        f.nudRemember.Value = rememberDays
+        f.btnAdd.PerformClick()
+    End Sub
+
+    ''' <summary>Строки локальной таблицы задач: задача, срок (часть до "#"), выполнена.</summary>
+    Private Shared Function StoredTasks() As String()
+        Dim table As New DataTable()
+        Using adapter As New Data.SQLite.SQLiteDataAdapter("SELECT Task, DateTime, Finished FROM Tasks ORDER BY Task;", "Data Source=" & appPath & "\sells.krm;")
+            adapter.Fill(table)
+        End Using
+        Return table.Rows.Cast(Of DataRow)().Select(Function(r) r(0).ToString() & " " & Split(r(1).ToString(), "#")(0) & " " & r(2).ToString()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub TasksAreAddedListedMovedFinishedAndDeleted()
+        Using s As New SellsSession()
+            SeedShop(s)
+            Dim main As frmMain = s.Open()
+            Assert.True(UI.Until(Function() main.btnTasks.Enabled, 10))
+            Dim early As Date = Date.Today.AddMinutes(1)
+            Dim later As Date = Date.Today.AddDays(2).AddMinutes(2)
+            SellsUI.Answer(Of frmTasks)(Sub(f)
+                                            AddTask(f, early, "Позвонить", 1)
+                                            AddTask(f, later, "Встретиться", 3)
+                                            AddTask(f, later.AddMinutes(1), "Лишняя", 3)
+                                            f.lstTasks.Items(2).Selected = True
+                                            SellsUI.AnswerYes()
+                                            f.btnDelete.PerformClick()
+                                            Assert.Equal({"Позвонить", "Встретиться"}, SellsUI.Column(f.lstTasks, 3))
+                                            Assert.Equal({early.ToShortDateString(), later.ToShortDateString()}, SellsUI.Column(f.lstTasks, 1))
+                                            f.btnClose.PerformClick()
+                                        End Sub)
+            main.btnTasks.PerformClick()
+            SellsUI.Check()
+
+            main.btnTodayTasks.PerformClick()
+            Assert.Equal({"Позвонить"}, SellsUI.Column(main.lstTasks, 3))
+            main.btnRemindedTasks.PerformClick()
+            Assert.Equal({"Встретиться"}, SellsUI.Column(main.lstTasks, 3))
+
+            Assert.True(UI.Until(Function() main.btnMoveTask.Enabled, 10))
+            SellsUI.Answer(Of frmMoveTask)(Sub(f)
+                                               Assert.Equal(later, f.dtpDate.Value.Date + f.dtpTime.Value.TimeOfDay)
+                                               f.dtpDate.Value = Date.Today
+                                               f.btnOK.PerformClick()
+                                           End Sub)
+            main.btnMoveTask.PerformClick()
+            SellsUI.Check()
+            Assert.Empty(main.lstTasks.Items)
+            main.btnTodayTasks.PerformClick()
+            Assert.Equal({"Позвонить", "Встретиться"}, SellsUI.Column(main.lstTasks, 3))
+
+            main.lstTasks.SelectedItems.Clear()
+            main.lstTasks.Items(0).Selected = True
+            Assert.True(UI.Until(Function() main.btnTaskFinished.Enabled, 10))
+            main.btnTaskFinished.PerformClick()
+            Assert.Equal({"Встретиться"}, SellsUI.Column(main.lstTasks, 3))
+            Assert.Equal({"Встретиться " & Date.Today.AddMinutes(2).ToString() & " False", "Позвонить " & early.ToString() & " True"}, StoredTasks())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub DueTaskRaisesReminderThatMarksItDone()
+        Using s As New SellsSession()
+            SeedShop(s)
+            Dim main As frmMain = s.Open()
+            Assert.True(UI.Until(Function() main.btnTasks.Enabled, 10))
+            SellsUI.Answer(Of frmTasks)(Sub(f)
+                                            AddTask(f, Now.AddSeconds(40), "Отправить счет", 0)
+                                            f.btnClose.PerformClick()
+                                        End Sub)
+            main.btnTasks.PerformClick()
+            main.btnTodayTasks.PerformClick()
+            SellsUI.Check()
+
+            Dim shown As String = Nothing
+            SellsUI.Answer(Of frmRemind)(Sub(r)
+                                             shown = r.lblTime.Text & " " & r.txtTask.Text & " " & r.lblSell.Text
+                                             r.btnDone.PerformClick()
+                                         End Sub)
+            main.Timer2.Interval = 200
+            Assert.True(UI.Until(Function() shown IsNot Nothing, 20))
+            SellsUI.Check()
+            Assert.Equal("Время настало. Отправить счет ООО Ромашка", shown)
+            Assert.EndsWith(" True", StoredTasks().Single())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SettingsApplyAtOnceAndAboutShowsVersion()
+        Using s As New SellsSession()
+            SeedShop(s)
+            Dim main As frmMain = s.Open()
+            SellsUI.Answer(Of frmSettings)(Sub(f)
+                                               Assert.Equal(180D, f.nudFirstRemind.Value)
+                                               f.nudFirstRemind.Value = 45
+                                               f.chkSecondOn.Checked = False
+                                               f.chkLimitRows.Checked = True
+                                               f.nudRowsAmount.Value = 1
+                                               f.btnOK.PerformClick()
+                                           End Sub)
+            main.mnuSettings.PerformClick()
+            SellsUI.Check()
+            Assert.Equal(45, FirstRemind)
+            Assert.False(SecondOn)
+
+            Dim goods As Integer = -1
+            SellsUI.Answer(Of frmSell)(Sub(f)
+                                           goods = f.lstGoods.Items.Count
+                                           f.btnClose.PerformClick()
+                                       End Sub)
+            main.TabControl1.SelectedIndex = 2
+            main.btnNewSell.PerformClick()
+            SellsUI.Check()
+            Assert.Equal(1, goods)
+
+            Dim about As String = Nothing
+            SellsUI.Answer(Of frmAbout)(Sub(f)
+                                            about = f.lblTitle.Text & " " & f.lblVersion.Text
+                                            f.btnOK.PerformClick()
+                                        End Sub)
+            main.mnuAboutProgram.PerformClick()
+            SellsUI.Check()
+            Dim info = Global.EasySell.My.MyProject.Application.Info
+            Assert.Equal(String.Format("{0} Версия {1}.{2:00}", info.Title, info.Version.Major, info.Version.Minor), about)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RssFeedFromThisMachineShowsItems()
+        Dim site As String = "http://127.0.0.1:" & FreePort() & "/"
+        Dim feed As String = "<?xml version=""1.0"" encoding=""utf-8""?><rss version=""2.0""><channel><title>Новости</title>" &
+            "<item><title>Первая новость</title><link>" & site & "news/1</link><description>&lt;b&gt;Текст&lt;/b&gt; первой</description></item>" &
+            "<item><title>Вторая новость</title><link>" & site & "news/2</link><description>Текст второй</description></item></channel></rss>"
+        Using listener As New Net.HttpListener(), s As New SellsSession()
+            listener.Prefixes.Add(site)
+            listener.Start()
+            Dim server As New Threading.Thread(Sub()
+                                                   Try
+                                                       While True
+                                                           Dim context As Net.HttpListenerContext = listener.GetContext()
+                                                           Dim body As Byte() = Text.Encoding.UTF8.GetBytes(feed)
+                                                           context.Response.ContentType = "application/rss+xml"
+                                                           context.Response.OutputStream.Write(body, 0, body.Length)
+                                                           context.Response.Close()
+                                                       End While
+                                                   Catch
+                                                   End Try
+                                               End Sub) With {.IsBackground = True}
+            server.Start()
+            Try
+                Dim main As frmMain = s.Open()
+                main.TabControl1.SelectedIndex = 5
+                SellsUI.Answer(Of frmRSS)(Sub(f)
+                                              f.btnAddGroup.PerformClick()
+                                              f.txtURL.Text = site & "news.rss"
+                                              f.btnOK.PerformClick()
+                                          End Sub)
+                main.btnAddGroupRSS.PerformClick()
+                SellsUI.Check()
+                Assert.Equal(site & "news.rss" & vbNewLine, File.ReadAllText(appPath & "\rss"))
+
+                main.btnRefreshRSS.PerformClick()
+                main.Timer2.Interval = 200
+                main.TabControl1.SelectedIndex = 0
+                Assert.True(UI.Until(Function() main.lstRSS.Items.Count = 2, 20))
+                main.TabControl1.SelectedIndex = 5
+                Assert.Equal({"Первая новость", "Вторая новость"}, SellsUI.Column(main.lstRSS, 0))
+                main.lstRSS.Items(0).Selected = True
+                Assert.Equal("Текст первой", main.txtViewRSS.Text)
+                Assert.Equal(site & "news/1", main.lstRSS.Items(0).Tag)
+
+                SellsUI.ClickColumn(main.lstRSS, 0)
+                main.lstRSS.SelectedItems.Clear()
+                main.lstRSS.Items(0).Selected = True
+                Assert.Equal("Вторая новость", main.lstRSS.Items(0).Text)
+                Assert.Equal("Текст второй", main.txtViewRSS.Text)
+            Finally
+                listener.Stop()
+            End Try
+        End Using
+    End Sub
+
+    Private Shared Sub AssertSortsBothWays(main As frmMain, tab As Integer, list As ListView, column As Integer, key As Func(Of String, IComparable))
+        main.TabControl1.SelectedIndex = tab
+        SellsUI.ClickColumn(list, column)
+        Dim first As IComparable() = SellsUI.Column(list, column).Select(key).ToArray()
+        SellsUI.ClickColumn(list, column)
+        Dim second As IComparable() = SellsUI.Column(list, column).Select(key).ToArray()
+        Dim ascending As IComparable() = first.OrderBy(Function(x) x).ToArray()
+        Assert.True(first.Distinct().Count() > 1)
+        Assert.True((first.SequenceEqual(ascending) AndAlso second.SequenceEqual(ascending.Reverse())) OrElse
+                    (second.SequenceEqual(ascending) AndAlso first.SequenceEqual(ascending.Reverse())),
+                    list.Name & ": " & String.Join(", ", first.Select(Function(x) x.ToString())) & " / " & String.Join(", ", second.Select(Function(x) x.ToString())))
+    End Sub
+
+    <Fact>
+    Public Sub ListsSortByAnyColumnBothWays()
+        Using s As New SellsSession()
+            SeedShop(s)
+            s.Send("INSERT INTO Cards (Organization, Address, Flag, GroupName, Discount) VALUES ('АО Василек', '', '4', '', '0');")
+            For Each person As String In {"Яковлев", "Андреев"}
+                s.Send("INSERT INTO Cards (Organization, Address, Flag, GroupName, Discount) VALUES ('PRIVATEPERSON', '######', '4', '', '0');")
+                s.Send("INSERT INTO Contacts (Surname, Name, MiddleName, OrganizationID) VALUES ('" & person & "', '', '', (SELECT MAX(ID) FROM Cards));")
+            Next
+            For Each sell As String() In {New String() {"201", "05.03.2025"}, New String() {"202", "20.01.2025"}, New String() {"203", "11.02.2024"}}
+                s.Send("INSERT INTO Sells VALUES (1, " & sell(0) & ", 1, 'Чай', '100.00', 'шт.', '', '', '1', '', '" & sell(1) & "', '', '', '');")
+                s.Send("INSERT INTO ServiceSells VALUES (1, " & sell(0) & ", 'Стрижка', '1000.00', '30', '', '', '1', '" & sell(1) & "', '', '', '');")
+            Next
+            For Each service As String In {"Укладка", "Бритье", "Стрижка"}
+                s.Send("INSERT INTO Services VALUES (NULL, '" & service & "', '500', '30', '', '', '');")
+            Next
+            Dim main As frmMain = s.Open()
+            rangeStart = New Date(2024, 1, 1)
+            main.TabControl1.SelectedIndex = 2
+            main.ToolStripButton1.PerformClick()
+            main.ToolStripButton27.PerformClick()
+
+            AssertSortsBothWays(main, 0, main.lstOrganizationCards, 1, Function(t) t)
+            AssertSortsBothWays(main, 1, main.lstPrivatePersonCards, 1, Function(t) t)
+            AssertSortsBothWays(main, 2, main.lstSells, 2, Function(t) CDate(t))
+            AssertSortsBothWays(main, 3, main.lstServices, 1, Function(t) t)
+            AssertSortsBothWays(main, 4, main.lstServiceSells, 2, Function(t) CDate(t))
         End Using
     End Sub
 
