@@ -16,7 +16,7 @@ Public Class frmSearchOptions
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Me.Hide()
-        ' Regions 1 to 5 open tab pages 0 to 4 and run the search for that region.
+        ' Regions 1 to 5 open tab pages 0, 1, 2, 3 and 4 and run the search for that region.
         ' Region 0 only copies the word into the search boxes and runs no search here. Other
         ' indices, including -1, only close the dialog.
         Select Case cmbRegion.SelectedIndex
