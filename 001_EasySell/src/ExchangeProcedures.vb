@@ -24,8 +24,11 @@ Module ExchangeProcedures
             End If
             My.Application.DoEvents()
         End While
-        frmDataProgress.Hide()
-        frmDataProgress.Close()
+        'Окно этого потока есть, только если оно было показано: новое окно в чужом потоке роняет GDI+ под Mono
+        If flag Then
+            frmDataProgress.Hide()
+            frmDataProgress.Close()
+        End If
         flag = False
     End Sub
     ''' <summary>

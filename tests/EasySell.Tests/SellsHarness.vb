@@ -18,6 +18,24 @@ Public Class SellsSession
     Public Sub New()
         Threading.Thread.CurrentThread.CurrentCulture = New CultureInfo("ru-RU")
         appPath = Path.Combine(Path.GetTempPath(), "easysell-client-" & Guid.NewGuid().ToString("N"))
+        ResetSettings()
+    End Sub
+
+    ''' <summary>Настройки, которые меняют эти тесты (фильтр филиалов, окно настроек), — к значениям по умолчанию.</summary>
+    Private Shared Sub ResetSettings()
+        SaveSetting("EasySell - ObvoRia", "Settings", "SelectedStores", "")
+        For Each section As String In {"Limitation", "SMSGate"}
+            Try
+                DeleteSetting("EasySell - ObvoRia", section)
+            Catch
+            End Try
+        Next
+        For Each key As String In {"FirstRemind", "SecondRemind", "ThirdRemind", "FourthRemind", "FirstOn", "SecondOn", "ThirdOn", "FourthOn", "HideOnStartUp"}
+            Try
+                DeleteSetting("EasySell - ObvoRia", "Interface", key)
+            Catch
+            End Try
+        Next
     End Sub
 
     ''' <summary>Вход администратором и переход в модуль «Продажи»; окно активации отвечает «демонстрационный режим».</summary>
@@ -47,7 +65,7 @@ Public Class SellsSession
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        SaveSetting("EasySell - ObvoRia", "Settings", "SelectedStores", "")
+        ResetSettings()
         Client.Dispose()
         Threading.Thread.CurrentThread.CurrentCulture = oldCulture
         appPath = oldAppPath
@@ -83,6 +101,7 @@ Public Module SellsUI
     Public Function AnswerYes() As Timer
         UI.Messages.Clear()
         Dim tmr As New Timer With {.Interval = 100}
+        UI.Timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                      If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
