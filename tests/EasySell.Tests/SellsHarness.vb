@@ -68,6 +68,10 @@ Public Class SellsSession
         ResetSettings()
         Client.Dispose()
         Threading.Thread.CurrentThread.CurrentCulture = oldCulture
+        Try
+            Directory.Delete(appPath, True)
+        Catch
+        End Try
         appPath = oldAppPath
     End Sub
 
