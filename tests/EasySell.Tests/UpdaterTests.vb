@@ -6,7 +6,11 @@ Public Class UpdaterTests
 
     ''' <summary>Папка с UpdateSoftware.exe, настроенным на http://127.0.0.1:port.</summary>
     Private Shared Function UpdaterFolder(port As Integer) As String
-        Dim dir As String = NewAppFolder("EasySell.exe", "EasySellWCFServiceWrapper.exe")
+        Dim dir As String = NewAppFolder()
+        'Рядом с программой обновления - только запускаемая ею программа (App.exe в тесте)
+        For Each exe As String In Directory.GetFiles(dir, "*.exe")
+            If Path.GetFileName(exe) <> "UpdateSoftware.exe" Then File.Delete(exe)
+        Next
         Dim config As String = Path.Combine(dir, "UpdateSoftware.exe.config")
         File.WriteAllText(config, File.ReadAllText(config).Replace("http://obvoria.example", "http://127.0.0.1:" & port))
         Return dir
