@@ -16,6 +16,26 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub DemoModeKeepsFiveCardsAndRefusesTheSixth()
+        Using session As New ClientSession()
+            For i As Integer = 1 To 6
+                session.Server.Query("INSERT INTO Cards (Organization, Address, Flag, GroupName, Discount) VALUES ('ООО " & i & "', '######', '4', '', 0);")
+            Next
+            session.LogIn()
+            UI.Answer(Of frmActivation)(Sub(a)
+                                            a.CheckBox1.Checked = True
+                                            a.Close()
+                                        End Sub)
+            session.Forms.frmMainAdmin.ПродажиToolStripMenuItem.PerformClick()
+            Assert.Equal(5, myCards.Count)
+            UI.AnswerMessages()
+            session.Forms.frmMain.btnNewCard.PerformClick()
+            Assert.Equal({"Вы работаете в демонстрационном режиме. Максимальное число карточек равно пяти. Приобретите программу, чтобы снять это ограничение."}, UI.Messages)
+            Assert.False(session.Forms.frmOrganizationCard.Visible)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub WrongKeyIsRefusedAndNoLicenceIsWritten()
         Using session As New ClientSession()
             session.Forms.frmStartUp.Show()
