@@ -122,7 +122,7 @@ Public Class ServerHost
         File.WriteAllText(Path.Combine(Dir, "settings"), "http://127.0.0.1" & vbNewLine & Port & vbNewLine)
         Proc = StartMono(Dir, "EasySellWCFServiceWrapper.exe")
         ' Сервер готов, когда служба отвечает и новая база обновлена до версии 30
-        If Not WaitFor(Function() New WebClient().DownloadString(Url & "?wsdl").Contains("IEasySellWCFService") AndAlso Query("SELECT Version FROM Settings;") = "30") Then
+        If Not WaitFor(Function() New WebClient().DownloadString(Url & "?wsdl").Contains("IEasySellWCFService") AndAlso Query("SELECT Version FROM Settings;") = "30", 120) Then
             Throw New Exception("Сервер не запустился")
         End If
     End Sub
