@@ -9,7 +9,7 @@ Module TenderObjects
     Public currentPage As Integer = 1
     Public filter As String = ""
     Public doNotSaveColumnsWidth As Boolean = True
-    Public ServerURL As String = "http://tenders.example"
+    Public ServerURL As String = My.Settings.TendersServer
 
     Public Class tender
         Public Property ID As Integer

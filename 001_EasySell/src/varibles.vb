@@ -15,7 +15,7 @@ Module Varibles
     Public serverIP As String
     Public port As String
     Public serverName As String
-    Public URL As String = "http://vendor.example"
+    Public URL As String = My.Settings.SupportServer
     ''' <summary>
     ''' Held as text, so a string comparison would put "100" before "30"; convert to a number before
     ''' comparing versions.

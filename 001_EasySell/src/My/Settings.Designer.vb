@@ -76,6 +76,36 @@ Namespace My
                 Me("BackgroundColorProperty") = value
             End Set
         End Property
+
+        'Адрес службы поддержки (в EasySell.exe.config)
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://vendor.example")>  _
+        Public ReadOnly Property SupportServer() As String
+            Get
+                Return CType(Me("SupportServer"),String)
+            End Get
+        End Property
+
+        'Адрес сервера тендеров (в EasySell.exe.config)
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://tenders.example")>  _
+        Public ReadOnly Property TendersServer() As String
+            Get
+                Return CType(Me("TendersServer"),String)
+            End Get
+        End Property
+
+        'Адрес поиска изображений (в EasySell.exe.config)
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://ajax.googleapis.com")>  _
+        Public ReadOnly Property ImageSearchServer() As String
+            Get
+                Return CType(Me("ImageSearchServer"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
