@@ -42,12 +42,13 @@ Public Class frmSupport
         End If
 
         Dim message As String = ""
-        Dim strUri As String = URL & "/SupportService/GetMessage.ashx?ClientID=" & My.Computer.Name & "|" & My.User.Name & _
-                                                                                                                "&NickName=" & txtNickName.Text & _
-                                                                                                                "&Title=" & cmbTitle.Text & _
-                                                                                                                "&Problem=" & txtProblem.Text & _
+        ' Отправка идет в SendProblemDescription.ashx, обновление переписки - в GetMessage.ashx.
+        Dim strUri As String = URL & "/SupportService/SendProblemDescription.ashx?ClientID=" & My.Computer.Name & "|" & My.User.Name & _
+                                                                                                                "&NickName=" & Uri.EscapeDataString(txtNickName.Text) & _
+                                                                                                                "&Title=" & Uri.EscapeDataString(cmbTitle.Text) & _
+                                                                                                                "&Problem=" & Uri.EscapeDataString(txtProblem.Text) & _
                                                                                                                 "&Software=EasySell"
-        If txtEmail.Required = True Then strUri += "&Email=" & txtEmail.Text
+        If txtEmail.Required = True Then strUri += "&Email=" & Uri.EscapeDataString(txtEmail.Text)
 
         Dim req As HttpWebRequest
         req = WebRequest.Create(strUri)
@@ -63,6 +64,8 @@ Public Class frmSupport
         Do While (reader.Peek() >= 0)
             message = reader.ReadToEnd()
         Loop
+        ' Без закрытия ответа соединение не освобождается, и после двух запросов следующие ждут до тайм-аута.
+        response.Close()
         txtProblem.Text = ""
         ' Server markers: "[>]Hi[|][<]Hello" becomes two lines, "Я: Hi" and "Техническая
         ' поддержка: Hello".
@@ -83,7 +86,7 @@ Public Class frmSupport
         End If
 
         Dim message As String = ""
-        Dim strUri As String = URL & "/SupportService/SendProblemDescription.ashx?ClientID=" & My.Computer.Name & "|" & My.User.Name & "&NickName=" & txtNickName.Text & "&Title=" & cmbTitle.Text & "&Software=EasySell"
+        Dim strUri As String = URL & "/SupportService/GetMessage.ashx?ClientID=" & My.Computer.Name & "|" & My.User.Name & "&NickName=" & Uri.EscapeDataString(txtNickName.Text) & "&Title=" & Uri.EscapeDataString(cmbTitle.Text) & "&Software=EasySell"
         Dim req As HttpWebRequest
         req = WebRequest.Create(strUri)
         req.Method = "GET"
@@ -96,6 +99,8 @@ Public Class frmSupport
         Do While (reader.Peek() >= 0)
             message = reader.ReadToEnd()
         Loop
+        ' Без закрытия ответа соединение не освобождается, и после двух запросов следующие ждут до тайм-аута.
+        response.Close()
         txtProblem.Text = ""
         txtCorrespondence.Text = message.Replace("[|]", Chr(13) & Chr(10)).Replace("[>]", "Я: ").Replace("[<]", "Техническая поддержка: ")
         txtCorrespondence.SelectionStart = txtCorrespondence.Text.Length
