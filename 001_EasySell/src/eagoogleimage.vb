@@ -37,12 +37,15 @@ Public Class EAGoogleImage
 
     Public Sub SearchImages()
         Try
+            ' Картинка прошлого поиска не должна остаться, если этот поиск ничего не найдет.
+            LoadedImage = ""
+            PictureBox1.Image = Nothing
             If String.IsNullOrEmpty(_searchstring) Then
                 Exit Sub
             End If
             ' The start parameter of the query is _offset, which is also the position shown in
             ' Label3.
-            Dim url As String = "http://ajax.googleapis.com/ajax/services/search/images?v=1.0&q=" & _searchstring & "&start=" & _offset.ToString()
+            Dim url As String = My.Settings.ImageSearchServer & "/ajax/services/search/images?v=1.0&q=" & Uri.EscapeDataString(_searchstring) & "&start=" & _offset.ToString()
 
             wc = New System.Net.WebClient()
 
@@ -108,7 +111,7 @@ Public Class EAGoogleImage
             ' created.
             Dim tempFile As String = Path.GetTempFileName() + Path.GetExtension(imgurl)
 
-            wc.DownloadFileAsync(New Uri(imgurl), tempFile)
+            wc.DownloadFileAsync(New Uri(imgurl), tempFile, tempFile)
 
             ' When called on the UI thread, the completed handler is posted through the message
             ' loop. It cannot run before the flag is cleared here, and DoEvents pumps messages
@@ -118,16 +121,16 @@ Public Class EAGoogleImage
                 My.Application.DoEvents()
             End While
 
-            LoadedImage = tempFile
             ' Decoding the file first means only a readable image reaches PictureBox1. Disposing
-            ' the bitmap releases its hold on the file. On failure the labels stay empty and
-            ' ImageWasLoaded is not raised.
+            ' the bitmap releases its hold on the file. On failure LoadedImage and the labels stay
+            ' empty and ImageWasLoaded is not raised.
             Try
                 Dim oBitmap As Bitmap = Image.FromFile(tempFile, True)
                 oBitmap.Dispose()
             Catch ex As Exception
                 Exit Sub
             End Try
+            LoadedImage = tempFile
 
             PictureBox1.Load(tempFile)
 
@@ -159,7 +162,7 @@ Public Class EAGoogleImage
         If (e.Cancelled) Then
             ' Because the download was cancelled we must ensure that there is no partialy
             ' downloaded file on the disk.
-            My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & My.Computer.FileSystem.GetName(imgurl))
+            My.Computer.FileSystem.DeleteFile(e.UserState)
         ElseIf (e.Error IsNot Nothing) Then
             ' The code could not handle an exception rised during the file download.
             ' You can check the type of the exception in the e.Error object and handle 
@@ -222,7 +225,6 @@ Public Class EAGoogleImage
             If _offset > 1 Then
                 _offset = _offset - 1
                 SearchImages()
-                ShowImage(_offset)
             End If
         Catch ex As Exception
 
@@ -257,7 +259,6 @@ Public Class EAGoogleImage
             If _offset < CInt(GetImageProperty(_offset, "estimatedResultCount")) Then
                 _offset = _offset + 1
                 SearchImages()
-                ShowImage(_offset)
             End If
         Catch ex As Exception
 
