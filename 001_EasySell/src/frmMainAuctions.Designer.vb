@@ -37,6 +37,15 @@ Partial Class frmMainAuctions
         Me.ColumnHeader12 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader13 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.lblTenderCounter = New System.Windows.Forms.Label()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.txtFilter = New System.Windows.Forms.ToolStripTextBox()
+        Me.btnSearch = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.btnPrev = New System.Windows.Forms.ToolStripButton()
+        Me.btnNext = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.btnRefresh = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'lstTenders
@@ -46,9 +55,9 @@ Partial Class frmMainAuctions
         Me.lstTenders.FullRowSelect = True
         Me.lstTenders.GridLines = True
         Me.lstTenders.HideSelection = False
-        Me.lstTenders.Location = New System.Drawing.Point(0, 0)
+        Me.lstTenders.Location = New System.Drawing.Point(0, 25)
         Me.lstTenders.Name = "lstTenders"
-        Me.lstTenders.Size = New System.Drawing.Size(884, 548)
+        Me.lstTenders.Size = New System.Drawing.Size(884, 523)
         Me.lstTenders.TabIndex = 0
         Me.lstTenders.UseCompatibleStateImageBehavior = False
         Me.lstTenders.View = System.Windows.Forms.View.Details
@@ -126,6 +135,59 @@ Partial Class frmMainAuctions
         Me.lblTenderCounter.Size = New System.Drawing.Size(884, 13)
         Me.lblTenderCounter.TabIndex = 1
         '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.txtFilter, Me.btnSearch, Me.ToolStripSeparator1, Me.btnPrev, Me.btnNext, Me.ToolStripSeparator2, Me.btnRefresh})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(884, 25)
+        Me.ToolStrip1.TabIndex = 2
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'txtFilter
+        '
+        Me.txtFilter.Name = "txtFilter"
+        Me.txtFilter.Size = New System.Drawing.Size(250, 25)
+        Me.txtFilter.ToolTipText = "Слова для отбора тендеров"
+        '
+        'btnSearch
+        '
+        Me.btnSearch.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.btnSearch.Name = "btnSearch"
+        Me.btnSearch.Size = New System.Drawing.Size(46, 22)
+        Me.btnSearch.Text = "Найти"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 25)
+        '
+        'btnPrev
+        '
+        Me.btnPrev.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.btnPrev.Name = "btnPrev"
+        Me.btnPrev.Size = New System.Drawing.Size(55, 22)
+        Me.btnPrev.Text = "< Назад"
+        '
+        'btnNext
+        '
+        Me.btnNext.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.btnNext.Name = "btnNext"
+        Me.btnNext.Size = New System.Drawing.Size(60, 22)
+        Me.btnNext.Text = "Вперед >"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 25)
+        '
+        'btnRefresh
+        '
+        Me.btnRefresh.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.btnRefresh.Name = "btnRefresh"
+        Me.btnRefresh.Size = New System.Drawing.Size(65, 22)
+        Me.btnRefresh.Text = "Обновить"
+        '
         'frmMainAuctions
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -133,10 +195,14 @@ Partial Class frmMainAuctions
         Me.ClientSize = New System.Drawing.Size(884, 561)
         Me.Controls.Add(Me.lstTenders)
         Me.Controls.Add(Me.lblTenderCounter)
+        Me.Controls.Add(Me.ToolStrip1)
         Me.Name = "frmMainAuctions"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "EasySell - Аукционы"
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
         Me.ResumeLayout(False)
+        Me.PerformLayout()
 
     End Sub
     Friend WithEvents lstTenders As System.Windows.Forms.ListView
@@ -154,4 +220,12 @@ Partial Class frmMainAuctions
     Friend WithEvents ColumnHeader12 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader13 As System.Windows.Forms.ColumnHeader
     Friend WithEvents lblTenderCounter As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents txtFilter As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents btnSearch As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnPrev As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnNext As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnRefresh As System.Windows.Forms.ToolStripButton
 End Class
