@@ -5,11 +5,8 @@ Public Class frmSearchImages
 
 
     Private Sub frmSearchImages_Load(sender As Object, e As EventArgs) Handles Me.Load
-        ' Товары для поиска - выделенные в модуле "Склад" (столбцы те же).
-        lstGoods.Items.Clear()
-        For Each good As ListViewItem In frmMainStore.lstGoods.SelectedItems
-            lstGoods.Items.Add(CType(good.Clone(), ListViewItem))
-        Next
+
+
     End Sub
 
     Private Sub frmSearchImages_Shown(sender As Object, e As EventArgs) Handles Me.Shown
@@ -92,7 +89,6 @@ Public Class frmSearchImages
         Enabled = True
         frmEndlessProgress.Hide()
         Close()
-        Dispose()
     End Sub
 
     Private Function ReadBinFile(ByVal file As String)
