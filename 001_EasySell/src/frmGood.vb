@@ -235,7 +235,8 @@ Public Class frmGood
             For Each i As Integer In lstAttachments.SelectedIndices
                 Dim loadSuccess As Boolean = FileTransferProcedures.DownloadImage(selectedGoodID, lstAttachments.Items(i).SubItems(1).Text)
                 If loadSuccess Then
-                    PictureBox1.Load(appPath & "\Images\" & selectedGoodID.ToString & "_" & lstAttachments.Items(i).SubItems(1).Text)
+                    ' Под Mono libgdiplus не открывает путь с "\" (MONO_IOMAP действует только в .NET), поэтому файл читается через File.
+                    PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(appPath & "\Images\" & selectedGoodID.ToString & "_" & lstAttachments.Items(i).SubItems(1).Text)))
                 End If
             Next
         Catch ex As Exception
