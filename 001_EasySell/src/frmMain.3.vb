@@ -319,30 +319,35 @@ Partial Public Class frmMain
         End If
     End Sub
     ''' <summary>
-    ''' Flag values are 0 black, 1 yellow, 2 red, 3 blue and 4 green. selectedCardIndex must point
-    ''' at a card in myCards.
+    ''' Flag values are 0 black, 1 yellow, 2 red, 3 blue and 4 green. selectedCardIndex is taken
+    ''' again from the list of the tab shown, since both lists set it.
     ''' </summary>
     Private Sub btnGreen_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGreen.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 4
         UpdateCardInDataBase()
         RefreshCardList()
     End Sub
     Private Sub btnBlue_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBlue.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 3
         UpdateCardInDataBase()
         RefreshCardList()
     End Sub
     Private Sub btnRed_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRed.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 2
         UpdateCardInDataBase()
         RefreshCardList()
     End Sub
     Private Sub btnYellow_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYellow.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 1
         UpdateCardInDataBase()
         RefreshCardList()
     End Sub
     Private Sub btnBlack_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBlack.Click
+        If TabControl1.SelectedIndex = 1 Then lstPrivatePersonCards_SelectedIndexChanged(sender, e) Else lstCards_SelectedIndexChanged(sender, e)
         myCards.Item(selectedCardIndex).Flag = 0
         UpdateCardInDataBase()
         RefreshCardList()
@@ -413,41 +418,6 @@ Partial Public Class frmMain
     Private Sub btnRedirectRSS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRedirectRSS.Click
         lstRSS_DoubleClick(sender, e)
     End Sub
-    ''' <summary>
-    ''' Disposing the default instance makes the next ShowDialog build a fresh form.
-    ''' </summary>
-    Private Sub btnGoodGroups_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        frmTypes.Dispose()
-        frmTypes.ShowDialog()
-    End Sub
-    Private Sub btnNewGood_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not myRules.GoodsAdd Then
-            MsgBox("Ваша учетная запись не позволяет выполнить это действие.", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-        ' In demo mode at most 15 goods can be added, unless the server is localhost.
-        If Demo And myGoods.Count >= 15 And LCase(serverIP) <> "localhost" Then
-            MsgBox("Вы работаете в демонстрационном режиме. Максимальное число товаров равно пятнадцати. Приобретите программу, чтобы снять это ограничение.", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-        Dim i, j As Integer
-        ' Disposed first so the combo boxes are filled on a new form instance.
-        frmGood.Dispose()
-        frmGood.cmbGroup.Items.Clear()
-        If Not myTypes Is Nothing Then
-            For i = 0 To myTypes.Count - 1
-                frmGood.cmbGroup.Items.Add(myTypes.Item(i).Name)
-            Next
-        End If
-        frmGood.cmbStore.Items.Clear()
-        If Not myStores Is Nothing Then
-            For j = 0 To myStores.Count - 1
-                frmGood.cmbStore.Items.Add(myStores.Item(j).Name)
-            Next
-        End If
-        frmGood.Text = "Новый товар"
-        Call frmGood.ShowDialog()
-    End Sub
 
     ''' <summary>
     ''' Sales are loaded on the first visit to tab 2, and again only while the list is empty.
@@ -456,15 +426,6 @@ Partial Public Class frmMain
         If TabControl1.SelectedIndex = 2 AndAlso lstSells.Items.Count = 0 Then RefreshSellList()
     End Sub
 
-    Private Sub btnDeleteGood_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not myRules.GoodsDelete Then
-            MsgBox("Ваша учетная запись не позволяет выполнить это действие.", MsgBoxStyle.Exclamation)
-            Exit Sub
-        End If
-        DeleteGoodFromDataBase()
-    End Sub
-    Private Sub lstGoods_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-    End Sub
     Private Sub btnNewSell_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewSell.Click
         If Not myRules.SellsAdd Then
             MsgBox("Ваша учетная запись не позволяет выполнить это действие.", MsgBoxStyle.Exclamation)
@@ -533,9 +494,6 @@ Partial Public Class frmMain
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefreshOrganizations.Click
         RefreshCards()
-    End Sub
-    Private Sub btnRefersh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RefreshGoodList()
     End Sub
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         RefreshSellList()
