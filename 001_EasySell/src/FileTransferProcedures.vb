@@ -139,7 +139,6 @@ Module FileTransferProcedures
     End Sub
 
     Public Function DownloadImage(GoodID As String, fileName As String)
-        Dim context As Threading.SynchronizationContext = Threading.SynchronizationContext.Current
         Try
             If Not My.Computer.FileSystem.DirectoryExists(appPath + "\Images") Then
                 My.Computer.FileSystem.CreateDirectory(appPath + "\Images")
@@ -168,8 +167,6 @@ Module FileTransferProcedures
             'Create a client
             Dim client As New EasySellWCFServiceClient(binding, endpoint)
 
-            'Под Mono ответ WCF иначе может ждать поток окон, занятый этим же вызовом (как в SendCommand)
-            Threading.SynchronizationContext.SetSynchronizationContext(Nothing)
             Dim DownloadedImage As Byte() = client.DownloadImage(serverName, GoodID, fileName)
             'Close client
             client.Close()
@@ -198,8 +195,6 @@ Module FileTransferProcedures
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical)
             Return False
-        Finally
-            Threading.SynchronizationContext.SetSynchronizationContext(context)
         End Try
         Return True
     End Function
