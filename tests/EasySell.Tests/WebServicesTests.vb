@@ -42,6 +42,7 @@ Public Class WebServicesTests
     ''' <summary>Выполнить action, когда cond станет истинным (проверка по таймеру, не останавливая чужие циклы окон).</summary>
     Private Shared Sub WhenReady(cond As Func(Of Boolean), action As Action)
         Dim tmr As New Timer With {.Interval = 100}
+        UI.Timers.Add(tmr)
         AddHandler tmr.Tick, Sub()
                                  If cond() Then
                                      tmr.Stop()
@@ -102,10 +103,19 @@ Public Class WebServicesTests
         End Using
     End Sub
 
-    ''' <summary>Новый товар через frmGood (как его добавляет пользователь); возвращает его №.</summary>
-    Private Shared Function AddGood(session As ClientSession, name As String) As Integer
-        session.Forms.frmGood.Dispose()
-        session.Forms.frmGood.Text = "Новый товар"
+    ''' <summary>Модуль "Склад" из окна администрирования (он снова спрашивает об активации).</summary>
+    Private Shared Function OpenStore(session As ClientSession) As frmMainStore
+        session.LogIn()
+        UI.Answer(Of frmActivation)(Sub(a)
+                                        a.CheckBox1.Checked = True
+                                        a.Close()
+                                    End Sub)
+        session.Forms.frmMainAdmin.СкладToolStripMenuItem.PerformClick()
+        Return session.Forms.frmMainStore
+    End Function
+
+    ''' <summary>Новый товар кнопкой модуля; возвращает его №.</summary>
+    Private Shared Function AddGood(store As frmMainStore, name As String) As Integer
         UI.Answer(Of frmGood)(Sub(good)
                                   good.txtName.Text = name
                                   good.txtPrice.Text = "100"
@@ -113,31 +123,13 @@ Public Class WebServicesTests
                                   good.txtQuantity.Text = "3"
                                   good.btnOK.PerformClick()
                               End Sub)
-        session.Forms.frmGood.ShowDialog()
-        Return myGoods.Last(Function(g) g.Name = name).ID
+        store.btnNewGood.PerformClick()
+        Return CInt(store.lstGoods.Items.Cast(Of ListViewItem)().Single(Function(row) row.SubItems(1).Text = name).Text)
     End Function
 
-    ''' <summary>Товар открывается на редактирование, как из модуля "Склад"; answer выполняется в открытом окне.</summary>
-    Private Shared Sub EditGood(session As ClientSession, id As Integer, answer As Action(Of frmGood))
-        Dim stored As good = myGoods.First(Function(g) g.ID = id)
-        selectedGoodID = id
-        session.Forms.frmGood.Dispose()
-        Dim good As frmGood = session.Forms.frmGood
-        good.Text = "Редактирование товара"
-        good.txtName.Text = stored.Name
-        good.txtPrice.Text = stored.Price
-        good.txtSellPrice.Text = stored.SellPrice
-        good.txtQuantity.Text = stored.Quantity
-        Dim parts() As String = Split(stored.Attachment, "#")
-        For i As Integer = 0 To UBound(parts) - 1 Step 2
-            good.lstAttachments.Items.Add(parts(i)).SubItems.Add(parts(i + 1))
-        Next
-        UI.Answer(Of frmGood)(answer)
-        good.ShowDialog()
-    End Sub
-
-    ''' <summary>Картинка вложения товара, загруженная с сервера (как ее показывает frmGood).</summary>
-    Private Shared Function ServerPicture(id As Integer, name As String) As Byte()
+    ''' <summary>Картинка вложения товара, загруженная с сервера заново.</summary>
+    Private Shared Function ServerPicture(id As Integer) As Byte()
+        Dim name As String = Split(myGoods.Single(Function(g) g.ID = id).Attachment, "#")(1)
         Dim local As String = appPath & "\Images\" & id & "_" & name
         If File.Exists(local) Then File.Delete(local)
         Assert.True(FileTransferProcedures.DownloadImage(id, name))
@@ -148,10 +140,11 @@ Public Class WebServicesTests
     Public Sub GoodGetsPictureFromWebSearch()
         Using session As New ClientSession(), services As New WebServicesHost()
             Global.EasySell.My.MySettings.Default("ImageSearchServer") = services.Url
-            session.LogIn()
-            Dim id As Integer = AddGood(session, "Молоток слесарный")
+            Dim store As frmMainStore = OpenStore(session)
+            Dim id As Integer = AddGood(store, "Молоток слесарный")
 
-            EditGood(session, id, Sub(good)
+            store.lstGoods.Items(0).Selected = True
+            UI.Answer(Of frmGood)(Sub(good)
                                       good.TabControl1.SelectedIndex = 1
                                       good.TabControl2.SelectedIndex = 1
                                       Assert.Equal("1/2", good.EaGoogleImage1.Label3.Text)
@@ -162,15 +155,18 @@ Public Class WebServicesTests
                                       Assert.Equal(1, good.lstAttachments.Items.Count)
                                       good.btnOK.PerformClick()
                                   End Sub)
-            RefreshGoodList()
-            Dim attachment() As String = Split(myGoods.First(Function(g) g.ID = id).Attachment, "#")
-            Assert.Equal(File.ReadAllBytes(Path.Combine(BinDir, "Pictures", "молоток.png")), ServerPicture(id, attachment(1)))
+            store.btnEditGood.PerformClick()
+            Assert.Equal(File.ReadAllBytes(Path.Combine(BinDir, "Pictures", "молоток.png")), ServerPicture(id))
 
-            EditGood(session, id, Sub(good)
+            store.lstGoods.Items(0).Selected = True
+            Dim shown As Boolean = False
+            UI.Answer(Of frmGood)(Sub(good)
                                       good.TabControl1.SelectedIndex = 1
-                                      Assert.True(UI.Until(Function() good.PictureBox1.Image IsNot Nothing))
+                                      shown = UI.Until(Function() good.PictureBox1.Image IsNot Nothing)
                                       good.btnClose.PerformClick()
                                   End Sub)
+            store.btnEditGood.PerformClick()
+            Assert.True(shown)
         End Using
     End Sub
 
@@ -178,24 +174,23 @@ Public Class WebServicesTests
     Public Sub SearchImagesSavesPicturesOfSelectedGoods()
         Using session As New ClientSession(), services As New WebServicesHost()
             Global.EasySell.My.MySettings.Default("ImageSearchServer") = services.Url
-            session.LogIn()
-            Dim drill As Integer = AddGood(session, "Дрель ударная")
-            Dim nails As Integer = AddGood(session, "Гвозди")
-            ' Как кнопка поиска изображений модуля "Склад": выделенные товары переносятся в frmSearchImages
-            session.Forms.frmSearchImages.Dispose()
-            Dim search As frmSearchImages = session.Forms.frmSearchImages
-            For Each row As ListViewItem In session.Forms.frmMainStore.lstGoods.Items
-                search.lstGoods.Items.Add(CType(row.Clone(), ListViewItem))
+            Dim store As frmMainStore = OpenStore(session)
+            Dim drill As Integer = AddGood(store, "Дрель ударная")
+            Dim nails As Integer = AddGood(store, "Гвозди")
+            Dim kettle As Integer = AddGood(store, "Чайник")
+            For Each row As ListViewItem In store.lstGoods.Items
+                row.Selected = CInt(row.Text) <> kettle
             Next
-            WhenReady(Function() search.Visible AndAlso Not Application.OpenForms.OfType(Of frmProgress)().Any(Function(p) p.Visible) _
-                                 AndAlso search.lstGoods.Items.Cast(Of ListViewItem)().All(Function(row) Not String.IsNullOrEmpty(row.Tag)),
-                      Sub() search.Button2.PerformClick())
-            search.ShowDialog()
+
+            WhenReady(Function() session.Forms.frmSearchImages.Visible AndAlso Not Application.OpenForms.OfType(Of frmProgress)().Any(Function(p) p.Visible) _
+                                 AndAlso session.Forms.frmSearchImages.lstGoods.Items.Cast(Of ListViewItem)().All(Function(row) Not String.IsNullOrEmpty(row.Tag)),
+                      Sub() session.Forms.frmSearchImages.Button2.PerformClick())
+            store.btnSearchImages.PerformClick()
 
             RefreshGoodList()
-            Dim attachment() As String = Split(myGoods.First(Function(g) g.ID = drill).Attachment, "#")
-            Assert.Equal(File.ReadAllBytes(Path.Combine(BinDir, "Pictures", "дрель ударная.png")), ServerPicture(drill, attachment(1)))
-            Assert.Equal("", myGoods.First(Function(g) g.ID = nails).Attachment)
+            Assert.Equal(File.ReadAllBytes(Path.Combine(BinDir, "Pictures", "дрель ударная.png")), ServerPicture(drill))
+            Assert.Equal("", myGoods.Single(Function(g) g.ID = nails).Attachment)
+            Assert.Equal("", myGoods.Single(Function(g) g.ID = kettle).Attachment)
         End Using
     End Sub
 
