@@ -8,11 +8,13 @@ Imports EasySell
 Public Class WebServicesHost
     Implements IDisposable
 
+    ''' <summary>Папка собранной заглушки (stubs/WebServices/bin/Debug) с tenders.txt и Pictures.</summary>
+    Public Shared ReadOnly Dir As String = Path.GetFullPath(Path.Combine(BinDir, "..", "..", "..", "..", "stubs", "WebServices", "bin", "Debug"))
     Public ReadOnly Port As Integer = FreePort()
     Public ReadOnly Proc As Process
 
     Public Sub New()
-        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(BinDir, "WebServices.exe") & """ " & Port)
+        Dim psi As New ProcessStartInfo("mono", """" & Path.Combine(Dir, "WebServices.exe") & """ " & Port)
         psi.UseShellExecute = False
         psi.RedirectStandardInput = True
         psi.RedirectStandardOutput = True
@@ -94,7 +96,7 @@ Public Class WebServicesTests
             auctions.btnPrev.PerformClick()
             Assert.Equal("51-100/3", auctions.lblTenderCounter.Text)
 
-            Dim tenders() As String = File.ReadAllLines(Path.Combine(BinDir, "tenders.txt"))
+            Dim tenders() As String = File.ReadAllLines(Path.Combine(WebServicesHost.Dir, "tenders.txt"))
             Dim expected As Integer = tenders.Where(Function(t) t.ToLower().Contains("офисной мебели")).Count()
             auctions.txtFilter.Text = "офисной МЕБЕЛИ"
             auctions.btnSearch.PerformClick()
@@ -156,7 +158,7 @@ Public Class WebServicesTests
                                       good.btnOK.PerformClick()
                                   End Sub)
             store.btnEditGood.PerformClick()
-            Assert.Equal(File.ReadAllBytes(Path.Combine(BinDir, "Pictures", "молоток.png")), ServerPicture(id))
+            Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "молоток.png")), ServerPicture(id))
 
             store.lstGoods.Items(0).Selected = True
             Dim shown As Boolean = False
@@ -188,7 +190,7 @@ Public Class WebServicesTests
             store.btnSearchImages.PerformClick()
 
             RefreshGoodList()
-            Assert.Equal(File.ReadAllBytes(Path.Combine(BinDir, "Pictures", "дрель ударная.png")), ServerPicture(drill))
+            Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "дрель ударная.png")), ServerPicture(drill))
             Assert.Equal("", myGoods.Single(Function(g) g.ID = nails).Attachment)
             Assert.Equal("", myGoods.Single(Function(g) g.ID = kettle).Attachment)
         End Using
