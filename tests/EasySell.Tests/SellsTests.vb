@@ -152,6 +152,8 @@ Public Class SellsTests
                                                   End Sub)
                 main.ToolStripButton24.PerformClick()
                 SellsUI.Check()
+                'Номер продажи берется из текущего времени с точностью до секунды: вторая продажа - в следующую секунду
+                Threading.Thread.Sleep(1100)
             Next
             Assert.Equal({"850.00", "1000.00"}, myServiceSells.Select(Function(x) x.Price).ToArray())
             Assert.Equal({"30", "30"}, myServiceSells.Select(Function(x) x.Time).ToArray())
