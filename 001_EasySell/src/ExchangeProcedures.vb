@@ -223,11 +223,11 @@ Module ExchangeProcedures
                         .Department = staffString(4)
                         .Post = staffString(5)
                         .Email = staffString(6)
-                        .ICQ = Val(staffString(7))
-                        .Skype = Val(staffString(8))
-                        .Jabber = Val(staffString(9))
-                        .Comment = Val(staffString(10))
-                        .Store = Val(staffString(11))
+                        .ICQ = staffString(7)
+                        .Skype = staffString(8)
+                        .Jabber = staffString(9)
+                        .Comment = staffString(10)
+                        .Store = staffString(11)
                     End With
                     If Demo = True And LCase(Varibles.serverIP) <> "localhost" Then
                         If myStaff.Count < 5 Then

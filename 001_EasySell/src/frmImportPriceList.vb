@@ -168,9 +168,9 @@ Public Class frmImportPriceList
                             Case "Название"
                                 good.Name = s(j - 1).Replace("'", "`")
                             Case "Цена"
-                                good.Price = Val(s(j - 1)).ToString.Replace(",", ".")
+                                good.Price = Val(s(j - 1).Replace(",", ".")).ToString.Replace(",", ".")
                             Case "Цена продажи"
-                                good.SellPrice = Val(s(j - 1)).ToString.Replace(",", ".")
+                                good.SellPrice = Val(s(j - 1).Replace(",", ".")).ToString.Replace(",", ".")
                             Case "Размерность"
                                 good.Dimension = s(j - 1).Replace("'", "`")
                             Case "Группа"
@@ -178,7 +178,7 @@ Public Class frmImportPriceList
                             Case "Поставщик"
                                 good.Provider = s(j - 1).Replace("'", "`")
                             Case "Количество"
-                                good.Quantity = Val(s(j - 1)).ToString.Replace(",", ".")
+                                good.Quantity = Val(s(j - 1).Replace(",", ".")).ToString.Replace(",", ".")
                             Case "Страница товара"
                                 good.URL = s(j - 1).Replace("'", "`")
                             Case "Артикул"

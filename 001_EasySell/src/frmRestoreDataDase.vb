@@ -43,22 +43,7 @@ Public Class frmRestoreDataDase
             If result = MsgBoxResult.Yes Then
                 Dim _result As String
 
-
-                Dim binding22 As New BasicHttpBinding()
-                binding22.Security.Mode = BasicHttpSecurityMode.None
-                'Устанавливаем максимальный размер принимаемого сообщения (в байтах)
-                binding22.MaxReceivedMessageSize = Integer.MaxValue
-                binding22.MaxBufferPoolSize = Integer.MaxValue
-                binding22.ReaderQuotas.MaxStringContentLength = Integer.MaxValue
-
-                Dim endpointAddress22 As New EndpointAddress(New Uri("http://" & Varibles.serverIP & ":" & Varibles.port & "/EasySellWCFService"), New AddressHeader() {})
-
-                'Создаем прокси-клиент
-                Dim pr22 = New EasySellWCFService.EasySellWCFServiceClient(binding22, endpointAddress22)
-                pr22.Endpoint.Address = endpointAddress22
-
-                pr22.DeleteDataBase(Varibles.serverName)
-
+                'Текущая база не удаляется заранее: RestoreDataBase заменяет ее копией, только если копию удалось прочитать
                 Dim binding2 As New BasicHttpBinding()
                 binding2.Security.Mode = BasicHttpSecurityMode.None
                 'Устанавливаем максимальный размер принимаемого сообщения (в байтах)

@@ -17,7 +17,10 @@ Public Class frmUsersList
     Private Sub RefreshUsersList()
         lstUsersList.Items.Clear()
         usersRules = New List(Of userRules)
+        'ParseDataSet записывает в myRules каждую строку Rules, поэтому права вошедшего пользователя сохраняем
+        Dim currentRules As clientRules = myRules
         SendCommand("SELECT * FROM Rules;")
+        myRules = currentRules
         For i As Integer = 0 To usersRules.Count - 1
 
         With lstUsersList

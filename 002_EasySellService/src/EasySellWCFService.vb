@@ -405,7 +405,7 @@ Public Class EasySellWCFService
                 serverName = serverName & ".krm"
             End If
 
-            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\" & fileName, My.Application.Info.DirectoryPath & "\" & serverName)
+            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\" & fileName, My.Application.Info.DirectoryPath & "\" & serverName, True)
             Return "0"
         Catch ex As Exception
             Return "1"
