@@ -29,7 +29,7 @@ Public Module UI
         tmr.Start()
     End Sub
 
-    ''' <summary>Закрывать каждое сообщение MsgBox кнопкой по умолчанию, запоминая его текст.</summary>
+    ''' <summary>Закрывать каждое сообщение MsgBox кнопкой по умолчанию (Да, ОК), запоминая его текст.</summary>
     Public Function AnswerMessages() As Timer
         Messages.Clear()
         Dim tmr As New Timer With {.Interval = 100}
@@ -38,8 +38,8 @@ Public Module UI
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                      If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                                          Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                                         f.DialogResult = If(f.AcceptButton IsNot Nothing, f.AcceptButton.DialogResult, DialogResult.OK)
-                                         f.Close()
+                                         'Кнопка по умолчанию (Enter): у кнопок окна MsgBox в Mono DialogResult не задан, результат ставит их щелчок
+                                         f.AcceptButton.PerformClick()
                                      End If
                                  Next
                              End Sub
