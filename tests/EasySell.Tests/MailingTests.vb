@@ -156,8 +156,14 @@ Public Class MailingTests
                                                                      End Sub)
                              End Sub
                 choose("rbStrict") ' окно выбора открывается уже при загрузке редактора
-                UI.Answer(Of frmTemplateDesigner)(
+                Dim design As Action(Of frmTemplateDesigner) = Nothing
+                design =
                     Sub(d)
+                        'Окно редактора видно уже во время загрузки: пока выбор шаблона при загрузке модален, ответить позже
+                        If session.Forms.frmCreateFromTemplate.Modal Then
+                            UI.Answer(design)
+                            Return
+                        End If
                         starts("rbStrict") = d.FastColoredTextBox1.Text
                         For Each option_ In {"rbBlank", "rbSimple"}
                             choose(option_)
@@ -183,7 +189,8 @@ Public Class MailingTests
                         d.ToolStripButton2.PerformClick()
                         reopened = d.FastColoredTextBox1.Text
                         d.Close()
-                    End Sub)
+                    End Sub
+                UI.Answer(design)
                 For Each item As ListViewItem In admin.lstPanel.Items
                     item.Selected = (item.Text = "Редактор шаблонов писем")
                 Next

@@ -93,6 +93,11 @@ Public Module TestHost
         Return XDoTool("search --onlyvisible --name . getwindowname %@").Split(ControlChars.Lf).Contains(title)
     End Function
 
+    ''' <summary>Щелчок мышью в точке (x, y) окна.</summary>
+    Public Sub ClickAt(window As String, x As Integer, y As Integer)
+        XDoTool("mousemove --window " & window & " " & x & " " & y & " click 1")
+    End Sub
+
     ''' <summary>Ввод с клавиатуры в окно: текст (поле очищается) или клавиши в фигурных скобках, например {Tab}.</summary>
     Public Sub TypeInto(window As String, ParamArray keys() As String)
         XDoTool("windowfocus --sync " & window)
