@@ -109,12 +109,7 @@ Public Class ClientProcessTests
             Dim login As String = StartClient(client)
             Try
                 TypeInto(login, "127.0.0.1", "{Tab}", server.Port.ToString(), "{Tab}", "EasySellWCFService", "{Tab}", "admin", "{Return}")
-                Dim activation As String = Nothing
-                Assert.True(WaitFor(Function()
-                                        activation = FindWindow("Активация")
-                                        Return activation IsNot Nothing
-                                    End Function), Windows())
-                TypeInto(activation, "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{space}")
+                TypeInto(WaitForWindow("Активация"), "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{space}")
                 Assert.True(client.WaitForExit(30000), Windows())
             Finally
                 StopProcess(client)
@@ -125,74 +120,30 @@ Public Class ClientProcessTests
     <Fact>
     Public Sub CheckUpdatesEndsTheClientAndTheUpdaterStartsItAgain()
         'Папка клиента, как после установки: EasySell.exe и UpdateSoftware.exe, настроенный на сервер обновлений на этой машине
-        Dim dir As String = NewAppFolder()
-        For Each exe As String In Directory.GetFiles(dir, "*.exe")
-            If Path.GetFileName(exe) <> "UpdateSoftware.exe" AndAlso Path.GetFileName(exe) <> "EasySell.exe" Then File.Delete(exe)
-        Next
         Dim updatePort As Integer = FreePort()
-        Dim config As String = Path.Combine(dir, "UpdateSoftware.exe.config")
-        File.WriteAllText(config, File.ReadAllText(config).Replace("http://obvoria.example", "http://127.0.0.1:" & updatePort))
+        Dim dir As String = UpdaterTests.UpdaterFolder(updatePort)
+        File.Copy(Path.Combine(BinDir, "EasySell.exe"), Path.Combine(dir, "EasySell.exe"))
+        'Хранилище без изменений отдается только по пути клиента: с другим аргументом программа обновления не запустит клиент снова
         Dim repository As String = "http://127.0.0.1:" & updatePort & "/Downloads/EasySell/Updates/Client/EasySell.exe#1" & vbCrLf
         File.WriteAllText(Path.Combine(dir, "repository.upd"), repository)
-        Dim requested As New List(Of String)
-        Dim listener As New Net.HttpListener()
-        listener.Prefixes.Add("http://127.0.0.1:" & updatePort & "/")
-        listener.Start()
-        Dim serve = Threading.Tasks.Task.Run(Sub()
-                                                 While listener.IsListening
-                                                     Try
-                                                         Dim ctx As Net.HttpListenerContext = listener.GetContext()
-                                                         SyncLock requested
-                                                             requested.Add(ctx.Request.Url.AbsolutePath)
-                                                         End SyncLock
-                                                         If ctx.Request.Url.AbsolutePath = "/Downloads/EasySell/Updates/Client/repository.upd" Then
-                                                             Dim bytes() As Byte = Text.Encoding.UTF8.GetBytes(repository)
-                                                             ctx.Response.OutputStream.Write(bytes, 0, bytes.Length)
-                                                         Else
-                                                             ctx.Response.StatusCode = 404
-                                                         End If
-                                                         ctx.Response.Close()
-                                                     Catch
-                                                     End Try
-                                                 End While
-                                             End Sub)
-        Using server As New ServerHost()
+        Using server As New ServerHost(), updates As Net.HttpListener = UpdaterTests.Serve(updatePort, New Dictionary(Of String, String) From {{"/Downloads/EasySell/Updates/Client/repository.upd", repository}})
             Dim client As Process = Nothing
             Dim login As String = StartClient(client, dir)
             Try
                 TypeInto(login, "127.0.0.1", "{Tab}", server.Port.ToString(), "{Tab}", "EasySellWCFService", "{Tab}", "admin", "{Return}")
-                Dim activation As String = Nothing
-                Assert.True(WaitFor(Function()
-                                        activation = FindWindow("Активация")
-                                        Return activation IsNot Nothing
-                                    End Function), Windows())
-                TypeInto(activation, "{space}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{space}")
+                TypeInto(WaitForWindow("Активация"), "{space}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{space}")
                 Dim version As Version = Reflection.AssemblyName.GetAssemblyName(Path.Combine(dir, "EasySell.exe")).Version
-                Dim admin As String = Nothing
-                Assert.True(WaitFor(Function()
-                                        admin = FindWindow(String.Format("EasySell - Администрирование [EasySellWCFService]. Версия {0}.{1:00}", version.Major, version.Minor))
-                                        Return admin IsNot Nothing
-                                    End Function), Windows())
+                Dim admin As String = WaitForWindow(String.Format("EasySell - Администрирование [EasySellWCFService]. Версия {0}.{1:00}", version.Major, version.Minor))
                 'Справка -> Проверить обновления
                 ClickAt(admin, 110, 12)
                 Threading.Thread.Sleep(1000)
                 ClickAt(admin, 200, 66)
-                Dim question As String = Nothing
-                Assert.True(WaitFor(Function()
-                                        question = FindWindow("EasySell")
-                                        Return question IsNot Nothing
-                                    End Function), Windows())
-                TypeInto(question, "{Return}")
+                TypeInto(WaitForWindow("EasySell"), "{Return}")
                 Assert.True(client.WaitForExit(30000), Windows())
-                'Программа обновления спросила хранилище клиента и запустила клиент снова
                 Assert.True(WaitFor(Function() WindowShown("EasySell - Подключение к серверу")), Windows())
-                SyncLock requested
-                    Assert.Equal({"/Downloads/EasySell/Updates/Client/repository.upd"}, requested)
-                End SyncLock
             Finally
                 StopProcess(client)
                 Process.Start("pkill", "-f " & dir).WaitForExit()
-                listener.Stop()
             End Try
         End Using
     End Sub

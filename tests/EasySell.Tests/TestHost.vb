@@ -83,6 +83,16 @@ Public Module TestHost
         Return Nothing
     End Function
 
+    ''' <summary>Дождаться видимого окна с таким заголовком; его идентификатор.</summary>
+    Public Function WaitForWindow(title As String) As String
+        Dim id As String = Nothing
+        Assert.True(WaitFor(Function()
+                                id = FindWindow(title)
+                                Return id IsNot Nothing
+                            End Function), Windows())
+        Return id
+    End Function
+
     ''' <summary>Заголовки видимых окон (для сообщений об ошибках).</summary>
     Public Function Windows() As String
         Return XDoTool("search --onlyvisible --name . getwindowname %@").Replace(ControlChars.Lf, " | ")

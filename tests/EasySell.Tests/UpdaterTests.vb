@@ -5,7 +5,7 @@ Imports System.Text
 Public Class UpdaterTests
 
     ''' <summary>Папка с UpdateSoftware.exe, настроенным на http://127.0.0.1:port.</summary>
-    Private Shared Function UpdaterFolder(port As Integer) As String
+    Friend Shared Function UpdaterFolder(port As Integer) As String
         Dim dir As String = NewAppFolder()
         'Рядом с программой обновления - только запускаемая ею программа (App.exe в тесте)
         For Each exe As String In Directory.GetFiles(dir, "*.exe")
@@ -17,7 +17,7 @@ Public Class UpdaterTests
     End Function
 
     ''' <summary>Отдает файлы из словаря по пути запроса.</summary>
-    Private Shared Function Serve(port As Integer, files As Dictionary(Of String, String)) As HttpListener
+    Friend Shared Function Serve(port As Integer, files As Dictionary(Of String, String)) As HttpListener
         Dim listener As New HttpListener()
         listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
         listener.Start()
@@ -33,6 +33,9 @@ Public Class UpdaterTests
                                                         ctx.Response.StatusCode = 404
                                                     End If
                                                     ctx.Response.Close()
+                                                Catch ex As ObjectDisposedException
+                                                    'Закрытый (Using) HttpListener в Mono остается IsListening: выход здесь
+                                                    Exit While
                                                 Catch
                                                 End Try
                                             End While
