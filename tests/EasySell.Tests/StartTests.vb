@@ -61,12 +61,7 @@ Public Class ClientProcessTests
         Dim home As String = Path.Combine(dir, "home")
         Directory.CreateDirectory(home)
         proc = StartMono(dir, "EasySell.exe", home:=home)
-        Dim login As String = Nothing
-        Assert.True(WaitFor(Function()
-                                login = FindWindow("EasySell - Подключение к серверу")
-                                Return login IsNot Nothing
-                            End Function))
-        Return login
+        Return WaitForWindow("EasySell - Подключение к серверу")
     End Function
 
     <Fact>
@@ -76,11 +71,7 @@ Public Class ClientProcessTests
             Dim login As String = StartClient(client)
             Try
                 TypeInto(login, "127.0.0.1", "{Tab}", server.Port.ToString(), "{Tab}", "EasySellWCFService", "{Tab}", "admin", "{Tab}", "wrong", "{Return}")
-                Dim box As String = Nothing
-                Assert.True(WaitFor(Function()
-                                        box = FindWindow("EasySell")
-                                        Return box IsNot Nothing
-                                    End Function), Windows())
+                Dim box As String = WaitForWindow("EasySell")
                 Assert.False(client.HasExited)
                 TypeInto(box, "{Return}")
                 Assert.True(client.WaitForExit(30000), Windows())
