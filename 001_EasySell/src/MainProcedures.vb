@@ -754,4 +754,19 @@ ttt:
         Next
         Return -1
     End Function
+
+    ''' <summary>
+    ''' Переход из окна модуля в другой модуль, как в frmMainAdmin: права перечитываются, окно moduleForm скрывается.
+    ''' </summary>
+    Public Function LeaveModule(ByVal moduleForm As Form, ByVal moduleName As String, ByVal allowed As Boolean) As Boolean
+        If Not allowed Then
+            MsgBox("У Вас отсутствуют права, необходимые для запуска модуля.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
+            Return False
+        End If
+        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Getting Rules" & vbNewLine, System.Text.Encoding.UTF8)
+        SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
+        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Hide " & moduleName & " Main Form" & vbNewLine, System.Text.Encoding.UTF8)
+        moduleForm.Hide()
+        Return True
+    End Function
 End Module

@@ -72,39 +72,24 @@ Public Class frmMainFinances
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Переход в другой модуль, как в frmMainAdmin: права перечитываются, это окно скрывается.
-    ''' </summary>
-    Private Function LeaveModule(ByVal allowed As Boolean) As Boolean
-        If Not allowed Then
-            MsgBox("У Вас отсутствуют права, необходимые для запуска модуля.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
-            Return False
-        End If
-        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Getting Rules" & vbNewLine, Encoding.UTF8)
-        SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
-        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Hide Finance Main Form" & vbNewLine, Encoding.UTF8)
-        Me.Hide()
-        Return True
-    End Function
-
     Private Sub ПродажиToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ПродажиToolStripMenuItem.Click
-        If LeaveModule(myRules.Sells) Then frmMain.Dispose() : frmMain.Show()
+        If LeaveModule(Me, "Finance", myRules.Sells) Then frmMain.Dispose() : frmMain.Show()
     End Sub
 
     Private Sub СкладToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles СкладToolStripMenuItem.Click
-        If LeaveModule(myRules.Store) Then frmMainStore.Dispose() : frmMainStore.Show()
+        If LeaveModule(Me, "Finance", myRules.Store) Then frmMainStore.Dispose() : frmMainStore.Show()
     End Sub
 
     Private Sub АукционыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles АукционыToolStripMenuItem.Click
-        If LeaveModule(myRules.Auctions) Then frmMainAuctions.Dispose() : frmMainAuctions.Show()
+        If LeaveModule(Me, "Finance", myRules.Auctions) Then frmMainAuctions.Dispose() : frmMainAuctions.Show()
     End Sub
 
     Private Sub СтатистикаToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles СтатистикаToolStripMenuItem.Click
-        If LeaveModule(myRules.Statistic) Then frmMainStatistic.Dispose() : frmMainStatistic.Show()
+        If LeaveModule(Me, "Finance", myRules.Statistic) Then frmMainStatistic.Dispose() : frmMainStatistic.Show()
     End Sub
 
     Private Sub АдминистрированиеToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles АдминистрированиеToolStripMenuItem.Click
-        If LeaveModule(myRules.Administrator) Then frmMainAdmin.Dispose() : frmMainAdmin.Show()
+        If LeaveModule(Me, "Finance", myRules.Administrator) Then frmMainAdmin.Dispose() : frmMainAdmin.Show()
     End Sub
 
 End Class

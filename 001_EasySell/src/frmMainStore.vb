@@ -191,39 +191,24 @@ Public Class frmMainStore
         Me.Close()
     End Sub
 
-    ''' <summary>
-    ''' Переход в другой модуль, как в frmMainAdmin: права перечитываются, это окно скрывается.
-    ''' </summary>
-    Private Function LeaveModule(ByVal allowed As Boolean) As Boolean
-        If Not allowed Then
-            MsgBox("У Вас отсутствуют права, необходимые для запуска модуля.", MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly)
-            Return False
-        End If
-        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Getting Rules" & vbNewLine, Encoding.UTF8)
-        SendCommand("SELECT * FROM Rules WHERE Login='" & Replace(login, "'", "''") & "' AND Password='" & Replace(password, "'", "''") & "';")
-        File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] " & "Hide Store Main Form" & vbNewLine, Encoding.UTF8)
-        Me.Hide()
-        Return True
-    End Function
-
     Private Sub ПродажиToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ПродажиToolStripMenuItem.Click
-        If LeaveModule(myRules.Sells) Then frmMain.Dispose() : frmMain.Show()
+        If LeaveModule(Me, "Store", myRules.Sells) Then frmMain.Dispose() : frmMain.Show()
     End Sub
 
     Private Sub АукционыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles АукционыToolStripMenuItem.Click
-        If LeaveModule(myRules.Auctions) Then frmMainAuctions.Dispose() : frmMainAuctions.Show()
+        If LeaveModule(Me, "Store", myRules.Auctions) Then frmMainAuctions.Dispose() : frmMainAuctions.Show()
     End Sub
 
     Private Sub СтатистикаToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles СтатистикаToolStripMenuItem.Click
-        If LeaveModule(myRules.Statistic) Then frmMainStatistic.Dispose() : frmMainStatistic.Show()
+        If LeaveModule(Me, "Store", myRules.Statistic) Then frmMainStatistic.Dispose() : frmMainStatistic.Show()
     End Sub
 
     Private Sub ФинансыToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ФинансыToolStripMenuItem.Click
-        If LeaveModule(myRules.Finances) Then frmMainFinances.Dispose() : frmMainFinances.Show()
+        If LeaveModule(Me, "Store", myRules.Finances) Then frmMainFinances.Dispose() : frmMainFinances.Show()
     End Sub
 
     Private Sub АдминистрированиеToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles АдминистрированиеToolStripMenuItem.Click
-        If LeaveModule(myRules.Administrator) Then frmMainAdmin.Dispose() : frmMainAdmin.Show()
+        If LeaveModule(Me, "Store", myRules.Administrator) Then frmMainAdmin.Dispose() : frmMainAdmin.Show()
     End Sub
 
 End Class
