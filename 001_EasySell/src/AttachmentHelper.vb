@@ -3,14 +3,14 @@ Imports System.Net.Mail
 Namespace Global.AttHelper
 
     ''' <summary>
-    ''' Вложения для писем рассылки (MainProcedures.SendMail).
+    ''' Attachments for mailing letters (MainProcedures.SendMail).
     ''' </summary>
     Public Class AttachmentHelper
 
         ''' <summary>
-        ''' Создает вложение из файла attachmentFile. В письме оно называется displayName
-        ''' (имя в UTF-8, чтобы русские имена файлов не портились) и передается в кодировке
-        ''' transferEncoding. Если файла нет, исключение уходит вызывающему.
+        ''' Creates an attachment from the file attachmentFile. In the letter it is named displayName
+        ''' (name in UTF-8 so that Russian file names are not garbled) and is sent in the transfer encoding
+        ''' transferEncoding. If the file is missing, the exception goes to the caller.
         ''' </summary>
         Public Shared Function CreateAttachment(ByVal attachmentFile As String, ByVal displayName As String, ByVal transferEncoding As System.Net.Mime.TransferEncoding) As Attachment
             Dim attachment As New Attachment(attachmentFile)

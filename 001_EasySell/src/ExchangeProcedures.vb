@@ -4,7 +4,7 @@ Imports EasySell.EasySellWCFService
 Module ExchangeProcedures
 #Region "Параметры"
     Dim wait As Boolean = False
-    'Номер последнего запроса: окно прогресса ждет только свой запрос
+    'Number of the latest request: the progress window waits only for its own request
     Dim request As Integer = 0
 #End Region
     ''' <summary>
@@ -24,7 +24,7 @@ Module ExchangeProcedures
             End If
             My.Application.DoEvents()
         End While
-        'Окно этого потока есть, только если оно было показано: новое окно в чужом потоке роняет GDI+ под Mono
+        'This thread has the window only if it was shown: a new window on another thread crashes GDI+ under Mono
         If flag Then
             frmDataProgress.Hide()
             frmDataProgress.Close()

@@ -1,7 +1,7 @@
 ''' <summary>
-''' Сортировка колонки ListView с датами (Tag колонки = "Date") по возрастанию или по убыванию.
-''' Используется в frmMain.SortMyListView (frmMain.4.vb). Устроена так же, как ListViewStringSort
-''' и ListViewNumericSort (ListviewSorter.vb); SortOrder здесь - System.Windows.Forms.SortOrder.
+''' Sorts a ListView column of dates (column Tag = "Date") in ascending or descending order.
+''' Used in frmMain.SortMyListView (frmMain.4.vb). Built the same way as ListViewStringSort
+''' and ListViewNumericSort (ListviewSorter.vb); SortOrder here is System.Windows.Forms.SortOrder.
 ''' </summary>
 Public Class ListViewDateSort
     Implements IComparer
@@ -40,7 +40,7 @@ Public Class ListViewDateSort
         Return Result
     End Function
 
-    ' Пустой текст или текст, который не является датой, встает перед всеми датами
+    ' Empty text, or text that is not a date, sorts before all dates
     Private Function TextToDate(ByVal text As String) As Date
         Dim value As Date
         If Date.TryParse(text, value) Then Return value

@@ -444,7 +444,7 @@ ttt:
         For Each i As Integer In frmMain.lstOrganizationCards.SelectedIndices
             Dim ID As Integer = GetCardIndexByCardID(frmMain.lstOrganizationCards.Items(i).SubItems(0).Text)
             selectedOrganizationID = myCards(ID).ID
-            'Вложения карточки загружаются и открываются по myCards(selectedCardIndex)
+            'The card's attachments are loaded and opened through myCards(selectedCardIndex)
             selectedCardIndex = ID
             With frmOrganizationCard
                 .txtOrganization.Text = myCards(ID).Organization
@@ -756,7 +756,7 @@ ttt:
     End Function
 
     ''' <summary>
-    ''' Переход из окна модуля в другой модуль, как в frmMainAdmin: права перечитываются, окно moduleForm скрывается.
+    ''' Moves from a module window to another module, as in frmMainAdmin: rights are re-read, the moduleForm window is hidden.
     ''' </summary>
     Public Function LeaveModule(ByVal moduleForm As Form, ByVal moduleName As String, ByVal allowed As Boolean) As Boolean
         If Not allowed Then

@@ -37,7 +37,7 @@ Public Class EAGoogleImage
 
     Public Sub SearchImages()
         Try
-            ' Картинка прошлого поиска не должна остаться, если этот поиск ничего не найдет.
+            ' The previous search's picture must not remain if this search finds nothing.
             LoadedImage = ""
             PictureBox1.Image = Nothing
             If String.IsNullOrEmpty(_searchstring) Then

@@ -1,5 +1,5 @@
 ''' <summary>
-''' О программе. Открывается из frmMain и frmMainAdmin (ShowDialog).
+''' About the program. Opened from frmMain and frmMainAdmin (ShowDialog).
 ''' </summary>
 Public Class frmAbout
 

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Активация лицензии. Открывается из frmMain, frmMainAdmin и frmMainPriceLists (ShowDialog),
-''' когда нет файла лицензии; CheckBox1 = продолжить в демонстрационном режиме.
+''' License activation. Opened from frmMain, frmMainAdmin and frmMainPriceLists (ShowDialog)
+''' when there is no license file; CheckBox1 = continue in demo mode.
 ''' </summary>
 Public Class frmActivation
 
@@ -12,7 +12,7 @@ Public Class frmActivation
     Private Sub btnActivate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnActivate.Click
         EmailLic = txtEmail.Text.Trim()
         SaveSetting("EasySell - ObvoRia", "Interface", "E-mail", EmailLic)
-        'Ключ сохраняется только если он подходит к этому компьютеру и адресу
+        'The key is saved only if it fits this computer and e-mail address
         If isLicensed(txtKey.Text.Trim()) = 0 Then
             System.IO.File.WriteAllText(appPath & "\lic", txtKey.Text.Trim())
             MsgBox("Лицензия активирована. Перезапустите приложение.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly)

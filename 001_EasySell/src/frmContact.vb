@@ -22,7 +22,7 @@ Public Class frmContact
         ' strings; any other caption saves nothing, yet the form still closes.
         If Me.Text = "Новый контакт" Then
             AddContactToDataBase(newContact)
-            'Заново читаем контакты, чтобы новый получил свой ID из базы
+            'Re-read the contacts so that the new one gets its ID from the database
             myContacts.Clear()
             SendCommand("SELECT * FROM Contacts;")
             RefreshContactList(selectedOrganizationID)

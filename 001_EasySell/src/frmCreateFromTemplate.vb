@@ -1,11 +1,11 @@
 ''' <summary>
-''' Выбор начального содержимого нового шаблона письма. Открывается из frmTemplateDesigner (ShowDialog);
-''' выбранное начало пишется прямо в редактор и просмотр frmTemplateDesigner.
+''' Choice of the starting content of a new mail template. Opened from frmTemplateDesigner (ShowDialog);
+''' the chosen start is written straight into frmTemplateDesigner's editor and preview.
 ''' </summary>
 Public Class frmCreateFromTemplate
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        Dim template As String = "" ' Пустой шаблон
+        Dim template As String = "" ' Empty template
         If rbSimple.Checked Then
             template = My.Resources.HTMLSimpleTemplate
         ElseIf rbStrict.Checked Then
@@ -17,7 +17,7 @@ Public Class frmCreateFromTemplate
     End Sub
 
     Private Sub btnCancel_Click(sender As Object, e As EventArgs) Handles btnCancel.Click
-        'Редактор остается пустым
+        'The editor stays empty
         Me.Close()
     End Sub
 End Class

@@ -235,7 +235,7 @@ Public Class frmGood
             For Each i As Integer In lstAttachments.SelectedIndices
                 Dim loadSuccess As Boolean = FileTransferProcedures.DownloadImage(selectedGoodID, lstAttachments.Items(i).SubItems(1).Text)
                 If loadSuccess Then
-                    ' Под Mono libgdiplus не открывает путь с "\" (MONO_IOMAP действует только в .NET), поэтому файл читается через File.
+                    ' Under Mono libgdiplus does not open a path with "\" (MONO_IOMAP works only in .NET), so the file is read through File.
                     PictureBox1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(appPath & "\Images\" & selectedGoodID.ToString & "_" & lstAttachments.Items(i).SubItems(1).Text)))
                 End If
             Next

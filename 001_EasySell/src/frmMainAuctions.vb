@@ -1,6 +1,6 @@
 ''' <summary>
-''' Модуль "Аукционы": список тендеров. Открывается из frmMain и frmMainAdmin (Dispose, Show);
-''' lstTenders и lblTenderCounter заполняет GetTenders (PublicVariables.vb).
+''' "Аукционы" (Auctions) module: tender list. Opened from frmMain and frmMainAdmin (Dispose, Show);
+''' GetTenders (PublicVariables.vb) fills lstTenders and lblTenderCounter.
 ''' </summary>
 Public Class frmMainAuctions
 
@@ -21,7 +21,7 @@ Public Class frmMainAuctions
     End Sub
 
     ''' <summary>
-    ''' Загружает страницу currentPage с отбором filter; GetTenders не ловит ошибок сети.
+    ''' Loads page currentPage filtered by filter; GetTenders does not catch network errors.
     ''' </summary>
     Private Sub RefreshTenders()
         Try
@@ -34,7 +34,7 @@ Public Class frmMainAuctions
     End Sub
 
     ''' <summary>
-    ''' Число страниц - после "/" в lblTenderCounter (его пишет GetTenders).
+    ''' Page count: the part after "/" in lblTenderCounter (GetTenders writes it).
     ''' </summary>
     Private Function PageCount() As Integer
         Return Val(Mid(lblTenderCounter.Text, InStr(lblTenderCounter.Text, "/") + 1))
@@ -69,7 +69,7 @@ Public Class frmMainAuctions
     End Sub
 
     ''' <summary>
-    ''' Открывает страницу тендера (только адреса http и https).
+    ''' Opens the tender's page (http and https addresses only).
     ''' </summary>
     Private Sub lstTenders_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstTenders.DoubleClick
         On Error Resume Next

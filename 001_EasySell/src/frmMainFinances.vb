@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Text
 
 ''' <summary>
-''' Модуль "Финансы". Открывается из frmMain и frmMainAdmin (Dispose, Show);
-''' ListView3 (выручка по филиалам) заполняет frmRangeFinance, ListView2 (вознаграждение сотрудников) - frmRangeReward.
+''' "Финансы" (Finances) module. Opened from frmMain and frmMainAdmin (Dispose, Show);
+''' frmRangeFinance fills ListView3 (revenue by branch), frmRangeReward fills ListView2 (staff rewards).
 ''' </summary>
 Public Class frmMainFinances
 
@@ -37,10 +37,10 @@ Public Class frmMainFinances
         Me.Text &= " [" & serverName & "]"
         Me.Text &= String.Format(". Версия {0}.{1:00}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
 
-        'Диапазон по умолчанию, как в frmMain: последние 30 дней (его показывают frmRangeFinance и frmRangeReward)
+        'Default range, as in frmMain: the last 30 days (frmRangeFinance and frmRangeReward show it)
         rangeStart = Today.AddDays(-30)
         rangeEnd = Today.AddDays(1).AddSeconds(-1)
-        'Сотрудники, их вознаграждения и услуги (вознаграждение за услугу ищется по ее имени)
+        'Staff, their rewards and the services (a service's reward is looked up by the service name)
         RefreshStores()
         RefreshStaff()
         RefreshStaffReward()

@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Text
 
 ''' <summary>
-''' Модуль "Статистика": 9 диаграмм. Открывается из frmMain и frmMainAdmin (Dispose, Show);
-''' диаграммы заполняет Module Charts (charts.vb).
+''' "Статистика" (Statistic) module: 9 charts. Opened from frmMain and frmMainAdmin (Dispose, Show);
+''' Module Charts (charts.vb) fills the charts.
 ''' </summary>
 Public Class frmMainStatistic
 
@@ -37,17 +37,17 @@ Public Class frmMainStatistic
         Me.Text &= " [" & serverName & "]"
         Me.Text &= String.Format(". Версия {0}.{1:00}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
 
-        'Диапазон по умолчанию, как в frmMain: последние 30 дней
+        'Default range, as in frmMain: the last 30 days
         dtpStart.Value = Today.AddDays(-30)
         dtpEnd.Value = Today
         btnRefresh_Click(sender, e)
     End Sub
 
     Private Sub btnRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRefresh.Click
-        'Диапазон целыми днями: продажи отбираются еще и на клиенте по rangeStart..rangeEnd
+        'Range in whole days: sales are also filtered on the client by rangeStart..rangeEnd
         rangeStart = dtpStart.Value.Date
         rangeEnd = dtpEnd.Value.Date.AddDays(1).AddSeconds(-1)
-        'Карточки и контакты нужны диаграммам по группам и для имен покупателей
+        'The charts by group and the buyers' names need the cards and contacts
         myContacts.Clear()
         SendCommand("SELECT * FROM Contacts;")
         myCards.Clear()

@@ -2,8 +2,8 @@ Imports System.IO
 Imports System.Text
 
 ''' <summary>
-''' Модуль "Склад": список товаров. Открывается из frmMain и frmMainAdmin (Dispose, Show);
-''' lstGoods заполняет ParseDataSet (ExchangeProcedures.vb), txtSearchGoods показывает строку поиска.
+''' "Склад" (Store) module: goods list. Opened from frmMain and frmMainAdmin (Dispose, Show);
+''' ParseDataSet (ExchangeProcedures.vb) fills lstGoods, txtSearchGoods shows the search string.
 ''' </summary>
 Public Class frmMainStore
 
@@ -37,7 +37,7 @@ Public Class frmMainStore
         Me.Text &= " [" & serverName & "]"
         Me.Text &= String.Format(". Версия {0}.{1:00}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor)
 
-        'Группы и филиалы для карточки товара, реквизиты организации для ценников
+        'Groups and branches for the good's card, company details for the price tags
         RefreshTypes()
         RefreshStores()
         SendCommand("SELECT * FROM OrganizationCredits;")
@@ -110,7 +110,7 @@ Public Class frmMainStore
                         .cmbStore.SelectedItem = good.Store
                         .txtArtikel.Text = good.Artikel
                         .txtDescription.Text = good.Description
-                        'Изображения: пары "дата#имя#", как их пишет frmGood
+                        'Images: "date#name#" pairs, as frmGood writes them
                         Dim attachments() As String = Split(good.Attachment, "#")
                         For k As Integer = 0 To UBound(attachments) - 1 Step 2
                             If Not attachments(k) = "" Then
@@ -126,7 +126,7 @@ Public Class frmMainStore
                 End If
             Next
         Next
-        'frmGood меняет базу и myGoods, но не строки списка
+        'frmGood changes the database and myGoods, but not the list's rows
         RefreshGoodList()
     End Sub
 

@@ -1,12 +1,12 @@
 Imports System.Data.SQLite
 ''' <summary>
-''' Перенос выделенных задач frmMain.lstTasks на другое время. Открывается из frmMain (ShowDialog).
+''' Moves the selected tasks of frmMain.lstTasks to another time. Opened from frmMain (ShowDialog).
 ''' </summary>
 Public Class frmMoveTask
 
     Private Sub frmMoveTask_VisibleChanged(sender As Object, e As System.EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
-        'Начинаем со срока первой выделенной задачи (часть после "#")
+        'Start from the due time of the first selected task (the part after "#")
         For Each i As Integer In frmMain.lstTasks.SelectedIndices
             Dim due As Date = CDate(Split(CStr(frmMain.lstTasks.Items(i).Tag), "#")(1))
             dtpDate.Value = due
@@ -34,7 +34,7 @@ Public Class frmMoveTask
             mySQLiteCommand.Dispose()
             mySQLiteConnection.Close()
 
-            'Списки задач на сегодня и напоминаний вызывающая форма пересчитывает из myTasks
+            'The calling form recalculates the lists of today's tasks and reminders from myTasks
             For Each t As task In myTasks
                 If t.ID = taskID AndAlso t.DateTime = oldDateTime Then t.DateTime = newDateTime
             Next

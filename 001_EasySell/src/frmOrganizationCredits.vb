@@ -1,9 +1,9 @@
 ''' <summary>
-''' Реквизиты своей организации (myOrganizationCredits). Открывается из frmMainAdmin (ShowDialog).
+''' Own company's details (myOrganizationCredits). Opened from frmMainAdmin (ShowDialog).
 ''' </summary>
 Public Class frmOrganizationCredits
 
-    'Окно не уничтожается между вызовами, поэтому реквизиты перечитываются с сервера при каждом показе
+    'The window is not destroyed between calls, so the details are re-read from the server on each show
     Private Sub frmOrganizationCredits_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
         If myOrganizationCredits Is Nothing Then myOrganizationCredits = New organizationCredits
@@ -47,7 +47,7 @@ Public Class frmOrganizationCredits
             .SWIFT = txtSWIFT.Text
             .IBAN = txtIBAN.Text
 
-            'Реквизиты хранятся одной строкой в порядке чтения ParseDataSet; НДС - в формате текущей культуры, как его читает ParseDataSet
+            'The details are stored as one row in ParseDataSet's read order; VAT in the current culture's format, as ParseDataSet reads it
             SendCommand("DELETE FROM OrganizationCredits;INSERT INTO OrganizationCredits VALUES ('" &
                         SqlText(.OfficialName) & "', '" & SqlText(.TradeName) & "', '" &
                         SqlText(.Bank) & "', '" & SqlText(.BankKPP) & "', '" & SqlText(.BankBIK) & "', '" &

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Диапазон дат для списка продаж товаров (frmMain). Открывается из frmMain (ShowDialog).
+''' Date range for the goods sales list (frmMain). Opened from frmMain (ShowDialog).
 ''' </summary>
 Public Class frmRange
 
@@ -14,7 +14,7 @@ Public Class frmRange
     End Sub
 
     Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
-        'Запоминаем выбранный диапазон целыми днями: список продаж отбирается по нему и на клиенте
+        'Remember the chosen range in whole days: the sales list is filtered by it on the client too
         rangeStart = dtpStart.Value.Date
         rangeEnd = dtpEnd.Value.Date.AddDays(1).AddSeconds(-1)
         RefreshSellListWithRange(rangeStart.ToString("yyyyMMdd"), rangeEnd.ToString("yyyyMMdd"))

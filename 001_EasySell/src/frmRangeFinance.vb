@@ -15,7 +15,7 @@ Public Class frmRangeFinance
         rangeEnd = dtpEnd.Value 'Запоминаем выбранный диапазон
 
         Dim selectedStores As String = GetSetting("EasySell - ObvoRia", "Settings", "SelectedStores") 'Загружаем выбранные магазины
-        If String.IsNullOrWhiteSpace(selectedStores) Then 'Не выбраны - все филиалы, как в RefreshGoodList
+        If String.IsNullOrWhiteSpace(selectedStores) Then 'None selected - all branches, as in RefreshGoodList
             For Each s As store In myStores
                 selectedStores &= s.Name & "#"
             Next
@@ -37,7 +37,7 @@ Public Class frmRangeFinance
         If Not String.IsNullOrWhiteSpace(selectedStores) Then
             Dim priceTotal, costTotal As Decimal
             For i = 0 To UBound(stores)
-                If String.IsNullOrWhiteSpace(stores(i)) Then Continue For 'пустой элемент после последнего "#"
+                If String.IsNullOrWhiteSpace(stores(i)) Then Continue For 'empty element after the last "#"
                 priceTotal = 0
                 costTotal = 0
                 For j = 0 To mySells.Count - 1

@@ -24,7 +24,7 @@ Public Class frmResources
             sv = Nothing
         Next
 
-        'Количества ресурсов, которые у услуги уже есть (tempResources: ID<RESITEM>название<RESITEM>количество<RESITEM>Товар|Услуга<RESROW>)
+        'Quantities of the resources the service already has (tempResources: ID<RESITEM>name<RESITEM>quantity<RESITEM>"Товар"|"Услуга"<RESROW>)
         For Each resRow As String In Split(tempResources, "<RESROW>")
             Dim resItem() As String = Split(resRow, "<RESITEM>")
             If resItem.Length < 4 Then Continue For

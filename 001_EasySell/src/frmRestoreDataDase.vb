@@ -43,7 +43,7 @@ Public Class frmRestoreDataDase
             If result = MsgBoxResult.Yes Then
                 Dim _result As String
 
-                'Текущая база не удаляется заранее: RestoreDataBase заменяет ее копией, только если копию удалось прочитать
+                'The current database is not deleted beforehand: RestoreDataBase replaces it with the copy only if the copy could be read
                 Dim binding2 As New BasicHttpBinding()
                 binding2.Security.Mode = BasicHttpSecurityMode.None
                 'Устанавливаем максимальный размер принимаемого сообщения (в байтах)

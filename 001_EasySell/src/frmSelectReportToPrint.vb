@@ -1,16 +1,16 @@
 ''' <summary>
-''' Выбор отчета для печати или просмотра. Открывается из frmMain (ShowDialog);
-''' вызывающий задает lstReports.Tag (Cards, PrivatePersonCards, Sells, Services, ServiceSells, Tasks; Goods - frmMainStore) и isPrintNeeded.
+''' Choice of a report to print or preview. Opened from frmMain (ShowDialog);
+''' the caller sets lstReports.Tag (Cards, PrivatePersonCards, Sells, Services, ServiceSells, Tasks; Goods - frmMainStore) and isPrintNeeded.
 ''' </summary>
 Public Class frmSelectReportToPrint
 
-    'Окно не уничтожается между показами, поэтому список строится заново при каждом показе
+    'The window is not destroyed between shows, so the list is rebuilt on each show
     Private Sub frmSelectReportToPrint_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
 
-        'Стандартные отчеты (Reports) для списка вызывающего окна: наименование, имя файла
+        'Standard reports (Reports) for the calling window's list: name, file name
         Dim reports() As String = {}
-        'Типы моих отчетов (MyReports\*.type, их пишет frmReportWizard) для этого списка
+        'Types of my reports (MyReports\*.type, written by frmReportWizard) for this list
         Dim myTypes() As String = {}
         Select Case lstReports.Tag
             Case "Cards"
@@ -40,7 +40,7 @@ Public Class frmSelectReportToPrint
             lstReports.Items.Add(reports(i)).SubItems.Add(reports(i + 1))
         Next
 
-        'Мои отчеты нужного типа; отчеты по сотрудникам и скидкам не зависят от выделения и доступны везде
+        'My reports of the right type; the staff and discount reports do not depend on the selection and are available everywhere
         If My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath & "\MyReports") Then
             For Each TypePath As String In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath & "\MyReports", FileIO.SearchOption.SearchTopLevelOnly, "*.type")
                 Dim myType As String = System.IO.File.ReadAllText(TypePath)
@@ -57,7 +57,7 @@ Public Class frmSelectReportToPrint
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        'Окно скрывается на время просмотра или печати
+        'The window is hidden during preview or printing
         For Each item As ListViewItem In lstReports.SelectedItems
             Me.Hide()
             If item.Tag = "MyReports" Then

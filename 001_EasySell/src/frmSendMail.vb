@@ -1,13 +1,13 @@
 ''' <summary>
-''' Рассылка писем контактам выбранных карточек. Открывается из frmMain (ShowDialog);
-''' перед показом вызывающий сбрасывает CheckBox1, TabControl1.SelectedIndex и WebBrowser1.DocumentText.
-''' Получателей и теги письма заполняет SendMails (MainProcedures).
+''' Mailing letters to the contacts of the selected cards. Opened from frmMain (ShowDialog);
+''' before showing it the caller resets CheckBox1, TabControl1.SelectedIndex and WebBrowser1.DocumentText.
+''' SendMails (MainProcedures) fills in the recipients and the letter's tags.
 ''' </summary>
 Public Class frmSendMail
 
     Private Sub frmSendMail_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
-        'Список шаблонов перечитываем при каждом показе: их создают в редакторе шаблонов писем
+        'Re-read the template list on each show: templates are created in the mail template editor
         If (Not My.Computer.FileSystem.DirectoryExists(My.Application.Info.DirectoryPath & "\MyTemplates")) Then
             My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\MyTemplates")
         End If
@@ -23,7 +23,7 @@ Public Class frmSendMail
     End Sub
 
     ''' <summary>
-    ''' Шаблон письма: выбранный файл из MyTemplates или, без шаблона, только текст письма.
+    ''' Letter template: the selected file from MyTemplates or, without a template, just the letter text.
     ''' </summary>
     Private Function GetTemplate() As String
         If CheckBox1.Checked And cmbTemplate.SelectedIndex <> -1 Then
@@ -33,7 +33,7 @@ Public Class frmSendMail
     End Function
 
     Private Sub TabControl1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl1.SelectedIndexChanged
-        'Просмотр письма: шаблон с текстом письма, теги получателя остаются как есть
+        'Letter preview: the template with the letter text; the recipient's tags stay as they are
         If TabControl1.SelectedIndex = 1 Then
             WebBrowser1.DocumentText = GetTemplate().Replace("[Content]", txtText.Text)
         End If

@@ -1,8 +1,8 @@
 ''' <summary>
-''' Рассылка SMS контактам выбранных карточек frmMain. Открывается из frmMain (ShowDialog).
-''' Сообщения уходят через SMS-шлюз из настроек (SMSGate: Use и String). Строка доступа к шлюзу -
-''' его HTTP-адрес вместе с учетными данными, в котором [PHONE] и [TEXT] заменяются номером и текстом;
-''' на каждый номер - один запрос.
+''' SMS mailing to the contacts of the selected frmMain cards. Opened from frmMain (ShowDialog).
+''' Messages go through the SMS gateway from the settings (SMSGate: Use and String). The gateway access string is
+''' its HTTP address with the credentials, in which [PHONE] and [TEXT] are replaced by the number and text;
+''' one request per number.
 ''' </summary>
 Public Class frmSendSMS
 
@@ -12,7 +12,7 @@ Public Class frmSendSMS
             Exit Sub
         End If
 
-        'Карточки выбираются так же, как для рассылки писем (SendMails)
+        'Cards are chosen the same way as for mailing letters (SendMails)
         Dim lstCards As ListView = Nothing
         Select Case frmMain.TabControl1.SelectedIndex
             Case 0

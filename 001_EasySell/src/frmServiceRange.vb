@@ -1,5 +1,5 @@
 ''' <summary>
-''' Диапазон дат для списка продаж услуг (frmMain). Открывается из frmMain (ShowDialog).
+''' Date range for the service sales list (frmMain). Opened from frmMain (ShowDialog).
 ''' </summary>
 Public Class frmServiceRange
 
@@ -14,7 +14,7 @@ Public Class frmServiceRange
     End Sub
 
     Private Sub btnOK_Click(sender As System.Object, e As System.EventArgs) Handles btnOK.Click
-        'Запоминаем выбранный диапазон целыми днями: список продаж услуг отбирается по нему и на клиенте
+        'Remember the chosen range in whole days: the service sales list is filtered by it on the client too
         rangeStart = dtpStart.Value.Date
         rangeEnd = dtpEnd.Value.Date.AddDays(1).AddSeconds(-1)
         RefreshServiceSellListWithRange(rangeStart.ToString("yyyyMMdd"), rangeEnd.ToString("yyyyMMdd"))

@@ -1,11 +1,11 @@
 ''' <summary>
-''' Настройки программы. Открывается из frmMain и frmMainAdmin (ShowDialog).
+''' Program settings. Opened from frmMain and frmMainAdmin (ShowDialog).
 ''' </summary>
 Public Class frmSettings
 
     Private Sub frmSettings_VisibleChanged(sender As Object, e As System.EventArgs) Handles Me.VisibleChanged
         If Not Me.Visible Then Exit Sub
-        'Вносим сохраненные настройки (те же значения по умолчанию, что в LoadSettings)
+        'Fill in the saved settings (the same defaults as in LoadSettings)
         nudFirstRemind.Value = Val(GetSetting("EasySell - ObvoRia", "Interface", "FirstRemind", "180"))
         nudSecondRemind.Value = Val(GetSetting("EasySell - ObvoRia", "Interface", "SecondRemind", "120"))
         nudThirdRemind.Value = Val(GetSetting("EasySell - ObvoRia", "Interface", "ThirdRemind", "60"))
@@ -40,7 +40,7 @@ Public Class frmSettings
         SaveSetting("EasySell - ObvoRia", "Limitation", "Rows", chkLimitRows.Checked.ToString)
         SaveSetting("EasySell - ObvoRia", "Limitation", "RowsAmount", nudRowsAmount.Value.ToString)
 
-        'Новые значения действуют сразу
+        'The new values take effect at once
         LoadSettings()
         Me.Close()
     End Sub

@@ -2,13 +2,13 @@ Imports System.IO
 Imports System.Text
 
 ''' <summary>
-''' Главная форма приложения (MainForm в My/MyApplication.Designer.vb): пока скрыта, работают окна модулей.
-''' Закрывается из frmMain, frmMainAdmin и frmMainPriceLists (frmStartUp.Close()), что завершает приложение.
+''' The application's main form (MainForm in My/MyApplication.Designer.vb): while it is hidden, the module windows work.
+''' Closed from frmMain, frmMainAdmin and frmMainPriceLists (frmStartUp.Close()), which ends the application.
 ''' </summary>
 Public Class frmStartUp
 
     Private Sub frmStartUp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        'Папка данных приложения и общие списки, которые используют окна модулей
+        'Application data folder and the shared lists that the module windows use
         My.Computer.FileSystem.CreateDirectory(appPath)
         myOrganizationCredits = New organizationCredits
         myCards = New List(Of card)
@@ -31,7 +31,7 @@ Public Class frmStartUp
         myDiscounts = New List(Of discounts)
         TenderObjects.myTenders = New List(Of TenderObjects.tender)
 
-        'Последнее подключение
+        'Last connection
         txtServerIP.Text = GetSetting("EasySell - ObvoRia", "Connection", "ServerIP", "")
         txtPort.Text = GetSetting("EasySell - ObvoRia", "Connection", "Port", "7832")
         txtServerName.Text = GetSetting("EasySell - ObvoRia", "Connection", "ServerName", "EasySellWCFService")

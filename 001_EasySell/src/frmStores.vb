@@ -1,5 +1,5 @@
 ''' <summary>
-''' Список филиалов. Открывается из frmMainAdmin (ShowDialog).
+''' Branch list. Opened from frmMainAdmin (ShowDialog).
 ''' </summary>
 Public Class frmStores
 
@@ -12,7 +12,7 @@ Public Class frmStores
         Me.WizardPages1.SelectedIndex = 1
     End Sub
 
-    'Окно не уничтожается между вызовами, поэтому список перечитывается при каждом показе
+    'The window is not destroyed between calls, so the list is re-read on each show
     Private Sub frmStores_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
         If Me.Visible Then
             Me.WizardPages1.SelectedIndex = 0
@@ -20,7 +20,7 @@ Public Class frmStores
         End If
     End Sub
 
-    'Перечитывает филиалы с сервера (RefreshStores) и заполняет список
+    'Re-reads the branches from the server (RefreshStores) and fills the list
     Private Sub FillStoreList()
         RefreshStores()
         Me.lstStores.Items.Clear()
@@ -37,7 +37,7 @@ Public Class frmStores
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        'На странице ввода ОК сохраняет филиал и возвращает к списку, на странице списка - закрывает окно
+        'On the input page OK saves the branch and returns to the list; on the list page it closes the window
         If Me.WizardPages1.SelectedIndex = 1 Then
             Dim oneStore As New store
             With oneStore

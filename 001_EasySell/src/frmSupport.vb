@@ -42,7 +42,7 @@ Public Class frmSupport
         End If
 
         Dim message As String = ""
-        ' Отправка идет в SendProblemDescription.ashx, обновление переписки - в GetMessage.ashx.
+        ' Sending goes to SendProblemDescription.ashx, refreshing the conversation to GetMessage.ashx.
         Dim strUri As String = URL & "/SupportService/SendProblemDescription.ashx?ClientID=" & My.Computer.Name & "|" & My.User.Name & _
                                                                                                                 "&NickName=" & Uri.EscapeDataString(txtNickName.Text) & _
                                                                                                                 "&Title=" & Uri.EscapeDataString(cmbTitle.Text) & _
@@ -64,7 +64,7 @@ Public Class frmSupport
         Do While (reader.Peek() >= 0)
             message = reader.ReadToEnd()
         Loop
-        ' Без закрытия ответа соединение не освобождается, и после двух запросов следующие ждут до тайм-аута.
+        ' Unless the response is closed, the connection is not released, and after two requests the next ones wait until timeout.
         response.Close()
         txtProblem.Text = ""
         ' Server markers: "[>]Hi[|][<]Hello" becomes two lines, "Я: Hi" and "Техническая
@@ -99,7 +99,7 @@ Public Class frmSupport
         Do While (reader.Peek() >= 0)
             message = reader.ReadToEnd()
         Loop
-        ' Без закрытия ответа соединение не освобождается, и после двух запросов следующие ждут до тайм-аута.
+        ' Unless the response is closed, the connection is not released, and after two requests the next ones wait until timeout.
         response.Close()
         txtProblem.Text = ""
         txtCorrespondence.Text = message.Replace("[|]", Chr(13) & Chr(10)).Replace("[>]", "Я: ").Replace("[<]", "Техническая поддержка: ")

@@ -1,6 +1,6 @@
 ''' <summary>
-''' Задачи выбранной карточки. Открывается из frmMain (ShowDialog);
-''' lstTasks заполняет RefreshTaskList (PublicVariables.vb).
+''' Tasks of the selected card. Opened from frmMain (ShowDialog);
+''' RefreshTaskList (PublicVariables.vb) fills lstTasks.
 ''' </summary>
 Public Class frmTasks
 
@@ -11,7 +11,7 @@ Public Class frmTasks
     End Sub
 
     Private Sub btnAdd_Click(sender As System.Object, e As System.EventArgs) Handles btnAdd.Click
-        'Срок записывается так же, как его пишет frmRemind: "дата время#дата время"
+        'The due time is written the way frmRemind writes it: "date time#date time"
         Dim due As Date = dtpDate.Value.Date + dtpTime.Value.TimeOfDay
         Dim newTask As New task
         With newTask
@@ -22,7 +22,7 @@ Public Class frmTasks
             .Remember = nudRemember.Value.ToString
             .Finished = False
         End With
-        'Список задач строится из myTasks, поэтому задача попадает туда до записи в базу
+        'The task list is built from myTasks, so the task goes there before it is written to the database
         myTasks.Add(newTask)
         AddTaskToDataBase(newTask)
     End Sub
@@ -30,7 +30,7 @@ Public Class frmTasks
     Private Sub btnDelete_Click(sender As System.Object, e As System.EventArgs) Handles btnDelete.Click
         DeleteTaskFromDataBase()
 
-        'DeleteTaskFromDataBase очищает myTasks: перечитываем задачи из локальной базы
+        'DeleteTaskFromDataBase clears myTasks: re-read the tasks from the local database
         myTasks.Clear()
         Dim sqlDataSet As New DataSet()
         Dim sqlDataAdapter As New Data.SQLite.SQLiteDataAdapter("SELECT * FROM Tasks;", "Data Source=" & appPath & "\sells.krm;")

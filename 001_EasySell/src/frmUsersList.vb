@@ -17,7 +17,7 @@ Public Class frmUsersList
     Private Sub RefreshUsersList()
         lstUsersList.Items.Clear()
         usersRules = New List(Of userRules)
-        'ParseDataSet записывает в myRules каждую строку Rules, поэтому права вошедшего пользователя сохраняем
+        'ParseDataSet writes every Rules row into myRules, so keep the logged-in user's rights
         Dim currentRules As clientRules = myRules
         SendCommand("SELECT * FROM Rules;")
         myRules = currentRules

@@ -1,7 +1,7 @@
-' Заглушка (stand-in) элемента диаграмм .NET Framework (System.Windows.Forms.DataVisualization.Charting),
-' который Mono не реализует (Chart.BeginInit бросает NotImplementedException). Здесь только те члены,
-' которые использует EasySell (charts.vb и frmMainStatistic.Designer.vb). Тип диаграммы там не задан,
-' поэтому ряды рисуются как у настоящего элемента по умолчанию: столбцами (GDI+), с заголовком и легендой.
+' Stand-in for the .NET Framework chart control (System.Windows.Forms.DataVisualization.Charting),
+' which Mono does not implement (Chart.BeginInit throws NotImplementedException). Only the members
+' that EasySell uses (charts.vb and frmMainStatistic.Designer.vb) are here. The chart type is not set there,
+' so series are drawn as the real control's default draws them: as columns (GDI+), with a title and legend.
 
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
@@ -9,7 +9,7 @@ Imports System.ComponentModel
 Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     ''' <summary>
-    ''' Диаграмма: ряды (Series) в области построения, заголовки и легенда.
+    ''' Chart: series (Series) in the plot area, titles and legend.
     ''' </summary>
     Public Class Chart
         Inherits Control
@@ -41,14 +41,14 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             Dim area As Rectangle = ClientRectangle
             area.Inflate(-4, -4)
 
-            'Заголовки сверху
+            'Titles at the top
             For Each t As Title In Titles
                 Dim h As Integer = CInt(g.MeasureString(t.Text, Font).Height)
                 TextRenderer.DrawText(g, t.Text, Font, New Rectangle(area.Left, area.Top, area.Width, h), ForeColor, TextFormatFlags.HorizontalCenter)
                 area = New Rectangle(area.Left, area.Top + h + 2, area.Width, area.Height - h - 2)
             Next
 
-            'Легенда справа: цвет и имя каждого ряда
+            'Legend on the right: the color and name of each series
             If Legends.Count > 0 AndAlso Series.Count > 0 Then
                 Dim w As Integer = 0
                 For Each s As Series In Series
@@ -66,7 +66,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                 area.Width -= w + 4
             End If
 
-            'Область построения: столбцы рядов, сгруппированные по номеру точки
+            'Plot area: the series' columns, grouped by point number
             If ChartAreas.Count = 0 OrElse area.Width < 10 OrElse area.Height < 10 Then Exit Sub
             g.DrawLine(Pens.Black, area.Left, area.Bottom, area.Right, area.Bottom)
             g.DrawLine(Pens.Black, area.Left, area.Top, area.Left, area.Bottom)
@@ -94,7 +94,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Class
 
     ''' <summary>
-    ''' Ряд данных: имя (в легенде) и точки.
+    ''' Data series: name (in the legend) and points.
     ''' </summary>
     Public Class Series
         Public Property Name As String
@@ -107,7 +107,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Class
 
     ''' <summary>
-    ''' Точка ряда: значения по оси Y.
+    ''' Series point: the Y values.
     ''' </summary>
     Public Class DataPoint
         Public Property YValues As Double()
@@ -127,7 +127,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Class
 
     ''' <summary>
-    ''' Коллекция элементов диаграммы; любое изменение перерисовывает диаграмму.
+    ''' Collection of chart elements; any change redraws the chart.
     ''' </summary>
     Public MustInherit Class ChartElementCollection(Of T)
         Inherits Collection(Of T)
@@ -163,7 +163,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         ''' <summary>
-        ''' Добавляет новый ряд с этим именем.
+        ''' Adds a new series with this name.
         ''' </summary>
         Public Overloads Function Add(name As String) As Series
             Dim s As New Series(Chart, name)
@@ -180,7 +180,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         End Sub
 
         ''' <summary>
-        ''' Добавляет точку с этими значениями по оси Y.
+        ''' Adds a point with these Y values.
         ''' </summary>
         Public Overloads Function Add(ParamArray y() As Double) As DataPoint
             Dim p As New DataPoint With {.YValues = y}

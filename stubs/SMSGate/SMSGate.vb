@@ -1,10 +1,10 @@
-' Заглушка (stand-in) SMS-шлюза: настоящий шлюз с этой машины недоступен. Принимает HTTP-запросы,
-' которые шлет frmSendSMS по строке доступа к шлюзу из настроек (SMSGate/String), например
+' Stand-in for the SMS gateway: the real gateway cannot be reached from this machine. Accepts the HTTP requests
+' that frmSendSMS sends by the gateway access string from the settings (SMSGate/String), for example
 '   http://127.0.0.1:8025/send?login=user&password=secret&phone=[PHONE]&text=[TEXT]
-' Каждое принятое сообщение дописывается в файл журнала строкой "номер<TAB>текст" (UTF-8),
-' ответ - "OK <порядковый номер сообщения>". Если заданы логин и пароль, запрос с другими
-' учетными данными отклоняется (403).
-' Запуск: mono SMSGate.exe <порт> <файл журнала> [<логин> <пароль>]
+' Each received message is appended to the log file as a line "number<TAB>text" (UTF-8),
+' the reply is "OK <message sequence number>". If a login and password are given, a request with other
+' credentials is refused (403).
+' Usage: mono SMSGate.exe <port> <log file> [<login> <password>]
 
 Imports System.Net
 Imports System.Text

@@ -1,14 +1,14 @@
-' Заглушка (stand-in) стороннего редактора кода FastColoredTextBox: этот продукт не отдает
-' ни один реестр пакетов. Здесь только те члены и события, которые использует EasySell
-' (frmTemplateDesigner). Это обычное многострочное текстовое поле; подсветка синтаксиса,
-' скобки и прочее оформление будут дописаны позже.
+' Stand-in for the third-party code editor FastColoredTextBox: no package registry
+' provides this product. Only the members and events that EasySell uses are here
+' (frmTemplateDesigner). It is a plain multiline text box; syntax highlighting,
+' brackets and other styling will be added later.
 
 Imports System.ComponentModel
 
 Namespace Global.FastColoredTextBoxNS
 
     ''' <summary>
-    ''' Язык подсветки синтаксиса.
+    ''' Syntax highlighting language.
     ''' </summary>
     Public Enum Language
         Custom
@@ -20,7 +20,7 @@ Namespace Global.FastColoredTextBoxNS
         Implements ISupportInitialize
 
         ''' <summary>
-        ''' Возникает один раз, когда элемент создан (как Load у UserControl).
+        ''' Raised once, when the control is created (like Load of a UserControl).
         ''' </summary>
         Public Event Load As EventHandler
 
@@ -30,11 +30,11 @@ Namespace Global.FastColoredTextBoxNS
             Me.WordWrap = False
             Me.AcceptsTab = True
             Me.AllowDrop = True
-            ' Длина текста не ограничена, как у настоящего редактора (картинки вставляются строкой base64)
+            ' Text length is not limited, as in the real editor (pictures are inserted as a base64 string)
             Me.MaxLength = Integer.MaxValue
         End Sub
 
-        ' Свойства оформления: пока только хранятся.
+        ' Styling properties: only stored for now.
         Public Property AutoScrollMinSize As Size
         Public Property BackBrush As Brush
         Public Property CommentPrefix As String
@@ -61,7 +61,7 @@ Namespace Global.FastColoredTextBoxNS
 
         Protected Overrides Sub OnDragDrop(ByVal drgevent As DragEventArgs)
             MyBase.OnDragDrop(drgevent)
-            ' Перетащенный текст вставляется туда, где его отпустили
+            ' Dropped text is inserted where it was released
             If drgevent.Data.GetDataPresent(DataFormats.Text) Then
                 Me.SelectionStart = Me.GetCharIndexFromPosition(Me.PointToClient(New Point(drgevent.X, drgevent.Y)))
                 Me.SelectionLength = 0

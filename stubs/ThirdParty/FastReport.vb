@@ -1,21 +1,21 @@
-' Заглушка (stand-in) стороннего генератора отчетов FastReport: этот продукт не отдает
-' ни один реестр пакетов. Здесь только те члены, которые вызывает EasySell
-' (ReportProcedures.vb, frmEditReports.vb, frmReportWizard.vb), и они делают настоящую работу
-' в простом виде:
-'  * шаблон .frx - небольшой XML:
-'      <Report Title="Заголовок окна и задания печати">
-'        <Text Size="12" Bold="True">Текст с параметрами: [CompanyOfficialName]</Text>
+' Stand-in for the third-party report generator FastReport: no package registry
+' provides this product. Only the members that EasySell calls are here
+' (ReportProcedures.vb, frmEditReports.vb, frmReportWizard.vb), and they do the real work
+' in a simple form:
+'  * a .frx template is a small XML:
+'      <Report Title="Window and print job title">
+'        <Text Size="12" Bold="True">Text with parameters: [CompanyOfficialName]</Text>
 '        <Data Source="DataSet" Size="8">
-'          <Column Width="60" Caption="№">[DataSet.ID]</Column>   (ширина в сотых долях дюйма)
+'          <Column Width="60" Caption="№">[DataSet.ID]</Column>   (width in hundredths of an inch)
 '        </Data>
 '      </Report>
-'    Text - строка текста; Data - таблица: по строке на каждую строку таблицы набора данных
-'    (строка 0 у EasySell - заголовки столбцов; Caption, если есть, дает строку заголовков
-'    над таблицей). [Имя] заменяется значением параметра,
-'    [Таблица.Поле] - полем текущей строки; неизвестное имя остается как написано;
-'  * Prepare раскладывает строки, Show показывает страницы в окне просмотра (модально),
-'    PrintPrepared печатает через System.Drawing.Printing на принтер по умолчанию,
-'    Design открывает текст шаблона для правки и сохраняет его в тот же файл.
+'    Text is a line of text; Data is a table: one line for each row of the data set's table
+'    (row 0 in EasySell holds the column headers; Caption, if present, gives a header line
+'    above the table). [Name] is replaced by the parameter's value,
+'    [Table.Field] by the current row's field; an unknown name stays as written;
+'  * Prepare lays out the lines, Show shows the pages in a preview window (modal),
+'    PrintPrepared prints through System.Drawing.Printing to the default printer,
+'    Design opens the template text for editing and saves it to the same file.
 
 Imports System.Drawing.Printing
 Imports System.Text.RegularExpressions
@@ -24,22 +24,22 @@ Imports System.Xml.Linq
 Namespace Global.FastReport
 
     ''' <summary>
-    ''' Настройки печати отчета.
+    ''' Report print settings.
     ''' </summary>
     Public Class PrintSettings
         ''' <summary>
-        ''' True - перед печатью показывать диалог выбора принтера.
+        ''' True - show the printer selection dialog before printing.
         ''' </summary>
         Public Property ShowDialog As Boolean = True
     End Class
 
     ''' <summary>
-    ''' Отчет: шаблон .frx, зарегистрированные данные и параметры.
+    ''' Report: the .frx template, the registered data and the parameters.
     ''' </summary>
     Public Class Report
         Implements IDisposable
 
-        ' Страница просмотра: A4 при 100 точках на дюйм, поля по дюйму, как у принтера по умолчанию
+        ' Preview page: A4 at 100 dots per inch, one-inch margins, as on the default printer
         Private Shared ReadOnly PageBounds As New Rectangle(0, 0, 827, 1169)
         Private Shared ReadOnly MarginBounds As New Rectangle(100, 100, 627, 969)
 
@@ -52,7 +52,7 @@ Namespace Global.FastReport
         Private mPrintIndex As Integer
 
         ''' <summary>
-        ''' Путь к загруженному шаблону отчета.
+        ''' Path to the loaded report template.
         ''' </summary>
         Public ReadOnly Property FileName As String
             Get
@@ -67,7 +67,7 @@ Namespace Global.FastReport
         End Property
 
         ''' <summary>
-        ''' Заголовок отчета (атрибут Title шаблона, иначе имя файла).
+        ''' Report title (the template's Title attribute, otherwise the file name).
         ''' </summary>
         Friend ReadOnly Property Title As String
             Get
@@ -77,7 +77,7 @@ Namespace Global.FastReport
         End Property
 
         ''' <summary>
-        ''' Текст построенного отчета: строка на строку, ячейки через табуляцию.
+        ''' Text of the prepared report: one text line per line, cells separated by tabs.
         ''' </summary>
         Friend ReadOnly Property PreparedText As String
             Get
@@ -86,7 +86,7 @@ Namespace Global.FastReport
         End Property
 
         ''' <summary>
-        ''' Загружает шаблон отчета из файла.
+        ''' Loads the report template from a file.
         ''' </summary>
         Public Sub Load(ByVal fileName As String)
             If Not IO.File.Exists(fileName) Then Throw New IO.FileNotFoundException("Файл отчета отсутствует!", fileName)
@@ -95,21 +95,21 @@ Namespace Global.FastReport
         End Sub
 
         ''' <summary>
-        ''' Регистрирует таблицы набора данных для отчета.
+        ''' Registers the data set's tables for the report.
         ''' </summary>
         Public Sub RegisterData(ByVal data As DataSet)
             mDataSet = data
         End Sub
 
         ''' <summary>
-        ''' Задает значение параметра отчета (имя может быть составным: "Address.Address_City").
+        ''' Sets the value of a report parameter (the name may be compound: "Address.Address_City").
         ''' </summary>
         Public Sub SetParameterValue(ByVal name As String, ByVal value As Object)
             mParameters(name) = value
         End Sub
 
         ''' <summary>
-        ''' Строит отчет: строки Text и по строке таблицы Data на каждую строку данных.
+        ''' Builds the report: the Text lines and one Data table line for each data row.
         ''' </summary>
         Public Function Prepare() As Boolean
             ClearPrepared()
@@ -143,7 +143,7 @@ Namespace Global.FastReport
             Return True
         End Function
 
-        ' Подстановка [Параметр] и [Таблица.Поле]
+        ' Substitution of [Parameter] and [Table.Field]
         Private Function Fill(ByVal text As String, ByVal row As DataRow) As String
             Return Regex.Replace(text, "\[([^\[\]]+)\]",
                 Function(m As Match) As String
@@ -157,7 +157,7 @@ Namespace Global.FastReport
         End Function
 
         ''' <summary>
-        ''' Печатает построенный отчет на принтер по умолчанию (или выбранный в диалоге).
+        ''' Prints the prepared report to the default printer (or the one chosen in the dialog).
         ''' </summary>
         Public Sub PrintPrepared()
             Using doc As New PrintDocument
@@ -169,14 +169,14 @@ Namespace Global.FastReport
                         If dlg.ShowDialog() <> DialogResult.OK Then Exit Sub
                     End Using
                 End If
-                ' Без окна "Идет печать"
+                ' Without the "Printing" progress window
                 doc.PrintController = New StandardPrintController
                 doc.Print()
             End Using
         End Sub
 
-        ' Одна страница: строки с текущей, пока помещаются между полями. Рисуется в пунктах
-        ' (сотые доли дюйма * 0.72): под Mono на принтере текст в других единицах не совпадает с линиями
+        ' One page: lines from the current one while they fit between the margins. Drawn in points
+        ' (hundredths of an inch * 0.72): under Mono, on a printer, text in other units does not line up with the lines
         Private Sub PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
             e.Graphics.PageUnit = GraphicsUnit.Point
             Dim y As Single = e.MarginBounds.Top * 0.72F
@@ -195,7 +195,7 @@ Namespace Global.FastReport
         End Sub
 
         ''' <summary>
-        ''' Страницы построенного отчета картинками (для окна просмотра).
+        ''' Pages of the prepared report as pictures (for the preview window).
         ''' </summary>
         Friend Function RenderPages() As List(Of Bitmap)
             Dim pages As New List(Of Bitmap)
@@ -216,7 +216,7 @@ Namespace Global.FastReport
         End Function
 
         ''' <summary>
-        ''' Показывает построенный отчет в окне просмотра (модально).
+        ''' Shows the prepared report in the preview window (modal).
         ''' </summary>
         Public Sub Show()
             Using f As New PreviewForm(Me)
@@ -225,7 +225,7 @@ Namespace Global.FastReport
         End Sub
 
         ''' <summary>
-        ''' Открывает шаблон в дизайнере (modal = True - модально); дизайнер сохраняет его в тот же файл.
+        ''' Opens the template in the designer (modal = True - modal); the designer saves it to the same file.
         ''' </summary>
         Public Sub Design(ByVal modal As Boolean)
             Dim f As New DesignerForm(Me)
@@ -253,7 +253,7 @@ Namespace Global.FastReport
     End Class
 
     ''' <summary>
-    ''' Ячейка построенной строки: текст, отступ и ширина (0 - вся строка).
+    ''' Cell of a prepared line: text, indent and width (0 - the whole line).
     ''' </summary>
     Friend Class PreparedCell
         Public Text As String
@@ -262,7 +262,7 @@ Namespace Global.FastReport
     End Class
 
     ''' <summary>
-    ''' Строка построенного отчета: ячейки, шрифт (атрибуты Size и Bold элемента), рамки у таблиц.
+    ''' Line of the prepared report: cells, font (the element's Size and Bold attributes), borders for tables.
     ''' </summary>
     Friend Class PreparedLine
         Public ReadOnly Cells As New List(Of PreparedCell)
@@ -275,13 +275,13 @@ Namespace Global.FastReport
             Me.Border = border
         End Sub
 
-        ' Ширина ячейки в пунктах (width и cell.Width - в сотых долях дюйма)
+        ' Cell width in points (width and cell.Width are in hundredths of an inch)
         Private Function CellWidth(ByVal cell As PreparedCell, ByVal width As Integer) As Single
             Return If(cell.Width = 0, width, cell.Width) * 0.72F
         End Function
 
-        ' Текст ячейки по строкам не шире ячейки (переносы по словам): при печати под Mono
-        ' DrawString в прямоугольник ничего не выводит, поэтому строки разбиваются здесь
+        ' Cell text in lines no wider than the cell (word wrap): when printing under Mono
+        ' DrawString into a rectangle outputs nothing, so the lines are split here
         Private Function Wrap(ByVal g As Graphics, ByVal text As String, ByVal width As Single) As String
             Dim lines As New List(Of String)
             For Each paragraph As String In text.Replace(vbCr, "").Split(CChar(vbLf))
@@ -317,7 +317,7 @@ Namespace Global.FastReport
     End Class
 
     ''' <summary>
-    ''' Окно просмотра: страницы построенного отчета и кнопки "Печать" и "Закрыть".
+    ''' Preview window: the prepared report's pages and the "Печать" (Print) and "Закрыть" (Close) buttons.
     ''' </summary>
     Friend Class PreviewForm
         Inherits Form
@@ -351,7 +351,7 @@ Namespace Global.FastReport
     End Class
 
     ''' <summary>
-    ''' Дизайнер отчета: текст шаблона для правки; "Сохранить" записывает его в файл шаблона.
+    ''' Report designer: the template text for editing; "Сохранить" (Save) writes it to the template file.
     ''' </summary>
     Friend Class DesignerForm
         Inherits Form

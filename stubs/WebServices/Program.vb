@@ -1,13 +1,13 @@
-' Заглушка (stand-in) внешних веб-служб, к которым обращается клиент EasySell (001), на 127.0.0.1:
-' - служба поддержки (frmSupport.vb): /SupportService/SendProblemDescription.ashx принимает сообщение,
-'   /SupportService/GetMessage.ashx отдает переписку имени и темы ("[>]" - клиент, "[<]" - поддержка, "[|]" - разделитель);
-'   ответ поддержки вводится в консоли этой программы строкой "Имя|Тема|Текст ответа";
-' - сервер тендеров (GetTenders, PublicVariables.vb): /service/gettenders.ashx - первая строка число страниц,
-'   затем до 50 тендеров страницы из файла tenders.txt, отобранных по словам фильтра; страница тендера /service/tender.ashx;
-' - поиск изображений (EAGoogleImage, eagoogleimage.vb): /ajax/services/search/images - ответ в виде Google AJAX Search API
-'   по картинкам папки Pictures, в названии которых есть слова запроса; start - номер первой картинки (с 1);
-'   сами картинки отдаются по /images/<имя файла>.
-' Запуск: mono WebServices.exe <порт> [папка с tenders.txt и Pictures, по умолчанию папка программы]
+' Stand-in for the external web services that the EasySell client (001) calls, on 127.0.0.1:
+' - support service (frmSupport.vb): /SupportService/SendProblemDescription.ashx accepts a message,
+'   /SupportService/GetMessage.ashx returns the conversation for a name and subject ("[>]" - client, "[<]" - support, "[|]" - separator);
+'   a support answer is typed into this program's console as a line "Name|Subject|Answer text";
+' - tender server (GetTenders, PublicVariables.vb): /service/gettenders.ashx - first line the page count,
+'   then up to 50 tenders of the page from tenders.txt, filtered by the filter's words; a tender's page is /service/tender.ashx;
+' - image search (EAGoogleImage, eagoogleimage.vb): /ajax/services/search/images - a reply in the Google AJAX Search API form
+'   over the pictures of the Pictures folder whose names contain the query words; start - number of the first picture (from 1);
+'   the pictures themselves are served at /images/<file name>.
+' Usage: mono WebServices.exe <port> [folder with tenders.txt and Pictures, by default the program's folder]
 Imports System.IO
 Imports System.Net
 Imports System.Text
@@ -41,7 +41,7 @@ Module Program
     End Sub
 
     ''' <summary>
-    ''' Ответы поддержки из консоли: "Имя|Тема|Текст ответа".
+    ''' Support answers from the console: "Name|Subject|Answer text".
     ''' </summary>
     Private Sub ReadAnswers()
         Dim line As String = Console.ReadLine()
@@ -97,7 +97,7 @@ Module Program
     End Sub
 
     ''' <summary>
-    ''' Строки tenders.txt (поля через "#", как их читает GetTenders), в которых есть все слова фильтра.
+    ''' Lines of tenders.txt (fields separated by "#", as GetTenders reads them) that contain all the filter's words.
     ''' </summary>
     Private Function FindTenders(ByVal filter As String) As List(Of String())
         Dim words() As String = If(filter, "").ToLower().Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
@@ -140,8 +140,8 @@ Module Program
     End Sub
 
     ''' <summary>
-    ''' Картинки из Pictures, в имени которых есть слова запроса (от трех букв); сначала те, где слов больше.
-    ''' Отдает до четырех результатов начиная с номера start, как Google AJAX Search API.
+    ''' Pictures from Pictures whose names contain the query words (of three letters or more); those with more words first.
+    ''' Returns up to four results starting at number start, like the Google AJAX Search API.
     ''' </summary>
     Private Sub SendImageSearch(ByVal context As HttpListenerContext, ByVal q As String, ByVal start As Integer)
         Dim words() As String = If(q, "").ToLower().Split(New Char() {" "c, ","c, "."c, "-"c, "("c, ")"c, """"c}, StringSplitOptions.RemoveEmptyEntries).Where(Function(w) w.Length >= 3).ToArray()

@@ -2,18 +2,18 @@ Imports System.Data.SQLite
 Imports System.Windows.Forms
 Imports EasySell
 
-''' <summary>Задачи окна «Администрирование» (frmMainAdmin): меню и панель lstPanel.</summary>
+''' <summary>Jobs of the «Администрирование» (Administration) window (frmMainAdmin): menu and the lstPanel panel.</summary>
 <Collection("Client")>
 Public Class AdminTests
 
-    ''' <summary>Двойной щелчок по пункту панели lstPanel с этим текстом.</summary>
+    ''' <summary>Double click on the lstPanel item with this text.</summary>
     Private Shared Sub OpenPanelItem(admin As frmMainAdmin, text As String)
         admin.lstPanel.SelectedItems.Clear()
         admin.lstPanel.Items.Cast(Of ListViewItem)().First(Function(i) i.Text = text).Selected = True
         GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(admin.lstPanel, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Значения первого столбца запроса к базе сервера, через «|».</summary>
+    ''' <summary>Values of the first column of a query to the server's database, joined by «|».</summary>
     Private Shared Function Query(server As ServerHost, sql As String) As String
         Using cnn As New SQLiteConnection("Data Source=" & Path.Combine(server.Dir, "sells.krm") & ";")
             cnn.Open()
@@ -61,7 +61,7 @@ Public Class AdminTests
         End Using
     End Sub
 
-    ''' <summary>В списке пользователей (frmUsersList) добавить пользователя (frmAddUser) с правами по умолчанию, кроме снятых.</summary>
+    ''' <summary>In the user list (frmUsersList), add a user (frmAddUser) with the default rights except the unchecked ones.</summary>
     Private Shared Sub AddUser(list As frmUsersList, userLogin As String, Optional chooseRights As Action(Of frmAddUser) = Nothing)
         UI.Answer(Of frmAddUser)(Sub(f)
                                      f.txtLogin.Text = userLogin
@@ -195,7 +195,7 @@ Public Class AdminTests
                                                  End Sub)
             OpenPanelItem(admin, "Реквизиты организации")
 
-            'Отчеты, ценники и шаблоны писем берут реквизиты из myOrganizationCredits, которые читаются с сервера
+            'Reports, price tags and mail templates take the company details from myOrganizationCredits, which is read from the server
             myOrganizationCredits = New organizationCredits
             SendCommand("SELECT * FROM OrganizationCredits;")
             With myOrganizationCredits

@@ -1,2 +1,2 @@
-' Тесты открывают окна и вводят текст с клавиатуры на одном дисплее: по одному, чтобы окна не перехватывали ввод друг у друга.
+' The tests open windows and type on one display: one at a time, so that windows do not catch each other's input.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>

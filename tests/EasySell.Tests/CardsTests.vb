@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports EasySell
 
-''' <summary>Окно «Продажи» (frmMain): загрузка данных с сервера, выход, карточки организаций и клиентов, группы, поиск, флажки.</summary>
+''' <summary>The «Продажи» (Sales) window (frmMain): loading data from the server, exit, company and client cards, groups, search, flags.</summary>
 <Collection("Client")>
 Public Class CardsTests
 
@@ -17,17 +17,17 @@ Public Class CardsTests
         End Using
     End Function
 
-    ''' <summary>База сервера, когда он её создал (версия 30).</summary>
+    ''' <summary>The server's database once the server has created it (version 30).</summary>
     Private Shared Function Db(session As ClientSession) As String
         Dim file As String = Path.Combine(session.Server.Dir, "sells.krm")
         Assert.True(WaitFor(Function() IO.File.Exists(file) AndAlso Query(file, "SELECT Version FROM Settings;") = "30"))
         Return file
     End Function
 
-    ''' <summary>Вход администратора и «Модули - Продажи» в окне администрирования; проверка лицензии frmMain - демо-режим.</summary>
+    ''' <summary>Administrator login and «Модули - Продажи» (Modules - Sales) in the admin window; frmMain's license check - demo mode.</summary>
     ''' <summary>
-    ''' Под Mono ответ WCF, пришедший не сразу, ставится в очередь окон, а поток окон ждёт его в SendCommand:
-    ''' без контекста синхронизации WinForms вызовы сервера не зависают при нагрузке на машину.
+    ''' Under Mono a WCF reply that does not come at once is queued for the UI thread, while the UI thread waits for it in SendCommand:
+    ''' without the WinForms synchronization context, server calls do not hang when the machine is loaded.
     ''' </summary>
     Private Shared Function OpenSales(session As ClientSession) As frmMain
         session.LogIn()
@@ -39,7 +39,7 @@ Public Class CardsTests
         Return session.Forms.frmMain
     End Function
 
-    ''' <summary>Отвечать «Да» на каждое сообщение MsgBox, запоминая его текст в UI.Messages.</summary>
+    ''' <summary>Answer «Да» (Yes) to every MsgBox message, keeping its text in UI.Messages.</summary>
     Private Shared Function AnswerYes() As Timer
         UI.Messages.Clear()
         Dim tmr As New Timer With {.Interval = 100}
@@ -56,7 +56,7 @@ Public Class CardsTests
         Return tmr
     End Function
 
-    ''' <summary>Когда откроется окно выбора файла dlg, выбрать в нём файл fileName и нажать «Открыть».</summary>
+    ''' <summary>When the file dialog dlg opens, choose the file fileName in it and press «Открыть» (Open).</summary>
     Private Shared Sub AnswerFileDialog(dlg As FileDialog, fileName As String)
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
@@ -92,7 +92,7 @@ Public Class CardsTests
             Assert.Equal("Доставка", f.lstServices.Items(0).SubItems(1).Text)
             Assert.Equal(5D, myDiscounts.Single().Discount)
 
-            'Файл - Выход, «Да»: закрывается главная форма приложения frmStartUp
+            '«Файл» - «Выход», «Да» (File - Exit, Yes): the application's main form frmStartUp closes
             Dim startUp As frmStartUp = session.Forms.frmStartUp
             Dim answers As Timer = AnswerYes()
             f.mnuQuit.PerformClick()
@@ -112,7 +112,7 @@ Public Class CardsTests
             Dim answers As Timer = AnswerYes()
             Dim f As frmMain = OpenSales(session)
 
-            'Новая карточка: контакты и документы - только у сохранённой
+            'New card: only a saved one has contacts and documents
             Dim documentsInNewCard As Boolean = True
             UI.Answer(Of frmOrganizationCard)(Sub(c)
                                                   documentsInNewCard = c.ToolStrip1.Enabled
@@ -126,13 +126,13 @@ Public Class CardsTests
             Dim id As String = Query(file, "SELECT ID FROM Cards WHERE Organization='ООО Ромашка' AND Address='Москва######' AND GroupName='Опт';")
             Assert.Equal(id, f.lstOrganizationCards.Items(0).Text)
 
-            'Пользователь смотрел клиентов и вернулся к организациям
+            'The user looked at the clients and went back to the companies
             f.TabControl1.SelectedIndex = 1
             f.lstPrivatePersonCards.SelectedItems.Clear()
             f.lstPrivatePersonCards.Items(0).Selected = True
             f.TabControl1.SelectedIndex = 0
 
-            'Правка: контакт через frmContact, затем его правка; документ загружается на сервер и открывается
+            'Edit: a contact through frmContact, then editing it; a document is uploaded to the server and opened
             Dim skypeShown As String = ""
             UI.Answer(Of frmOrganizationCard)(Sub(c)
                                                   c.txtComments.Text = "VIP"
@@ -166,7 +166,7 @@ Public Class CardsTests
             Assert.EndsWith("#" & name & "#", Query(file, "SELECT Attachment FROM Cards WHERE ID=" & id & ";"))
             Assert.Equal("Иванов Пётр 123 ivanov romashka.example", Query(file, "SELECT Surname || ' ' || Name || ' ' || Phone || ' ' || Skype || ' ' || Site FROM Contacts WHERE OrganizationID=" & id & ";"))
 
-            'Флажок и удаление
+            'Flag and delete
             f.lstOrganizationCards.Items(0).Selected = True
             f.btnRed.PerformClick()
             Assert.Equal("2", Query(file, "SELECT Flag FROM Cards WHERE ID=" & id & ";"))
@@ -199,7 +199,7 @@ Public Class CardsTests
             Dim id As String = Query(file, "SELECT ID FROM Cards WHERE Organization='PRIVATEPERSON' AND GroupName='Розница';")
             Assert.Equal("Петров Иван 555", Query(file, "SELECT Surname || ' ' || Name || ' ' || Phone FROM Contacts WHERE OrganizationID=" & id & ";"))
             Assert.Equal("Петров Иван ", f.lstPrivatePersonCards.Items(0).SubItems(1).Text)
-            'Данные, перечитанные после добавления карточки, не двоятся
+            'Data re-read after adding a card is not duplicated
             Assert.Equal(1, f.lstServices.Items.Count)
             Assert.Single(myDiscounts)
 
@@ -243,12 +243,12 @@ Public Class CardsTests
             answers.Stop()
             Assert.Equal("Розница", Query(file, "SELECT group_concat(Name) FROM Groups;"))
 
-            'Быстрый поиск выделяет найденные организации
+            'Quick search selects the companies found
             f.ToolStripTextBox1.Text = "лют"
             GetType(ToolStripControlHost).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.ToolStripTextBox1, {New KeyEventArgs(Keys.T)})
             Assert.Equal({"ЗАО Лютик"}, f.lstOrganizationCards.SelectedItems.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(1).Text))
 
-            'Поиск с вкладки «Услуги» ищет в услугах и остаётся на ней
+            'Search from the «Услуги» (Services) tab searches the services and stays on that tab
             session.Forms.frmSearchOptions.Dispose()
             f.TabControl1.SelectedIndex = 3
             Dim region As Integer = -1
@@ -262,7 +262,7 @@ Public Class CardsTests
             Assert.Equal(3, f.TabControl1.SelectedIndex)
             Assert.True(f.lstServices.Items(0).Selected)
 
-            'Параметры поиска: в списке организаций остаются только найденные
+            'Search options: only the companies found remain in the company list
             UI.Answer(Of frmSearchOptions)(Sub(o)
                                                o.cmbRegion.SelectedIndex = 1
                                                o.txtSearch.Text = "ромашка"
@@ -279,7 +279,7 @@ Public Class CardsTests
     Public Sub CardDeleteChecksTheRightOfItsTab()
         Using session As New ClientSession()
             Dim file As String = Db(session)
-            'Менеджер продаж: удаляет организации, но не клиентов
+            'Sales manager: deletes companies but not clients
             Query(file, "INSERT INTO Rules VALUES ('o''neil', '', 'True', 'True', 'True', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'False', 'True', 'False', 'False', 'True', 'True', 'False', 'False', 'False');")
             Query(file, "INSERT INTO Cards (Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES ('ООО Ромашка', '######', '', '', '4', '', 0);")
             Query(file, "INSERT INTO Cards (Organization, Address, Comment, Attachment, Flag, GroupName, Discount) VALUES ('PRIVATEPERSON', '######', '', '', '4', '', 0);")

@@ -2,18 +2,18 @@ Imports System.Windows.Forms
 Imports EasySell
 
 ''' <summary>
-''' Ответы на модальные окна клиента в тестах: таймер WinForms срабатывает и внутри ShowDialog/MsgBox,
-''' находит открытое окно и отвечает, как ответил бы пользователь.
+''' Answers to the client's modal windows in tests: a WinForms timer fires inside ShowDialog/MsgBox too,
+''' finds the open window and answers as a user would.
 ''' </summary>
 Public Module UI
 
-    ''' <summary>Тексты сообщений (MsgBox), которые тест закрыл.</summary>
+    ''' <summary>Texts of the messages (MsgBox) that the test closed.</summary>
     Public ReadOnly Messages As New List(Of String)
 
-    ''' <summary>Таймеры ответов; ClientSession останавливает их в конце теста.</summary>
+    ''' <summary>Answer timers; ClientSession stops them at the end of the test.</summary>
     Public ReadOnly Timers As New List(Of Timer)
 
-    ''' <summary>Когда появится окно типа T, выполнить с ним action (один раз).</summary>
+    ''' <summary>When a window of type T appears, run action on it (once).</summary>
     Public Sub Answer(Of T As Form)(action As Action(Of T))
         Dim tmr As New Timer With {.Interval = 100}
         Timers.Add(tmr)
@@ -29,7 +29,7 @@ Public Module UI
         tmr.Start()
     End Sub
 
-    ''' <summary>Закрывать каждое сообщение MsgBox кнопкой по умолчанию (Да, ОК), запоминая его текст.</summary>
+    ''' <summary>Close every MsgBox message with the default button (Yes, OK), keeping its text.</summary>
     Public Function AnswerMessages() As Timer
         Messages.Clear()
         Dim tmr As New Timer With {.Interval = 100}
@@ -38,7 +38,7 @@ Public Module UI
                                  For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                      If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                                          Messages.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                                         'Кнопка по умолчанию (Enter): у кнопок окна MsgBox в Mono DialogResult не задан, результат ставит их щелчок
+                                         'Default button (Enter): in Mono the MsgBox buttons have no DialogResult, clicking them sets the result
                                          f.AcceptButton.PerformClick()
                                      End If
                                  Next
@@ -47,7 +47,7 @@ Public Module UI
         Return tmr
     End Function
 
-    ''' <summary>Обработать события окон, пока не выполнится условие.</summary>
+    ''' <summary>Process window events until the condition holds.</summary>
     Public Function Until(cond As Func(Of Boolean), Optional seconds As Integer = 30) As Boolean
         Dim till As Date = Date.Now.AddSeconds(seconds)
         While Date.Now < till
@@ -61,8 +61,8 @@ Public Module UI
 End Module
 
 ''' <summary>
-''' Клиент EasySell в процессе теста: сервер 003 на 127.0.0.1 и вход через frmStartUp, как у пользователя.
-''' Окна по умолчанию (My.Forms) принадлежат потоку теста.
+''' EasySell client in the test process: server 003 on 127.0.0.1 and login through frmStartUp, as a user does.
+''' The default windows (My.Forms) belong to the test thread.
 ''' </summary>
 Public Class ClientSession
     Implements IDisposable
@@ -71,11 +71,11 @@ Public Class ClientSession
     Friend ReadOnly Forms As Global.EasySell.My.MyProject.MyForms = Global.EasySell.My.MyProject.Forms
 
     Public Sub New()
-        ' Как при запуске программы (событие Startup)
+        ' As at program start (the Startup event)
         Global.EasySell.My.MyApplication.PrepareServiceCalls()
     End Sub
 
-    ''' <summary>Вход под login/password; окно активации отвечает «продолжить в демонстрационном режиме».</summary>
+    ''' <summary>Login as login/password; the activation window answers "continue in demo mode".</summary>
     Public Function LogIn(Optional userLogin As String = "admin", Optional userPassword As String = "") As Form
         Dim f As frmStartUp = Forms.frmStartUp
         f.Show()
@@ -100,7 +100,7 @@ Public Class ClientSession
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
-        'Окна по умолчанию, созданные скрытыми (их заполняет ParseDataSet), закрываются здесь, а не сборщиком мусора в чужом потоке
+        'Default windows created hidden (ParseDataSet fills them) are closed here, not by the garbage collector on another thread
         For Each field As Reflection.FieldInfo In Forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Dim hidden As Form = TryCast(field.GetValue(Forms), Form)
             If hidden IsNot Nothing Then hidden.Dispose()

@@ -1,4 +1,4 @@
-''' <summary>Окно настроек сервера 003 (меню значка в трее «Настройки»).</summary>
+''' <summary>Settings window of server 003 (tray icon menu «Настройки», Settings).</summary>
 Public Class HostSettingsTests
 
     <Fact>

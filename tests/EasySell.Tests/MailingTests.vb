@@ -6,15 +6,15 @@ Imports System.Windows.Forms
 Imports EasySell
 
 ''' <summary>
-''' Рассылка писем и SMS контактам выбранных карточек (frmMain) и редактор шаблонов писем (администрирование).
+''' Mailing letters and SMS to the contacts of the selected cards (frmMain) and the mail template editor (administration).
 ''' </summary>
 <Collection("Client")>
 Public Class MailingTests
 
-    ''' <summary>Папка шаблонов писем рядом с программой (сборка клиента может быть теневой копией).</summary>
+    ''' <summary>Mail template folder beside the program (the client assembly may be a shadow copy).</summary>
     Private Shared ReadOnly MyTemplates As String = Global.EasySell.My.MyProject.Application.Info.DirectoryPath & "\MyTemplates"
 
-    ''' <summary>Карточка 1 «ООО Ромашка»: два контакта с почтой и телефоном и приемная без них; карточка 2 «ЗАО Лютик»: один контакт.</summary>
+    ''' <summary>Card 1 «ООО Ромашка»: two contacts with e-mail and phone and a reception desk without them; card 2 «ЗАО Лютик»: one contact.</summary>
     Private Shared Sub AddCards()
         SendCommand("INSERT INTO Cards VALUES (NULL, 'ООО Ромашка', 'Москва', '', '', '4', '', '0', '7701000001', 'Банк', '', '', '', '', 'ROMARUMM', 'RU0044525225', '');")
         SendCommand("INSERT INTO Cards VALUES (NULL, 'ЗАО Лютик', 'Тверь', '', '', '4', '', '0', '', '', '', '', '', '', '', '', '');")
@@ -24,7 +24,7 @@ Public Class MailingTests
         SendCommand("INSERT INTO Contacts VALUES (NULL, 'Олегов', 'Олег', '', '', '', '+7 900 777-88-99', 'oleg@lutik.test', '', '', '', '', 2);")
     End Sub
 
-    ''' <summary>Модуль «Продажи» из окна администрирования, в нем выбрана только карточка 1.</summary>
+    ''' <summary>The «Продажи» (Sales) module from the admin window, with only card 1 selected in it.</summary>
     Private Shared Function OpenSellsWithFirstCard(session As ClientSession) As frmMain
         Dim admin As frmMainAdmin = CType(session.LogIn(), frmMainAdmin)
         AddCards()
@@ -67,7 +67,7 @@ Public Class MailingTests
                                               f.txtPassword.Text = "secret"
                                               f.txtServer.Text = "127.0.0.1"
                                               f.txtPort.Text = smtpPort.ToString()
-                                              f.TabControl1.SelectedIndex = 1 ' просмотр: под Mono WebBrowser ничего не показывает
+                                              f.TabControl1.SelectedIndex = 1 ' preview: under Mono WebBrowser shows nothing
                                               f.btnSend.PerformClick()
                                           End Sub)
                 Dim messages As Timer = UI.AnswerMessages()
@@ -116,12 +116,12 @@ Public Class MailingTests
                                messages.Stop()
                            End Sub
 
-                ' Шлюз выключен в настройках: форма говорит об этом и ничего не шлет
+                ' Gateway off in the settings: the form says so and sends nothing
                 send()
                 Assert.Equal(1, UI.Messages.Count)
                 Assert.Contains("SMS-шлюз выключен", UI.Messages(0))
 
-                ' Шлюз включен (как его включает окно настроек: запись настройки и LoadSettings)
+                ' Gateway on (as the settings window turns it on: writing the setting and LoadSettings)
                 SaveSetting("EasySell - ObvoRia", "SMSGate", "Use", "True")
                 LoadSettings()
                 send()
@@ -155,11 +155,11 @@ Public Class MailingTests
                                                                          f.btnOK.PerformClick()
                                                                      End Sub)
                              End Sub
-                choose("rbStrict") ' окно выбора открывается уже при загрузке редактора
+                choose("rbStrict") ' the choice window opens already while the editor loads
                 Dim design As Action(Of frmTemplateDesigner) = Nothing
                 design =
                     Sub(d)
-                        'Окно редактора видно уже во время загрузки: пока выбор шаблона при загрузке модален, ответить позже
+                        'The editor window is visible already while loading: while the load-time template choice is modal, answer later
                         If session.Forms.frmCreateFromTemplate.Modal Then
                             UI.Answer(design)
                             Return
@@ -170,7 +170,7 @@ Public Class MailingTests
                             d.ToolStripButton1.PerformClick()
                             starts(option_) = d.FastColoredTextBox1.Text
                         Next
-                        ' Код: тег двойным щелчком в списке, таблица, ссылка и картинка - в тело страницы
+                        ' Code: a tag by double click in the list, a table, a link and a picture - into the page body
                         d.TabControl1.SelectedIndex = 1
                         d.FastColoredTextBox1.SelectionStart = d.FastColoredTextBox1.Text.IndexOf("<body>") + "<body>".Length
                         d.ListView1.Items.Cast(Of ListViewItem)().Single(Function(i) i.Text = "ContactName").Selected = True
@@ -179,7 +179,7 @@ Public Class MailingTests
                         d.ToolStripButton6.PerformClick()
                         AnswerFile(d.OpenFileDialog2, picture)
                         d.ToolStripButton5.PerformClick()
-                        d.ПросмотрToolStripMenuItem.PerformClick() ' под Mono WebBrowser ничего не показывает
+                        d.ПросмотрToolStripMenuItem.PerformClick() ' under Mono WebBrowser shows nothing
                         edited = d.FastColoredTextBox1.Text
                         AnswerFile(d.SaveFileDialog1, templatePath)
                         d.ToolStripButton3.PerformClick()
@@ -216,7 +216,7 @@ Public Class MailingTests
         End Try
     End Sub
 
-    ''' <summary>Ответить в окне выбора файла (Mono) так, как пользователь вписывает имя файла и нажимает «Открыть»/«Сохранить».</summary>
+    ''' <summary>Answer the file dialog (Mono) the way a user types the file name and presses «Открыть»/«Сохранить» (Open/Save).</summary>
     Private Shared Sub AnswerFile(dialog As FileDialog, fileName As String)
         Dim flags As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
         Dim tmr As New Timer With {.Interval = 100}
@@ -231,7 +231,7 @@ Public Class MailingTests
         tmr.Start()
     End Sub
 
-    ''' <summary>SMTP-сервер на этой машине (Debian python3-aiosmtpd), письма складываются в maildir.</summary>
+    ''' <summary>SMTP server on this machine (Debian python3-aiosmtpd); letters are stored in maildir.</summary>
     Private Shared Function StartSmtp(port As Integer, maildir As String) As Process
         Dim psi As New ProcessStartInfo("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & port & " -c aiosmtpd.handlers.Mailbox """ & maildir & """")
         psi.UseShellExecute = False
@@ -248,7 +248,7 @@ Public Class MailingTests
                             End Function, 30))
     End Sub
 
-    ''' <summary>Письмо с декодированными частями base64 (так Mono передает текст и вложения).</summary>
+    ''' <summary>Letter with its base64 parts decoded (this is how Mono sends the text and attachments).</summary>
     Private Shared Function DecodeParts(letter As String) As String
         Dim result As New StringBuilder(letter)
         For Each m As Match In Regex.Matches(letter, "Content-Transfer-Encoding: base64\r?\n(?:[^\r\n]+\r?\n)*\r?\n([A-Za-z0-9+/=\r\n]+)", RegexOptions.IgnoreCase)
@@ -257,7 +257,7 @@ Public Class MailingTests
         Return result.ToString()
     End Function
 
-    ''' <summary>Заголовки письма с раскрытыми словами =?utf-8?B?...?= (имя вложения).</summary>
+    ''' <summary>Letter headers with the =?utf-8?B?...?= words decoded (attachment name).</summary>
     Private Shared Function DecodeWords(letter As String) As String
         Dim unfolded As String = Regex.Replace(letter, "\?=\r?\n[ \t]+=\?", "?==?")
         Return Regex.Replace(unfolded, "=\?([^?]+)\?[Bb]\?([^?]*)\?=", Function(m) Encoding.GetEncoding(m.Groups(1).Value).GetString(Convert.FromBase64String(m.Groups(2).Value)))

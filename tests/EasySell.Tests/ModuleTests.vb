@@ -5,8 +5,8 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Imports EasySell
 
 ''' <summary>
-''' Модули "Склад", "Финансы" и "Статистика": пользователь только с правом модуля входит через frmStartUp
-''' и работает в его окне. Данные, которые вносят другие модули (продажи, карточки), пишутся SQL через сервер.
+''' The "Склад", "Финансы" and "Статистика" (Store, Finances, Statistic) modules: a user with only the module's right logs in through frmStartUp
+''' and works in its window. Data that other modules enter (sales, cards) is written as SQL through the server.
 ''' </summary>
 <Collection("Client")>
 Public Class ModuleTests
@@ -16,7 +16,7 @@ Public Class ModuleTests
     Private ReadOnly today As String = Date.Today.ToString("dd.MM.yyyy")
 
     Public Sub New()
-        'Программа запущена (окна в потоке теста), данные других модулей пишутся через тот же сервер
+        'The program is running (windows on the test thread); other modules' data is written through the same server
         session.Forms.frmStartUp.Show()
         serverIP = "127.0.0.1" : port = session.Server.Port.ToString() : serverName = "EasySellWCFService"
     End Sub
@@ -27,7 +27,7 @@ Public Class ModuleTests
         session.Dispose()
     End Sub
 
-    ''' <summary>SQL через сервер (ExecuteSQLTransation), как его шлет клиент.</summary>
+    ''' <summary>SQL through the server (ExecuteSQLTransation), as the client sends it.</summary>
     Private Sub Sql(text As String)
         Dim errors As Timer = UI.AnswerMessages()
         SendCommand(text)
@@ -35,7 +35,7 @@ Public Class ModuleTests
         Assert.Empty(UI.Messages)
     End Sub
 
-    ''' <summary>Пользователь с пустым паролем и только этими правами (столбцы Rules по порядку).</summary>
+    ''' <summary>A user with an empty password and only these rights (Rules columns in order).</summary>
     Private Sub AddUser(userLogin As String, ParamArray rights() As String)
         Dim columns() As String = {"OrganizationAdd", "OrganizationEdit", "OrganizationDelete", "GoodsAdd", "GoodsEdit", "GoodsDelete", "SellsAdd", "SellsEdit", "SellsDelete", "Administrator", "ServicesAdd", "ServicesEdit", "ServicesDelete", "ServicesSellsAdd", "ServicesSellsEdit", "ServicesSellsDelete", "DiscountsAdd", "DiscountsEdit", "DiscountsDelete", "Sells", "Statistic", "Finances", "PrivatePersonAdd", "PrivatePersonEdit", "PrivatePersonDelete", "Store", "Auctions"}
         Sql("INSERT INTO Rules VALUES ('" & userLogin & "', ''" & String.Concat(columns.Select(Function(c) ", '" & rights.Contains(c).ToString() & "'")) & ");")
@@ -61,15 +61,15 @@ Public Class ModuleTests
     End Sub
 
     ''' <summary>
-    ''' Картинка из файла в карточке товара. Диалог выбора файла Mono подгружает GTK и роняет процесс тестов
-    ''' при выходе, поэтому файл отдается тем же обработчиком frmGood, что и кнопка "Сохранить" поиска изображений.
+    ''' A picture from a file in the good's card. Mono's file dialog loads GTK and crashes the test process
+    ''' on exit, so the file is handed to the same frmGood handler as the image search's "Сохранить" (Save) button.
     ''' </summary>
     Private Shared Sub AddPicture(g As frmGood, path As String)
         Dim handler As [Delegate] = CType(GetType(EAGoogleImage).GetField("SaveButton_ClickedEvent", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g.EaGoogleImage1), [Delegate])
         handler.DynamicInvoke(path)
     End Sub
 
-    ''' <summary>Ответить "Да" на следующее сообщение MsgBox.</summary>
+    ''' <summary>Answer "Да" (Yes) to the next MsgBox message.</summary>
     Private Shared Sub AnswerYes()
         Dim tmr As New Timer With {.Interval = 100}
         AddHandler tmr.Tick, Sub()
@@ -166,7 +166,7 @@ Public Class ModuleTests
         Sql("INSERT INTO Stores VALUES (NULL, 'Центральный', '', '', '', '');INSERT INTO Stores VALUES (NULL, 'Северный', '', '', '', '');")
         Sql("INSERT INTO Staff VALUES (NULL, 'Иванов', 'Иван', 'Иванович', '', '', '', '', '', '', '', 'Центральный');INSERT INTO Staff VALUES (NULL, 'Петров', 'Петр', 'Петрович', '', '', '', '', '', '', '', 'Северный');")
         Sql("INSERT INTO Services VALUES (NULL, 'Доставка', '300', '60', '', 'Центральный', '');")
-        'Иванову 10% с товара 1 и 50 за каждую доставку
+        'Ivanov gets 10% of good 1 and 50 for each delivery
         Sql("INSERT INTO StaffReward VALUES (NULL, '1', '0', '10', '0', '0', '1', 'Good');INSERT INTO StaffReward VALUES (NULL, '1', '0', '0', '50', '0', '1', 'Service');")
         AddSell(0, 1, 1, "Молоток", "150", "2", today, "Центральный", "1")
         AddSell(0, 1, 2, "Гвоздь", "5", "10", today, "Центральный", "1")
@@ -245,14 +245,14 @@ Public Class ModuleTests
         ClickMenu(f.frmMainFinances.СкладToolStripMenuItem)
         Assert.True(f.frmMainStore.Visible)
 
-        'Без права на модуль окно остается
+        'Without the module right the window stays
         Dim refused As Timer = UI.AnswerMessages()
         ClickMenu(f.frmMainStore.АдминистрированиеToolStripMenuItem)
         refused.Stop()
         Assert.Equal({"У Вас отсутствуют права, необходимые для запуска модуля."}, UI.Messages)
         Assert.True(f.frmMainStore.Visible)
 
-        'Выход из каждого окна закрывает frmStartUp, а с ним приложение
+        'Exit from each window closes frmStartUp, and the application with it
         For Each moduleForm As Form In {CType(f.frmMainStore, Form), f.frmMainFinances, f.frmMainStatistic}
             Dim startUp As frmStartUp = f.frmStartUp
             startUp.Show() : startUp.Hide()

@@ -3,8 +3,8 @@ Imports System.Windows.Forms
 Imports EasySell
 
 ''' <summary>
-''' Отчеты: выбор в frmSelectReportToPrint, просмотр и печать, мастер, редактор и установка шаблонов.
-''' Строки списков приходят так же, как от сервера: через ParseDataSet.
+''' Reports: choice in frmSelectReportToPrint, preview and printing, the wizard, the editor and template installation.
+''' List rows come the same way as from the server: through ParseDataSet.
 ''' </summary>
 <Collection("Client")>
 Public Class ReportsTests
@@ -12,19 +12,19 @@ Public Class ReportsTests
     Private Shared ReadOnly AppDir As String = Path.GetDirectoryName(GetType(frmMain).Assembly.Location)
 
     Public Sub New()
-        ' Шаблоны лежат рядом с программой (My.Application.Info.DirectoryPath), а точка входа в тесте - testhost
+        ' Templates are beside the program (My.Application.Info.DirectoryPath), while the entry point in the test is testhost
         Dim info = GetType(ApplicationServices.ApplicationBase).GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).First(Function(f) f.FieldType Is GetType(ApplicationServices.AssemblyInfo))
         info.SetValue(Global.EasySell.My.MyProject.Application, New ApplicationServices.AssemblyInfo(GetType(frmMain).Assembly))
     End Sub
 
-    ''' <summary>Окна, которые тест заполнял не показывая, не переходят в следующие тесты.</summary>
+    ''' <summary>Windows that the test filled without showing them do not carry over into the next tests.</summary>
     Private Shared Sub Forget(session As ClientSession)
         For Each f As Form In {session.Forms.frmMain, session.Forms.frmMainStore, session.Forms.frmMainFinances, session.Forms.frmSelectReportToPrint}
             f.Dispose()
         Next
     End Sub
 
-    ''' <summary>Выполнить действие, закрывая сообщения MsgBox (их тексты - в UI.Messages).</summary>
+    ''' <summary>Run the action, closing MsgBox messages (their texts go to UI.Messages).</summary>
     Private Shared Sub Answering(action As Action)
         Dim answers As Timer = UI.AnswerMessages()
         Try
@@ -34,7 +34,7 @@ Public Class ReportsTests
         End Try
     End Sub
 
-    ''' <summary>Ответ сервера на SELECT: таблица, затем строки из значений (список окна очищают, как Refresh*List).</summary>
+    ''' <summary>The server's reply to a SELECT: the table, then rows of values (the window's list is cleared as in Refresh*List).</summary>
     Private Shared Sub Feed(table As String, ParamArray rows()() As String)
         ParseDataSet(table & "<TNS>" & String.Concat(rows.Select(Function(r) String.Concat(r.Select(Function(v) v & "<IS>")) & "<RS>")))
     End Sub
@@ -43,7 +43,7 @@ Public Class ReportsTests
         Feed("OrganizationCredits", {"ООО Продавец", "Продавец", "Банк", "КПП", "БИК", "РС", "КС", "7700000001", "Москва", "123-45-67", "shop@example.ru", "", "20", "", "", ""})
     End Sub
 
-    ''' <summary>Нажать кнопку окна, выбрать отчет в окне выбора и вернуть текст окна просмотра.</summary>
+    ''' <summary>Press the window's button, choose the report in the choice window and return the preview window's text.</summary>
     Private Shared Function Preview(click As Action, reportFile As String) As String
         Dim shown As String = Nothing
         UI.Answer(Of frmSelectReportToPrint)(Sub(f)
@@ -58,14 +58,14 @@ Public Class ReportsTests
         Return shown
     End Function
 
-    ''' <summary>Список окна, как на экране: у Mono выделение в списке без окна (Handle) не считается.</summary>
+    ''' <summary>The window's list as on screen: Mono does not count a selection in a list without a window (Handle).</summary>
     Private Shared Function OnScreen(list As ListView) As ListView
         list.CreateControl()
         Dim handle As IntPtr = list.Handle
         Return list
     End Function
 
-    ''' <summary>Двойной щелчок по пункту панели администратора.</summary>
+    ''' <summary>Double click on an item of the administrator panel.</summary>
     Private Shared Sub AdminPanel(session As ClientSession, text As String)
         Dim panel As ListView = session.Forms.frmMainAdmin.lstPanel
         panel.SelectedItems.Clear()

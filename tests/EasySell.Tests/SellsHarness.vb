@@ -4,9 +4,9 @@ Imports System.Windows.Forms
 Imports EasySell
 
 ''' <summary>
-''' Окно «Продажи» (frmMain) в тестах: клиент с русскими настройками даты (как у пользователя программы),
-''' своя папка данных клиента (локальная база задач, файл rss), вход администратором и модуль «Продажи»
-''' из меню окна администрирования.
+''' The «Продажи» (Sales) window (frmMain) in tests: a client with Russian date settings (as the program's user has),
+''' its own client data folder (local task database, rss file), login as administrator and the «Продажи» module
+''' from the admin window's menu.
 ''' </summary>
 Public Class SellsSession
     Implements IDisposable
@@ -21,7 +21,7 @@ Public Class SellsSession
         ResetSettings()
     End Sub
 
-    ''' <summary>Настройки, которые меняют эти тесты (фильтр филиалов, окно настроек), — к значениям по умолчанию.</summary>
+    ''' <summary>Settings that these tests change (branch filter, settings window) back to their defaults.</summary>
     Private Shared Sub ResetSettings()
         SaveSetting("EasySell - ObvoRia", "Settings", "SelectedStores", "")
         For Each section As String In {"Limitation", "SMSGate"}
@@ -38,7 +38,7 @@ Public Class SellsSession
         Next
     End Sub
 
-    ''' <summary>Вход администратором и переход в модуль «Продажи»; окно активации отвечает «демонстрационный режим».</summary>
+    ''' <summary>Login as administrator and switch to the «Продажи» (Sales) module; the activation window answers "demo mode".</summary>
     Public Function Open() As frmMain
         Dim admin As frmMainAdmin = CType(Client.LogIn(), frmMainAdmin)
         UI.Answer(Of frmActivation)(Sub(a)
@@ -49,7 +49,7 @@ Public Class SellsSession
         Return Client.Forms.frmMain
     End Function
 
-    ''' <summary>Начальные данные теста: запрос к серверу, как его шлет клиент (до входа — от имени admin).</summary>
+    ''' <summary>The test's initial data: a request to the server as the client sends it (before login, as admin).</summary>
     Public Sub Send(sql As String)
         If serverIP Is Nothing OrElse port <> Client.Server.Port.ToString() Then
             serverIP = "127.0.0.1" : port = Client.Server.Port.ToString() : serverName = "EasySellWCFService"
@@ -57,7 +57,7 @@ Public Class SellsSession
         SendCommand(sql)
     End Sub
 
-    ''' <summary>Остаток товара на сервере.</summary>
+    ''' <summary>A good's stock on the server.</summary>
     Public Function Stock(name As String) As Double
         myGoods.Clear()
         SendCommand("SELECT * FROM Goods;")
@@ -77,12 +77,12 @@ Public Class SellsSession
 
 End Class
 
-''' <summary>Действия пользователя в окнах, у которых нет своего метода (клавиша, щелчок ячейки или заголовка колонки).</summary>
+''' <summary>User actions in windows that have no method of their own (a key, a click on a cell or a column header).</summary>
 Public Module SellsUI
 
     Private failure As Exception
 
-    ''' <summary>Как UI.Answer, но ошибка внутри ответа закрывает окно и поднимается потом в Check.</summary>
+    ''' <summary>Like UI.Answer, but an error inside the answer closes the window and is raised later in Check.</summary>
     Public Sub Answer(Of T As Form)(action As Action(Of T))
         UI.Answer(Of T)(Sub(f)
                             Try
@@ -101,7 +101,7 @@ Public Module SellsUI
         Throw New Exception("Ошибка в окне: " & ex.Message, ex)
     End Sub
 
-    ''' <summary>Отвечать «Да» на каждый вопрос MsgBox (на прочие сообщения — кнопкой по умолчанию); тексты — в UI.Messages.</summary>
+    ''' <summary>Answer «Да» (Yes) to every MsgBox question (other messages with the default button); texts go to UI.Messages.</summary>
     Public Function AnswerYes() As Timer
         UI.Messages.Clear()
         Dim tmr As New Timer With {.Interval = 100}
@@ -123,17 +123,17 @@ Public Module SellsUI
         Return tmr
     End Function
 
-    ''' <summary>Обработчик события формы, как его вызывает окно (имя — как в коде формы).</summary>
+    ''' <summary>A form's event handler, called as the window calls it (name as in the form's code).</summary>
     Public Sub Raise(form As Form, handler As String, sender As Object, e As EventArgs)
         form.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, {sender, e})
     End Sub
 
-    ''' <summary>Щелчок по заголовку колонки списка.</summary>
+    ''' <summary>Click on a list's column header.</summary>
     Public Sub ClickColumn(list As ListView, column As Integer)
         GetType(ListView).GetMethod("OnColumnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(list, {New ColumnClickEventArgs(column)})
     End Sub
 
-    ''' <summary>Количество в колонке 2 строки списка мастера продажи: F2, ввод числа, Enter.</summary>
+    ''' <summary>Quantity in column 2 of a row of the sale wizard's list: F2, typing the number, Enter.</summary>
     Public Sub EnterQuantity(form As Form, list As ListView, row As Integer, quantity As String)
         list.SelectedIndices.Clear()
         list.Items(row).Selected = True
@@ -143,7 +143,7 @@ Public Module SellsUI
         Raise(form, "TextBox1_LostFocus", editor, EventArgs.Empty)
     End Sub
 
-    ''' <summary>Тексты колонки списка сверху вниз.</summary>
+    ''' <summary>Texts of a list column from top to bottom.</summary>
     Public Function Column(list As ListView, index As Integer) As String()
         Return list.Items.Cast(Of ListViewItem)().Select(Function(i) i.SubItems(index).Text).ToArray()
     End Function

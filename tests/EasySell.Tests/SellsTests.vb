@@ -1,7 +1,7 @@
 Imports System.Windows.Forms
 Imports EasySell
 
-''' <summary>Работа окна «Продажи» (frmMain) и его окон, как ее выполняет пользователь.</summary>
+''' <summary>The «Продажи» (Sales) window (frmMain) and its windows at work, as a user works with them.</summary>
 <Collection("Client")>
 Public Class SellsTests
 
@@ -90,7 +90,7 @@ Public Class SellsTests
         End Using
     End Sub
 
-    ''' <summary>Скидка через frmDiscounts и frmAddDiscount на товар или услугу, для всех (cardItem 0) или для карточки.</summary>
+    ''' <summary>Discount through frmDiscounts and frmAddDiscount on a good or service, for everyone (cardItem 0) or for a card.</summary>
     Private Shared Sub AddDiscount(main As frmMain, services As Boolean, itemRow As Integer, cardItem As Integer, percent As String)
         SellsUI.Answer(Of frmDiscounts)(Sub(d)
                                             If services Then d.ToolStripButton4.PerformClick()
@@ -152,7 +152,7 @@ Public Class SellsTests
                                                   End Sub)
                 main.ToolStripButton24.PerformClick()
                 SellsUI.Check()
-                'Номер продажи берется из текущего времени с точностью до секунды: вторая продажа - в следующую секунду
+                'The sale number comes from the current time to the second: the second sale goes in the next second
                 Threading.Thread.Sleep(1100)
             Next
             Assert.Equal({"850.00", "1000.00"}, myServiceSells.Select(Function(x) x.Price).ToArray())
@@ -262,7 +262,7 @@ Public Class SellsTests
         f.btnAdd.PerformClick()
     End Sub
 
-    ''' <summary>Строки локальной таблицы задач: задача, срок (часть до "#"), выполнена.</summary>
+    ''' <summary>Rows of the local task table: task, due time (the part before "#"), finished.</summary>
     Private Shared Function StoredTasks() As String()
         Dim table As New DataTable()
         Using adapter As New Data.SQLite.SQLiteDataAdapter("SELECT Task, DateTime, Finished FROM Tasks ORDER BY Task;", "Data Source=" & appPath & "\sells.krm;")

@@ -1,7 +1,7 @@
 Imports System.ServiceModel
 Imports EasySell.EasySellWCFService
 
-''' <summary>Операции службы через клиентский класс программы EasySell (Reference.vb) против запущенного сервера 003.</summary>
+''' <summary>Service operations through the EasySell program's client class (Reference.vb) against a running server 003.</summary>
 Public Class ServiceTests
     Implements IClassFixture(Of ServerFixture)
 

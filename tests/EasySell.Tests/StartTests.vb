@@ -53,7 +53,7 @@ Public Class StartTests
 
 End Class
 
-''' <summary>Клиент EasySell.exe, запущенный отдельно (пути, которые заканчиваются End), с собственным HOME.</summary>
+''' <summary>The EasySell.exe client started on its own (paths that end in End), with its own HOME.</summary>
 Public Class ClientProcessTests
 
     Private Shared Function StartClient(ByRef proc As Process, Optional dir As String = Nothing) As String
@@ -110,11 +110,11 @@ Public Class ClientProcessTests
 
     <Fact>
     Public Sub CheckUpdatesEndsTheClientAndTheUpdaterStartsItAgain()
-        'Папка клиента, как после установки: EasySell.exe и UpdateSoftware.exe, настроенный на сервер обновлений на этой машине
+        'Client folder as after installation: EasySell.exe and UpdateSoftware.exe, set up for the update server on this machine
         Dim updatePort As Integer = FreePort()
         Dim dir As String = UpdaterTests.UpdaterFolder(updatePort)
         File.Copy(Path.Combine(BinDir, "EasySell.exe"), Path.Combine(dir, "EasySell.exe"))
-        'Хранилище без изменений отдается только по пути клиента: с другим аргументом программа обновления не запустит клиент снова
+        'The unchanged repository is served only at the client's path: with another argument the updater would not start the client again
         Dim repository As String = "http://127.0.0.1:" & updatePort & "/Downloads/EasySell/Updates/Client/EasySell.exe#1" & vbCrLf
         File.WriteAllText(Path.Combine(dir, "repository.upd"), repository)
         Using server As New ServerHost(), updates As Net.HttpListener = UpdaterTests.Serve(updatePort, New Dictionary(Of String, String) From {{"/Downloads/EasySell/Updates/Client/repository.upd", repository}})
@@ -125,7 +125,7 @@ Public Class ClientProcessTests
                 TypeInto(WaitForWindow("Активация"), "{space}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{space}")
                 Dim version As Version = Reflection.AssemblyName.GetAssemblyName(Path.Combine(dir, "EasySell.exe")).Version
                 Dim admin As String = WaitForWindow(String.Format("EasySell - Администрирование [EasySellWCFService]. Версия {0}.{1:00}", version.Major, version.Minor))
-                'Справка -> Проверить обновления
+                '«Справка» -> «Проверить обновления» (Help -> Check for updates)
                 ClickAt(admin, 110, 12)
                 Threading.Thread.Sleep(1000)
                 ClickAt(admin, 200, 66)

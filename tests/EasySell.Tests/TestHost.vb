@@ -2,7 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 
 ''' <summary>
-''' Запуск программ пакета (под Mono) в отдельной временной папке, как их запускает пользователь.
+''' Runs the package's programs (under Mono) in a separate temporary folder, as a user runs them.
 ''' </summary>
 Public Module TestHost
 
@@ -16,7 +16,7 @@ Public Module TestHost
         Return p
     End Function
 
-    ''' <summary>Новая папка с копией собранных программ (exe, dll, config).</summary>
+    ''' <summary>A new folder with a copy of the built programs (exe, dll, config).</summary>
     Public Function NewAppFolder(ParamArray skip() As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "easysell-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
@@ -75,7 +75,7 @@ Public Module TestHost
         End Using
     End Function
 
-    ''' <summary>Идентификатор видимого окна с таким заголовком или Nothing.</summary>
+    ''' <summary>Id of the visible window with this title, or Nothing.</summary>
     Public Function FindWindow(title As String) As String
         For Each id As String In XDoTool("search --onlyvisible --name .").Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
             If XDoTool("getwindowname " & id).TrimEnd(ControlChars.Lf) = title Then Return id
@@ -83,7 +83,7 @@ Public Module TestHost
         Return Nothing
     End Function
 
-    ''' <summary>Дождаться видимого окна с таким заголовком; его идентификатор.</summary>
+    ''' <summary>Wait for a visible window with this title; returns its id.</summary>
     Public Function WaitForWindow(title As String) As String
         Dim id As String = Nothing
         Assert.True(WaitFor(Function()
@@ -93,22 +93,22 @@ Public Module TestHost
         Return id
     End Function
 
-    ''' <summary>Заголовки видимых окон (для сообщений об ошибках).</summary>
+    ''' <summary>Titles of the visible windows (for error messages).</summary>
     Public Function Windows() As String
         Return XDoTool("search --onlyvisible --name . getwindowname %@").Replace(ControlChars.Lf, " | ")
     End Function
 
-    ''' <summary>Окно с таким заголовком показано на экране (Xvfb).</summary>
+    ''' <summary>A window with this title is shown on the screen (Xvfb).</summary>
     Public Function WindowShown(title As String) As Boolean
         Return XDoTool("search --onlyvisible --name . getwindowname %@").Split(ControlChars.Lf).Contains(title)
     End Function
 
-    ''' <summary>Щелчок мышью в точке (x, y) окна.</summary>
+    ''' <summary>Mouse click at point (x, y) of the window.</summary>
     Public Sub ClickAt(window As String, x As Integer, y As Integer)
         XDoTool("mousemove --window " & window & " " & x & " " & y & " click 1")
     End Sub
 
-    ''' <summary>Ввод с клавиатуры в окно: текст (поле очищается) или клавиши в фигурных скобках, например {Tab}.</summary>
+    ''' <summary>Keyboard input into a window: text (the field is cleared first) or keys in braces, e.g. {Tab}.</summary>
     Public Sub TypeInto(window As String, ParamArray keys() As String)
         XDoTool("windowfocus --sync " & window)
         For Each k As String In keys
@@ -123,7 +123,7 @@ Public Module TestHost
 
 End Module
 
-''' <summary>Сервер EasySell (003), запущенный в новой папке на 127.0.0.1 и свободном порту.</summary>
+''' <summary>EasySell server (003) started in a new folder on 127.0.0.1 and a free port.</summary>
 Public Class ServerHost
     Implements IDisposable
 
@@ -136,13 +136,13 @@ Public Class ServerHost
         Port = FreePort()
         File.WriteAllText(Path.Combine(Dir, "settings"), "http://127.0.0.1" & vbNewLine & Port & vbNewLine)
         Proc = StartMono(Dir, "EasySellWCFServiceWrapper.exe")
-        ' Сервер готов, когда служба отвечает и новая база обновлена до версии 30
+        ' The server is ready when the service answers and the new database has been upgraded to version 30
         If Not WaitFor(Function() New WebClient().DownloadString(Url & "?wsdl").Contains("IEasySellWCFService") AndAlso Query("SELECT Version FROM Settings;") = "30", 120) Then
             Throw New Exception("Сервер не запустился")
         End If
     End Sub
 
-    ''' <summary>Первое значение запроса к базе сервера sells.krm.</summary>
+    ''' <summary>First value of a query to the server's database sells.krm.</summary>
     Public Function Query(sql As String) As String
         Using cnn As New Data.SQLite.SQLiteConnection("Data Source=" & Path.Combine(Dir, "sells.krm") & ";")
             cnn.Open()

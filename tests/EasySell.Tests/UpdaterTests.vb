@@ -1,13 +1,13 @@
 Imports System.Net
 Imports System.Text
 
-''' <summary>Программа обновления 004 против сервера обновлений на этой машине.</summary>
+''' <summary>The updater 004 against an update server on this machine.</summary>
 Public Class UpdaterTests
 
-    ''' <summary>Папка с UpdateSoftware.exe, настроенным на http://127.0.0.1:port.</summary>
+    ''' <summary>Folder with UpdateSoftware.exe set up for http://127.0.0.1:port.</summary>
     Friend Shared Function UpdaterFolder(port As Integer) As String
         Dim dir As String = NewAppFolder()
-        'Рядом с программой обновления - только запускаемая ею программа (App.exe в тесте)
+        'Beside the updater there is only the program it starts (App.exe in the test)
         For Each exe As String In Directory.GetFiles(dir, "*.exe")
             If Path.GetFileName(exe) <> "UpdateSoftware.exe" Then File.Delete(exe)
         Next
@@ -16,7 +16,7 @@ Public Class UpdaterTests
         Return dir
     End Function
 
-    ''' <summary>Отдает файлы из словаря по пути запроса.</summary>
+    ''' <summary>Serves files from the dictionary by the request path.</summary>
     Friend Shared Function Serve(port As Integer, files As Dictionary(Of String, String)) As HttpListener
         Dim listener As New HttpListener()
         listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
@@ -34,7 +34,7 @@ Public Class UpdaterTests
                                                     End If
                                                     ctx.Response.Close()
                                                 Catch ex As ObjectDisposedException
-                                                    'Закрытый (Using) HttpListener в Mono остается IsListening: выход здесь
+                                                    'A closed (Using) HttpListener stays IsListening in Mono: exit here
                                                     Exit While
                                                 Catch
                                                 End Try

@@ -3,12 +3,12 @@ Imports System.Windows.Forms
 Imports EasySell
 
 ''' <summary>
-''' Заглушка внешних веб-служб (stubs/WebServices) на 127.0.0.1 и свободном порту; ответы поддержки пишутся в ее консоль.
+''' Stand-in for the external web services (stubs/WebServices) on 127.0.0.1 and a free port; support answers are written to its console.
 ''' </summary>
 Public Class WebServicesHost
     Implements IDisposable
 
-    ''' <summary>Папка собранной заглушки (stubs/WebServices/bin/Debug) с tenders.txt и Pictures.</summary>
+    ''' <summary>Folder of the built stand-in (stubs/WebServices/bin/Debug) with tenders.txt and Pictures.</summary>
     Public Shared ReadOnly Dir As String = Path.GetFullPath(Path.Combine(BinDir, "..", "..", "..", "..", "stubs", "WebServices", "bin", "Debug"))
     Public ReadOnly Port As Integer = FreePort()
     Public ReadOnly Proc As Process
@@ -41,7 +41,7 @@ End Class
 <Collection("Client")>
 Public Class WebServicesTests
 
-    ''' <summary>Выполнить action, когда cond станет истинным (проверка по таймеру, не останавливая чужие циклы окон).</summary>
+    ''' <summary>Run action when cond becomes true (checked by a timer, without stopping other window loops).</summary>
     Private Shared Sub WhenReady(cond As Func(Of Boolean), action As Action)
         Dim tmr As New Timer With {.Interval = 100}
         UI.Timers.Add(tmr)
@@ -105,7 +105,7 @@ Public Class WebServicesTests
         End Using
     End Sub
 
-    ''' <summary>Модуль "Склад" из окна администрирования (он снова спрашивает об активации).</summary>
+    ''' <summary>The "Склад" (Store) module from the admin window (it asks about activation again).</summary>
     Private Shared Function OpenStore(session As ClientSession) As frmMainStore
         session.LogIn()
         UI.Answer(Of frmActivation)(Sub(a)
@@ -116,7 +116,7 @@ Public Class WebServicesTests
         Return session.Forms.frmMainStore
     End Function
 
-    ''' <summary>Новый товар кнопкой модуля; возвращает его №.</summary>
+    ''' <summary>A new good through the module's button; returns its number.</summary>
     Private Shared Function AddGood(store As frmMainStore, name As String) As Integer
         UI.Answer(Of frmGood)(Sub(good)
                                   good.txtName.Text = name
@@ -129,7 +129,7 @@ Public Class WebServicesTests
         Return CInt(store.lstGoods.Items.Cast(Of ListViewItem)().Single(Function(row) row.SubItems(1).Text = name).Text)
     End Function
 
-    ''' <summary>Картинка вложения товара, загруженная с сервера заново.</summary>
+    ''' <summary>The good's attachment picture, downloaded from the server again.</summary>
     Private Shared Function ServerPicture(id As Integer) As Byte()
         Dim name As String = Split(myGoods.Single(Function(g) g.ID = id).Attachment, "#")(1)
         Dim local As String = appPath & "\Images\" & id & "_" & name

@@ -8,9 +8,9 @@ Namespace My
         End Sub
 
         ''' <summary>
-        ''' Вызовы службы (EasySellWCFServiceClient) синхронны и выполняются в потоке окон. Под Mono ответ службы
-        ''' передается через контекст синхронизации этого потока, который занят ожиданием ответа, а соединение,
-        ''' закрытое сервером, используется повторно: в обоих случаях вызов зависает.
+        ''' Service calls (EasySellWCFServiceClient) are synchronous and run on the UI thread. Under Mono the service's reply
+        ''' is passed through that thread's synchronization context, which is busy waiting for the reply, and a connection
+        ''' closed by the server is reused: in both cases the call hangs.
         ''' </summary>
         Friend Shared Sub PrepareServiceCalls()
             System.Windows.Forms.WindowsFormsSynchronizationContext.AutoInstall = False

@@ -77,7 +77,7 @@ Namespace My
             End Set
         End Property
 
-        'Адрес службы поддержки (в EasySell.exe.config)
+        'Support service address (in EasySell.exe.config)
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://vendor.example")>  _
@@ -87,7 +87,7 @@ Namespace My
             End Get
         End Property
 
-        'Адрес сервера тендеров (в EasySell.exe.config)
+        'Tender server address (in EasySell.exe.config)
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://tenders.example")>  _
@@ -97,7 +97,7 @@ Namespace My
             End Get
         End Property
 
-        'Адрес поиска изображений (в EasySell.exe.config)
+        'Image search address (in EasySell.exe.config)
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://ajax.googleapis.com")>  _
@@ -107,7 +107,7 @@ Namespace My
             End Get
         End Property
 
-        'Адрес сайта с отчетами для frmDownloadReports (в EasySell.exe.config)
+        'Address of the reports site for frmDownloadReports (in EasySell.exe.config)
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("http://updates.example")>  _
