@@ -178,6 +178,7 @@ Public Class EasySellWCFService
 
         Catch ex As Exception
             'Log
+            My.Computer.FileSystem.CreateDirectory(appPath)
             File.AppendAllText(appPath + "\log.txt", "[" & Now.ToString & "] Server: " & ex.Message + vbNewLine, System.Text.Encoding.UTF8)
             Return "1"
         End Try
@@ -357,6 +358,7 @@ Public Class EasySellWCFService
 
         Catch ex As Exception
             'Log
+            My.Computer.FileSystem.CreateDirectory(appPath)
             File.AppendAllText(appPath + "\log.txt", "[" & Now.ToString & "] Server: " & ex.Message + vbNewLine, System.Text.Encoding.UTF8)
             Return "1"
         End Try

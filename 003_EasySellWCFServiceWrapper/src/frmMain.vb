@@ -23,6 +23,8 @@ Public Class frmMain
     End Sub
 
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        'Под Mono Load приходит снова, когда окно пересоздается (ShowInTaskbar в "О сервере"): служба уже запущена
+        If host IsNot Nothing Then Exit Sub
         'При старте приложения регистрируем приложение на автозапуск при включении компьютера
         RunAtStartup(Application.ProductName, Application.ExecutablePath)
 

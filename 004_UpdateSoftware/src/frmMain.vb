@@ -110,7 +110,7 @@ Public Class frmMain
                 ' Необходимо проанализировать содержимое директории, определить имя исполняемого файла (UpdateSoftware.exe может быть многовариантным)
                 For Each FileEXE As String In My.Computer.FileSystem.GetFiles(My.Application.Info.DirectoryPath, FileIO.SearchOption.SearchTopLevelOnly, "*.exe")
                     If My.Computer.FileSystem.GetName(FileEXE) <> "UpdateSoftware.exe" Then
-                        System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath + "\" + My.Computer.FileSystem.GetName(FileEXE))
+                        System.Diagnostics.Process.Start(FileEXE)
                         End
                     End If
                 Next

@@ -49,6 +49,18 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
+    Public Sub FailedUpgradeAnswersOneAndIsLogged()
+        Dim ws As EasySellWCFServiceClient = Client()
+        Assert.Equal("0", ws.CreateDataBase("marked28"))
+        ws.ExecuteSQLTransation("marked28", "UPDATE Settings SET Version=28;")
+        'Under Mono a fault in the service leaves the call without an answer
+        Dim upgrade = Global.System.Threading.Tasks.Task.Run(Function() ws.UpgradeDataBase("marked28"))
+        Assert.True(upgrade.Wait(60000))
+        Assert.Equal("1", upgrade.Result)
+        Assert.Contains("already exists", File.ReadAllText(Path.Combine(server.Dir, ".config", "EasySell", "log.txt")))
+    End Sub
+
+    <Fact>
     Public Sub FilesAndImagesRoundTrip()
         Dim ws As EasySellWCFServiceClient = Client()
         Dim data() As Byte = {1, 2, 3, 250}

@@ -131,7 +131,10 @@ Public Class ClientProcessTests
                 ClickAt(admin, 200, 66)
                 TypeInto(WaitForWindow("EasySell"), "{Return}")
                 Assert.True(client.WaitForExit(30000), Windows())
-                Assert.True(WaitFor(Function() WindowShown("EasySell - Подключение к серверу")), Windows())
+                'The restarted client works: its login reaches the Admin window (its resources load from the program's folder)
+                TypeInto(WaitForWindow("EasySell - Подключение к серверу"), "127.0.0.1", "{Tab}", server.Port.ToString(), "{Tab}", "EasySellWCFService", "{Tab}", "admin", "{Return}")
+                TypeInto(WaitForWindow("Активация"), "{space}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{space}")
+                WaitForWindow(String.Format("EasySell - Администрирование [EasySellWCFService]. Версия {0}.{1:00}", version.Major, version.Minor))
             Finally
                 StopProcess(client)
                 Process.Start("pkill", "-f " & dir).WaitForExit()

@@ -135,7 +135,8 @@ Public Class ServerHost
         Dir = NewAppFolder("UpdateSoftware.exe", "EasySell.exe")
         Port = FreePort()
         File.WriteAllText(Path.Combine(Dir, "settings"), "http://127.0.0.1" & vbNewLine & Port & vbNewLine)
-        Proc = StartMono(Dir, "EasySellWCFServiceWrapper.exe")
+        'Its own HOME: a server machine where no client ever made %APPDATA%\EasySell
+        Proc = StartMono(Dir, "EasySellWCFServiceWrapper.exe", home:=Dir)
         ' The server is ready when the service answers and the new database has been upgraded to version 30
         If Not WaitFor(Function() New WebClient().DownloadString(Url & "?wsdl").Contains("IEasySellWCFService") AndAlso Query("SELECT Version FROM Settings;") = "30", 120) Then
             Throw New Exception("Сервер не запустился")
