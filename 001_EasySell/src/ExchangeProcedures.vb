@@ -32,22 +32,11 @@ Module ExchangeProcedures
         flag = False
     End Sub
     ''' <summary>
-    ''' Метод обратного вывода
-    ''' Represents the method that handles the System.ComponentModel.BackgroundWorker.RunWorkerCompleted
-    '''  event of a System.ComponentModel.BackgroundWorker.
-    ''' </summary>
-    Private Sub bw_RunWorkerCompleted(ByVal sender As Object, _
-            ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
-        frmDataProgress.Hide()
-        frmDataProgress.Close()
-    End Sub
-    ''' <summary>
     ''' Метод отправки команды на сервер
     ''' </summary>
     Public Sub SendCommand(ByVal message As String)
         Dim bw As New System.ComponentModel.BackgroundWorker
         AddHandler bw.DoWork, AddressOf bw_DoWork
-        AddHandler bw.RunWorkerCompleted, AddressOf bw_RunWorkerCompleted
         wait = True
         request += 1
         bw.RunWorkerAsync(request)

@@ -108,9 +108,9 @@ Public Class ListViewNumericSort
 
         ' Perform numeric comparison
         If (mSortColumn = 0) Then
-            Result = Decimal.Compare(CType(X1.Text, Decimal), CType(Y1.Text, Decimal))
+            Result = Decimal.Compare(Val(X1.Text), Val(Y1.Text))
         Else
-            Result = Decimal.Compare(CType(X1.SubItems(mSortColumn).Text, Decimal), CType(Y1.SubItems(mSortColumn).Text, Decimal))
+            Result = Decimal.Compare(Val(X1.SubItems(mSortColumn).Text), Val(Y1.SubItems(mSortColumn).Text))
         End If
 
         ' Reverse result if sort order is descending    

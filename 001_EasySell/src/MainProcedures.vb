@@ -150,8 +150,7 @@ ttt:
                 sqlDataAdapter.Fill(sqlDataSet)
                 sqlConnection.Close()
 
-                ' This path copies only the first five task columns. Finished is read only by
-                ' OpenDataBase.
+                ' The task columns are read as in OpenDataBase, Finished included.
                 For i As Integer = 0 To sqlDataSet.Tables(0).Rows.Count - 1
                     Dim newTask As New task
                     With newTask
@@ -160,6 +159,7 @@ ttt:
                         .Type = sqlDataSet.Tables(0).Rows(i)(2).ToString
                         .Task = sqlDataSet.Tables(0).Rows(i)(3).ToString
                         .Remember = sqlDataSet.Tables(0).Rows(i)(4).ToString
+                        .Finished = sqlDataSet.Tables(0).Rows(i)(5).ToString
                     End With
                     myTasks.Add(newTask)
                 Next

@@ -1214,6 +1214,7 @@ Module ReportGeneration
 
         ' One row per selected sale line, then one totals row.
         If selectedReport = "SellsListProfit.frx" Then
+            If myGoods Is Nothing OrElse myGoods.Count = 0 Then RefreshGoodList()
 
             Dim totalSum, totalProfit As Decimal
             totalSum = 0
@@ -1483,6 +1484,7 @@ Module ReportGeneration
 
 
         If selectedReport = "GoodsDoc.frx" Then
+            If myGoods Is Nothing OrElse myGoods.Count = 0 Then RefreshGoodList()
 
             myTable = New DataSet()
             myTable.Tables.Add("DataSet")

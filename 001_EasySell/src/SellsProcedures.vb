@@ -20,7 +20,7 @@ Module SellsProcedures
         ' stock is unchanged.
         For i As Integer = 0 To myGoods.Count - 1
             If newSell.GoodID = myGoods(i).ID Then
-                myGoods(i).Quantity -= newSell.Quantity
+                myGoods(i).Quantity = (Val(myGoods(i).Quantity) - Val(newSell.Quantity)).ToString.Replace(",", ".")
                 UpdateGoodInDataBase(myGoods(i))
                 Exit For
             End If
@@ -114,7 +114,7 @@ Module SellsProcedures
                 For i As Integer = 0 To mySells.Count - 1
                     If Val(frmMain.lstSells.Items.Item(SelectedSell).SubItems(0).Text) = mySells(i).ID Then
                         If mySells(i).GoodID = myGoods(j).ID Then
-                            myGoods(j).Quantity += Val(mySells(i).Quantity)
+                            myGoods(j).Quantity = (Val(myGoods(j).Quantity) + Val(mySells(i).Quantity)).ToString.Replace(",", ".")
                             sure = True
                             UpdateGoodInDataBase(myGoods(j))
                             Exit For

@@ -71,7 +71,7 @@ Module ServiceSellsProcedures
                         If mySells(i).GoodID = myGoods(j).ID Then
                             ' Quantity is taken from mySells, not from the list row; Val turns
                             ' blank or non-numeric text into 0.
-                            myGoods(j).Quantity = Val(myGoods(j).Quantity) + Val(mySells(i).Quantity)
+                            myGoods(j).Quantity = (Val(myGoods(j).Quantity) + Val(mySells(i).Quantity)).ToString.Replace(",", ".")
                             sure = True
                             UpdateGoodInDataBase(myGoods(j))
                             Exit For

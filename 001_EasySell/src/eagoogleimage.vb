@@ -111,12 +111,12 @@ Public Class EAGoogleImage
             ' created.
             Dim tempFile As String = Path.GetTempFileName() + Path.GetExtension(imgurl)
 
+            ' The flag is cleared before the download starts: without a synchronization context
+            ' the completed handler runs on a pool thread and may set it at once. DoEvents pumps
+            ' messages until the handler sets it.
+            downloadcompleted = False
             wc.DownloadFileAsync(New Uri(imgurl), tempFile, tempFile)
 
-            ' When called on the UI thread, the completed handler is posted through the message
-            ' loop. It cannot run before the flag is cleared here, and DoEvents pumps messages
-            ' until the handler sets it.
-            downloadcompleted = False
             While Not downloadcompleted
                 My.Application.DoEvents()
             End While

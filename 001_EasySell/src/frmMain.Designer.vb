@@ -1500,6 +1500,7 @@ Partial Class frmMain
         '
         'ColumnHeader4
         '
+        Me.ColumnHeader4.Tag = "Numeric"
         Me.ColumnHeader4.Text = "№"
         '
         'ColumnHeader12
@@ -1520,6 +1521,7 @@ Partial Class frmMain
         '
         'ColumnHeader6
         '
+        Me.ColumnHeader6.Tag = "Numeric"
         Me.ColumnHeader6.Text = "Стоимость"
         Me.ColumnHeader6.Width = 94
         '
@@ -1539,6 +1541,7 @@ Partial Class frmMain
         '
         'ColumnHeader10
         '
+        Me.ColumnHeader10.Tag = "Numeric"
         Me.ColumnHeader10.Text = "Количество"
         Me.ColumnHeader10.Width = 90
         '
@@ -1794,6 +1797,7 @@ Partial Class frmMain
         '
         'ColumnHeader22
         '
+        Me.ColumnHeader22.Tag = "Numeric"
         Me.ColumnHeader22.Text = "№"
         '
         'ColumnHeader24
@@ -1803,11 +1807,13 @@ Partial Class frmMain
         '
         'ColumnHeader25
         '
+        Me.ColumnHeader25.Tag = "Numeric"
         Me.ColumnHeader25.Text = "Стоимость"
         Me.ColumnHeader25.Width = 94
         '
         'ColumnHeader26
         '
+        Me.ColumnHeader26.Tag = "Numeric"
         Me.ColumnHeader26.Text = "Время (мин.)"
         Me.ColumnHeader26.Width = 161
         '
@@ -2191,6 +2197,7 @@ Partial Class frmMain
         '
         'ColumnHeader27
         '
+        Me.ColumnHeader27.Tag = "Numeric"
         Me.ColumnHeader27.Text = "№"
         '
         'ColumnHeader34
@@ -2211,6 +2218,7 @@ Partial Class frmMain
         '
         'ColumnHeader39
         '
+        Me.ColumnHeader39.Tag = "Numeric"
         Me.ColumnHeader39.Text = "Стоимость"
         Me.ColumnHeader39.Width = 94
         '
@@ -2220,6 +2228,7 @@ Partial Class frmMain
         '
         'ColumnHeader43
         '
+        Me.ColumnHeader43.Tag = "Numeric"
         Me.ColumnHeader43.Text = "Количество"
         Me.ColumnHeader43.Width = 90
         '

@@ -160,7 +160,7 @@ Public Class frmMainStore
     Private Sub btnSearchImages_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchImages.Click
         frmSearchImages.Dispose()
         For Each i As Integer In lstGoods.SelectedIndices
-            frmSearchImages.lstGoods.Items.Add(CType(lstGoods.Items(i).Clone(), ListViewItem))
+            frmSearchImages.lstGoods.Items.Add(CType(lstGoods.Items(i).Clone(), ListViewItem)).Selected = False
         Next
         frmSearchImages.ShowDialog()
     End Sub

@@ -353,10 +353,10 @@ Public Class frmSell
         For Each i As Integer In lstGoods.SelectedIndices
             ' A quantity above the stock of the good is replaced by the full stock. The stock
             ' column is updated here even when the edit is cancelled.
-            If Val(TextBox1.Text) > Val(myGoods(i).Quantity) Then
+            If Val(TextBox1.Text.Replace(",", ".")) > Val(myGoods(i).Quantity) Then
                 TextBox1.Text = myGoods(i).Quantity
             End If
-            lstGoods.Items(i).SubItems(3).Text = (Val(myGoods(i).Quantity) - Val(TextBox1.Text)).ToString.Replace(",", ".")
+            lstGoods.Items(i).SubItems(3).Text = (Val(myGoods(i).Quantity) - Val(TextBox1.Text.Replace(",", "."))).ToString.Replace(",", ".")
         Next
 
         TextBox1.Hide()

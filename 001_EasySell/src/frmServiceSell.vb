@@ -370,7 +370,7 @@ Public Class frmServiceSell
                                                         ' and added to the page total only after the loop.
                                                         ' Example: price 50, 2 per unit, parent quantity 3
                                                         ' adds 300.
-                                                        GlobalResult += Val(resres) * Val(mas2(2) * Val(lstServicesSummary.Items.Item(lstServicesSummary.Items.Count - 1).SubItems(2).Text))
+                                                        GlobalResult += Val(resres) * Val(mas2(2)) * Val(lstServicesSummary.Items.Item(lstServicesSummary.Items.Count - 1).SubItems(2).Text)
                                                     End With
                                                 End If
                                                 If mas2(3) = "Товар" Then
@@ -392,7 +392,7 @@ Public Class frmServiceSell
                                                         resres = Math.Round(resres, 2)
                                                         .Items.Item(.Items.Count - 1).SubItems.Add(resres.ToString.Replace(",", "."))
                                                         .Items.Item(.Items.Count - 1).SubItems.Add((Val(resres) * Val(mas2(2)) * Val(lstServicesSummary.Items.Item(lstServicesSummary.Items.Count - 1).SubItems(2).Text)).ToString.Replace(",", "."))
-                                                        GlobalResult += Val(resres) * Val(mas2(2) * Val(lstServicesSummary.Items.Item(lstServicesSummary.Items.Count - 1).SubItems(2).Text))
+                                                        GlobalResult += Val(resres) * Val(mas2(2)) * Val(lstServicesSummary.Items.Item(lstServicesSummary.Items.Count - 1).SubItems(2).Text)
                                                     End With
                                                 End If
                                             End If

@@ -202,8 +202,10 @@ Namespace Global.FastReport
             mPrintIndex = 0
             Dim more As Boolean = True
             While more
-                Dim page As New Bitmap(PageBounds.Width, PageBounds.Height)
-                page.SetResolution(100, 100)
+                ' At 72 dpi a point is a pixel: libgdiplus draws the text on a picture in pixels
+                ' and the lines in points, so only then do both stand in one place.
+                Dim page As New Bitmap(CInt(PageBounds.Width * 0.72F), CInt(PageBounds.Height * 0.72F))
+                page.SetResolution(72, 72)
                 Using g As Graphics = Graphics.FromImage(page)
                     g.Clear(Color.White)
                     Dim e As New PrintPageEventArgs(g, MarginBounds, PageBounds, Nothing)

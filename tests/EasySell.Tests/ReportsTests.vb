@@ -112,9 +112,34 @@ Public Class ReportsTests
         End Using
     End Sub
 
+    ''' <summary>Goods on the server, which the reports read right after the start (no window has loaded them).</summary>
+    Private Shared Sub GoodsOnServer(session As ClientSession)
+        session.Server.Query("INSERT INTO Goods (ID, Name, Price, SellPrice, Dimension, Type, Provider, Quantity, URL, Store, Artikel) VALUES (5, 'Чайник', '60', '100', 'шт', '', '', '10', '', '', '');")
+        session.Server.Query("INSERT INTO Goods (ID, Name, Price, SellPrice, Dimension, Type, Provider, Quantity, URL, Store, Artikel) VALUES (6, 'Кружка', '30', '50', 'шт', '', '', '10', '', '', '');")
+    End Sub
+
+    <Fact>
+    Public Sub SellsProfitTakesEachGoodsCost()
+        Using session As New ClientSession()
+            GoodsOnServer(session)
+            session.LogIn()
+            Feed("Sells", {"1", "776", "5", "Чайник", "100", "шт", "", "", "3", "", Today.ToShortDateString, "", "", "1"},
+                          {"1", "776", "6", "Кружка", "50", "шт", "", "", "2", "", Today.ToShortDateString, "", "", "1"})
+            OnScreen(session.Forms.frmMain.lstSells)
+
+            Dim shown As String = Preview(Sub() session.Forms.frmMain.btnPreviewDiagram.PerformClick(), "SellsListProfit.frx")
+
+            Assert.Contains("776" & vbTab & "Чайник" & vbTab & "100" & vbTab & "3" & vbTab & "300" & vbTab & "120", shown)
+            Assert.Contains("776" & vbTab & "Кружка" & vbTab & "50" & vbTab & "2" & vbTab & "100" & vbTab & "40", shown)
+            Assert.Contains("400" & vbTab & "160", shown)
+            Forget(session)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub GoodsDocShowsTheWholeSaleWithCompanyDetailsAndVatPerLine()
         Using session As New ClientSession()
+            GoodsOnServer(session)
             session.LogIn()
             rangeStart = Today.AddDays(-30) : rangeEnd = Today.AddDays(1)
             FeedCompany()
@@ -129,8 +154,8 @@ Public Class ReportsTests
             Assert.Contains("Поставщик: ООО Продавец", shown)
             Assert.Contains("Адрес: Москва Тел.:123-45-67 ИНН: 7700000001", shown)
             Assert.Contains("Покупатель: ООО Покупатель", shown)
-            Assert.Contains("Чайник" & vbTab & "шт" & vbTab & "3" & vbTab & "100" & vbTab & "300" & vbTab & "20" & vbTab & "60" & vbTab & "360", shown)
-            Assert.Contains("Кружка" & vbTab & "шт" & vbTab & "2" & vbTab & "50" & vbTab & "100" & vbTab & "20" & vbTab & "20" & vbTab & "120", shown)
+            Assert.Contains("5" & vbTab & "Чайник" & vbTab & "шт" & vbTab & "3" & vbTab & "100" & vbTab & "300" & vbTab & "20" & vbTab & "60" & vbTab & "360", shown)
+            Assert.Contains("6" & vbTab & "Кружка" & vbTab & "шт" & vbTab & "2" & vbTab & "50" & vbTab & "100" & vbTab & "20" & vbTab & "20" & vbTab & "120", shown)
             Assert.Contains("Всего отпущено 5 ед. на сумму 400, НДС 80, с НДС 480", shown)
             Forget(session)
         End Using

@@ -43,6 +43,52 @@ Public Class SellsTests
     End Sub
 
 
+    <Fact>
+    Public Sub FractionalQuantitiesSellAndReturnWithTheirDecimals()
+        Using s As New SellsSession()
+            SeedShop(s)
+            s.Send("UPDATE Goods SET Quantity = '40.25' WHERE Name = 'Чай';")
+            s.Send("INSERT INTO Services VALUES (NULL, 'Развес', '100', '10', '', '', '1<RESITEM>Чай<RESITEM>0.5<RESITEM>Товар<RESROW>');")
+            Dim main As frmMain = s.Open()
+            main.TabControl1.SelectedIndex = 2
+            Dim shown As String = Nothing
+            SellsUI.Answer(Of frmSell)(Sub(f)
+                                           f.lstOrganizations.Items(0).Selected = True
+                                           f.btnNext.PerformClick()
+                                           SellsUI.EnterQuantity(f, f.lstGoods, 0, "1,5")
+                                           shown = f.lstGoods.Items(0).SubItems(3).Text
+                                           f.btnNext.PerformClick()
+                                           f.btnNext.PerformClick()
+                                       End Sub)
+            main.btnNewSell.PerformClick()
+            SellsUI.Check()
+            Assert.Equal("38.75", shown)
+            Assert.Equal(38.75, s.Stock("Чай"))
+            'The sale number comes from the current time to the second
+            Threading.Thread.Sleep(1100)
+
+            main.TabControl1.SelectedIndex = 4
+            SellsUI.Answer(Of frmServiceSell)(Sub(f)
+                                                  f.lstOrganizations.Items(0).Selected = True
+                                                  f.btnNext.PerformClick()
+                                                  SellsUI.EnterQuantity(f, f.lstServices, 0, "1")
+                                                  f.btnNext.PerformClick()
+                                                  f.btnNext.PerformClick()
+                                              End Sub)
+            main.ToolStripButton24.PerformClick()
+            SellsUI.Check()
+            Assert.Equal(38.25, s.Stock("Чай"))
+
+            SellsUI.AnswerYes()
+            main.lstServiceSells.Items(0).Selected = True
+            main.ToolStripButton28.PerformClick()
+            Assert.Equal(38.75, s.Stock("Чай"))
+            main.lstSells.Items(0).Selected = True
+            main.btnDeleteSell.PerformClick()
+            Assert.Equal(40.25, s.Stock("Чай"))
+        End Using
+    End Sub
+
     Private Shared Function Day(offset As Integer) As String
         Return Date.Today.AddDays(offset).ToShortDateString()
     End Function
@@ -316,6 +362,11 @@ Public Class SellsTests
             main.btnTaskFinished.PerformClick()
             Assert.Equal({"Встретиться"}, SellsUI.Column(main.lstTasks, 3))
             Assert.Equal({"Встретиться " & Date.Today.AddMinutes(2).ToString() & " False", "Позвонить " & early.ToString() & " True"}, StoredTasks())
+            'The cards read anew (as after saving a card) keep the finished task out of today's tasks
+            main.btnRefreshOrganizations.PerformClick()
+            main.btnTodayTasks.PerformClick()
+            main.btnTodayTasks.PerformClick()
+            Assert.Equal({"Встретиться"}, SellsUI.Column(main.lstTasks, 3))
         End Using
     End Sub
 
@@ -463,12 +514,11 @@ Public Class SellsTests
                 s.Send("INSERT INTO Cards (Organization, Address, Flag, GroupName, Discount) VALUES ('PRIVATEPERSON', '######', '4', '', '0');")
                 s.Send("INSERT INTO Contacts (Surname, Name, MiddleName, OrganizationID) VALUES ('" & person & "', '', '', (SELECT MAX(ID) FROM Cards));")
             Next
-            For Each sell As String() In {New String() {"201", "05.03.2025"}, New String() {"202", "20.01.2025"}, New String() {"203", "11.02.2024"}}
-                s.Send("INSERT INTO Sells VALUES (1, " & sell(0) & ", 1, 'Чай', '100.00', 'шт.', '', '', '1', '', '" & sell(1) & "', '', '', '');")
-                s.Send("INSERT INTO ServiceSells VALUES (1, " & sell(0) & ", 'Стрижка', '1000.00', '30', '', '', '1', '" & sell(1) & "', '', '', '');")
-            Next
-            For Each service As String In {"Укладка", "Бритье", "Стрижка"}
-                s.Send("INSERT INTO Services VALUES (NULL, '" & service & "', '500', '30', '', '', '');")
+            'Numbers whose text order is not their order: number, date, price (the time of a service), quantity
+            For Each sell As String() In {New String() {"9", "05.03.2025", "12000.00", "1.5"}, New String() {"10", "20.01.2025", "80.00", "10"}, New String() {"201", "11.02.2024", "950.50", "2"}}
+                s.Send("INSERT INTO Sells VALUES (1, " & sell(0) & ", 1, 'Чай', '" & sell(2) & "', 'шт.', '', '', '" & sell(3) & "', '', '" & sell(1) & "', '', '', '');")
+                s.Send("INSERT INTO ServiceSells VALUES (1, " & sell(0) & ", 'Стрижка', '" & sell(2) & "', '30', '', '', '" & sell(3) & "', '" & sell(1) & "', '', '', '');")
+                s.Send("INSERT INTO Services VALUES (NULL, 'Стрижка " & sell(0) & "', '" & sell(2) & "', '" & sell(0) & "', '', '', '');")
             Next
             Dim main As frmMain = s.Open()
             rangeStart = New Date(2024, 1, 1)
@@ -481,6 +531,15 @@ Public Class SellsTests
             AssertSortsBothWays(main, 2, main.lstSells, 2, Function(t) CDate(t))
             AssertSortsBothWays(main, 3, main.lstServices, 1, Function(t) t)
             AssertSortsBothWays(main, 4, main.lstServiceSells, 2, Function(t) CDate(t))
+            For Each column As Integer In {0, 4, 8}
+                AssertSortsBothWays(main, 2, main.lstSells, column, Function(t) Val(t))
+            Next
+            For Each column As Integer In {0, 2, 3}
+                AssertSortsBothWays(main, 3, main.lstServices, column, Function(t) Val(t))
+            Next
+            For Each column As Integer In {0, 4, 6}
+                AssertSortsBothWays(main, 4, main.lstServiceSells, column, Function(t) Val(t))
+            Next
         End Using
     End Sub
 

@@ -178,7 +178,7 @@ Public Class WebServicesTests
             Global.EasySell.My.MySettings.Default("ImageSearchServer") = services.Url
             Dim store As frmMainStore = OpenStore(session)
             Dim drill As Integer = AddGood(store, "Дрель ударная")
-            Dim nails As Integer = AddGood(store, "Гвозди")
+            Dim mug As Integer = AddGood(store, "Кружка")
             Dim kettle As Integer = AddGood(store, "Чайник")
             For Each row As ListViewItem In store.lstGoods.Items
                 row.Selected = CInt(row.Text) <> kettle
@@ -191,7 +191,7 @@ Public Class WebServicesTests
 
             RefreshGoodList()
             Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "дрель ударная.png")), ServerPicture(drill))
-            Assert.Equal("", myGoods.Single(Function(g) g.ID = nails).Attachment)
+            Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "кружка.png")), ServerPicture(mug))
             Assert.Equal("", myGoods.Single(Function(g) g.ID = kettle).Attachment)
         End Using
     End Sub
