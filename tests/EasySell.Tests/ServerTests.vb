@@ -29,8 +29,9 @@ Public Class ServerTests
         AddHandler Application.ThreadException, onError
         Dim f As New EasySellWCFServiceWrapper.frmMain()
         Try
+            Dim inDir As New ApplicationServices.AssemblyInfo(Reflection.Assembly.LoadFile(Path.Combine(dir, "EasySellWCFServiceWrapper.exe")))
             For Each app As ApplicationServices.ApplicationBase In apps
-                info.SetValue(app, New ApplicationServices.AssemblyInfo(Reflection.Assembly.LoadFile(Path.Combine(dir, "EasySellWCFServiceWrapper.exe"))))
+                info.SetValue(app, inDir)
             Next
             'As StartUp.Main starts it
             f.WindowState = FormWindowState.Minimized
