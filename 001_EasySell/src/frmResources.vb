@@ -39,13 +39,13 @@ Public Class frmResources
         For Each i As Integer In lstGoods.SelectedIndices
             ' Val reads only a dot as the decimal point, while ToString may write a comma. Without
             ' the Replace, 2.5 would be stored as "2,5" and read back as 2 on OK.
-            lstGoods.Items(i).SubItems(2).Text = Val(txtQuantity.Text).ToString.Replace(",", ".")
+            lstGoods.Items(i).SubItems(2).Text = Val(txtQuantity.Text.Replace(",", ".")).ToString.Replace(",", ".")
         Next
     End Sub
 
     Private Sub EaTextBox1_TextChanged(sender As System.Object, e As System.EventArgs) Handles EaTextBox1.TextChanged
         For Each i As Integer In lstServices.SelectedIndices
-            lstServices.Items(i).SubItems(2).Text = Val(EaTextBox1.Text).ToString.Replace(",", ".")
+            lstServices.Items(i).SubItems(2).Text = Val(EaTextBox1.Text.Replace(",", ".")).ToString.Replace(",", ".")
         Next
     End Sub
 

@@ -10,6 +10,7 @@ Public Class frmSearchImages
     End Sub
 
     Private Sub frmSearchImages_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        frmProgress.Dispose()
         frmProgress.ShowDialog()
     End Sub
 

@@ -167,6 +167,8 @@ Public Class frmMain
             UPDFileTest.UseShellExecute = True
             System.Diagnostics.Process.Start(UPDFileTest)
 
+            Me.icoEasySellServer.Visible = False
+            Me.icoEasySellServer.Dispose()
             End
         Catch ex As Exception
             'Запишем в лог-файл информацию об ошибке

@@ -295,6 +295,15 @@ Namespace Global.FastReport
                     Else
                         line = If(line = "", word, line & " " & word)
                     End If
+                    ' A word wider than the cell is broken inside it
+                    Do While line.Length > 1 AndAlso g.MeasureString(line, Font).Width > width
+                        Dim n As Integer = line.Length - 1
+                        Do While n > 1 AndAlso g.MeasureString(line.Substring(0, n), Font).Width > width
+                            n -= 1
+                        Loop
+                        lines.Add(line.Substring(0, n))
+                        line = line.Substring(n)
+                    Loop
                 Next
                 lines.Add(line)
             Next

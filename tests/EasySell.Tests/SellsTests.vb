@@ -268,7 +268,7 @@ Public Class SellsTests
                                                   SellsUI.Answer(Of frmResources)(Sub(r)
                                                                                       Assert.Equal("2", r.lstGoods.Items(1).SubItems(2).Text)
                                                                                       r.lstGoods.Items(0).Selected = True
-                                                                                      r.txtQuantity.Text = "1"
+                                                                                      r.txtQuantity.Text = "0,5"
                                                                                       r.btnOK.PerformClick()
                                                                                   End Sub)
                                                   f.btnAddResource.PerformClick()
@@ -278,7 +278,7 @@ Public Class SellsTests
             SellsUI.Check()
             Assert.Equal({"1200"}, SellsUI.Column(main.lstServices, 2))
             Assert.True(main.lstServices.Items(0).Selected)
-            Assert.Equal("1<RESITEM>Чай<RESITEM>1<RESITEM>Товар<RESROW>2<RESITEM>Кофе<RESITEM>2<RESITEM>Товар<RESROW>", myServices(0).Resources)
+            Assert.Equal("1<RESITEM>Чай<RESITEM>0.5<RESITEM>Товар<RESROW>2<RESITEM>Кофе<RESITEM>2<RESITEM>Товар<RESROW>", myServices(0).Resources)
 
             Dim region As Integer = -1
             SellsUI.Answer(Of frmSearchOptions)(Sub(f)

@@ -125,9 +125,10 @@ Public Class ClientProcessTests
                 TypeInto(WaitForWindow("Активация"), "{space}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{Tab}", "{space}")
                 Dim version As Version = Reflection.AssemblyName.GetAssemblyName(Path.Combine(dir, "EasySell.exe")).Version
                 Dim admin As String = WaitForWindow(String.Format("EasySell - Администрирование [EasySellWCFService]. Версия {0}.{1:00}", version.Major, version.Minor))
-                '«Справка» -> «Проверить обновления» (Help -> Check for updates)
+                '«Справка» -> «Проверить обновления» (Help -> Check for updates): the item is clicked once the menu's window is shown
+                Dim shown As String() = TopWindows()
                 ClickAt(admin, 110, 12)
-                Threading.Thread.Sleep(1000)
+                Assert.True(WaitFor(Function() TopWindows().Except(shown).Any()), Windows())
                 ClickAt(admin, 200, 66)
                 TypeInto(WaitForWindow("EasySell"), "{Return}")
                 Assert.True(client.WaitForExit(30000), Windows())

@@ -98,6 +98,11 @@ Public Module TestHost
         Return XDoTool("search --onlyvisible --name . getwindowname %@").Replace(ControlChars.Lf, " | ")
     End Function
 
+    ''' <summary>Ids of the visible top-level windows, named or not (a menu drops down in a window without a name).</summary>
+    Public Function TopWindows() As String()
+        Return XDoTool("search --onlyvisible --maxdepth 1 """"").Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
     ''' <summary>A window with this title is shown on the screen (Xvfb).</summary>
     Public Function WindowShown(title As String) As Boolean
         Return XDoTool("search --onlyvisible --name . getwindowname %@").Split(ControlChars.Lf).Contains(title)

@@ -172,6 +172,23 @@ Public Class WebServicesTests
         End Using
     End Sub
 
+    ''' <summary>Search pictures for the store's goods (the one with this ID, or all others) and save them once every row has its answer, or after 30 s.</summary>
+    Private Shared Sub SearchImages(session As ClientSession, store As frmMainStore, id As Integer, only As Boolean)
+        For Each row As ListViewItem In store.lstGoods.Items
+            row.Selected = (CInt(row.Text) = id) = only
+        Next
+        Dim till As Date = Date.Now.AddSeconds(30)
+        WhenReady(Function() Date.Now > till OrElse session.Forms.frmSearchImages.Visible AndAlso Not Application.OpenForms.OfType(Of frmProgress)().Any(Function(p) p.Visible) _
+                             AndAlso session.Forms.frmSearchImages.lstGoods.Items.Cast(Of ListViewItem)().All(Function(row) Not String.IsNullOrEmpty(row.Tag)),
+                  Sub()
+                      For Each p As frmProgress In Application.OpenForms.OfType(Of frmProgress)().ToList()
+                          p.Close()
+                      Next
+                      session.Forms.frmSearchImages.Button2.PerformClick()
+                  End Sub)
+        store.btnSearchImages.PerformClick()
+    End Sub
+
     <Fact>
     Public Sub SearchImagesSavesPicturesOfSelectedGoods()
         Using session As New ClientSession(), services As New WebServicesHost()
@@ -180,19 +197,16 @@ Public Class WebServicesTests
             Dim drill As Integer = AddGood(store, "Дрель ударная")
             Dim mug As Integer = AddGood(store, "Кружка")
             Dim kettle As Integer = AddGood(store, "Чайник")
-            For Each row As ListViewItem In store.lstGoods.Items
-                row.Selected = CInt(row.Text) <> kettle
-            Next
-
-            WhenReady(Function() session.Forms.frmSearchImages.Visible AndAlso Not Application.OpenForms.OfType(Of frmProgress)().Any(Function(p) p.Visible) _
-                                 AndAlso session.Forms.frmSearchImages.lstGoods.Items.Cast(Of ListViewItem)().All(Function(row) Not String.IsNullOrEmpty(row.Tag)),
-                      Sub() session.Forms.frmSearchImages.Button2.PerformClick())
-            store.btnSearchImages.PerformClick()
-
+            SearchImages(session, store, kettle, False)
             RefreshGoodList()
             Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "дрель ударная.png")), ServerPicture(drill))
             Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "кружка.png")), ServerPicture(mug))
             Assert.Equal("", myGoods.Single(Function(g) g.ID = kettle).Attachment)
+
+            'A second search in the same session
+            SearchImages(session, store, kettle, True)
+            RefreshGoodList()
+            Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "чайник.png")), ServerPicture(kettle))
         End Using
     End Sub
 
