@@ -54,6 +54,8 @@ Public Class StartTests
 End Class
 
 ''' <summary>The EasySell.exe client started on its own (paths that end in End), with its own HOME.</summary>
+''' <remarks>Not beside the in-process client: its windows have the same titles and stand at the same place.</remarks>
+<Collection("Client")>
 Public Class ClientProcessTests
 
     Private Shared Function StartClient(ByRef proc As Process, Optional dir As String = Nothing) As String
@@ -126,9 +128,9 @@ Public Class ClientProcessTests
                 Dim version As Version = Reflection.AssemblyName.GetAssemblyName(Path.Combine(dir, "EasySell.exe")).Version
                 Dim admin As String = WaitForWindow(String.Format("EasySell - Администрирование [EasySellWCFService]. Версия {0}.{1:00}", version.Major, version.Minor))
                 '«Справка» -> «Проверить обновления» (Help -> Check for updates): the item is clicked once the menu's window is shown
-                Dim shown As String() = TopWindows()
+                Dim shown As String() = UnnamedWindows()
                 ClickAt(admin, 110, 12)
-                Assert.True(WaitFor(Function() TopWindows().Except(shown).Any()), Windows())
+                Assert.True(WaitFor(Function() UnnamedWindows().Except(shown).Any()), Windows())
                 ClickAt(admin, 200, 66)
                 TypeInto(WaitForWindow("EasySell"), "{Return}")
                 Assert.True(client.WaitForExit(30000), Windows())

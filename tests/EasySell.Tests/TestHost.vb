@@ -98,9 +98,10 @@ Public Module TestHost
         Return XDoTool("search --onlyvisible --name . getwindowname %@").Replace(ControlChars.Lf, " | ")
     End Function
 
-    ''' <summary>Ids of the visible top-level windows, named or not (a menu drops down in a window without a name).</summary>
-    Public Function TopWindows() As String()
-        Return XDoTool("search --onlyvisible --maxdepth 1 """"").Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+    ''' <summary>Ids of the visible top-level windows without a name (a menu drops down in one).</summary>
+    Public Function UnnamedWindows() As String()
+        Return XDoTool("search --onlyvisible --maxdepth 1 """"").Split({ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries) _
+            .Where(Function(id) XDoTool("getwindowname " & id).TrimEnd(ControlChars.Lf) = "").ToArray()
     End Function
 
     ''' <summary>A window with this title is shown on the screen (Xvfb).</summary>
