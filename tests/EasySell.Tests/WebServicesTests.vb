@@ -172,10 +172,10 @@ Public Class WebServicesTests
         End Using
     End Sub
 
-    ''' <summary>Search pictures for the store's goods (the one with this ID, or all others) and save them once every row has its answer, or after 30 s.</summary>
-    Private Shared Sub SearchImages(session As ClientSession, store As frmMainStore, id As Integer, only As Boolean)
+    ''' <summary>Search pictures for the store's goods with these IDs and save them once every row has its answer, or after 30 s.</summary>
+    Private Shared Sub SearchImages(session As ClientSession, store As frmMainStore, ParamArray ids() As Integer)
         For Each row As ListViewItem In store.lstGoods.Items
-            row.Selected = (CInt(row.Text) = id) = only
+            row.Selected = ids.Contains(CInt(row.Text))
         Next
         Dim till As Date = Date.Now.AddSeconds(30)
         WhenReady(Function() Date.Now > till OrElse session.Forms.frmSearchImages.Visible AndAlso Not Application.OpenForms.OfType(Of frmProgress)().Any(Function(p) p.Visible) _
@@ -197,14 +197,14 @@ Public Class WebServicesTests
             Dim drill As Integer = AddGood(store, "Дрель ударная")
             Dim mug As Integer = AddGood(store, "Кружка")
             Dim kettle As Integer = AddGood(store, "Чайник")
-            SearchImages(session, store, kettle, False)
+            SearchImages(session, store, drill, mug)
             RefreshGoodList()
             Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "дрель ударная.png")), ServerPicture(drill))
             Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "кружка.png")), ServerPicture(mug))
             Assert.Equal("", myGoods.Single(Function(g) g.ID = kettle).Attachment)
 
             'A second search in the same session
-            SearchImages(session, store, kettle, True)
+            SearchImages(session, store, kettle)
             RefreshGoodList()
             Assert.Equal(File.ReadAllBytes(Path.Combine(WebServicesHost.Dir, "Pictures", "чайник.png")), ServerPicture(kettle))
         End Using
