@@ -25,10 +25,15 @@ Module FileTransferProcedures
             'Create a client
             Dim client As New EasySellWCFServiceClient(binding, endpoint)
 
-            DownloadSuccessfull = client.UploadFile(serverName, userfile, CardID, fileName)
+            Try
+                DownloadSuccessfull = client.UploadFile(serverName, userfile, CardID, fileName)
 
-            'Close client
-            client.Close()
+                'Close client
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical)
@@ -36,7 +41,7 @@ Module FileTransferProcedures
 
         If DownloadSuccessfull = False Then
             MsgBox("Во время загрузки файла на сервер произошла ошибка.", vbCritical)
-            End
+            Exit Sub
         End If
 
     End Sub
@@ -70,9 +75,15 @@ Module FileTransferProcedures
             'Create a client
             Dim client As New EasySellWCFServiceClient(binding, endpoint)
 
-            Dim DownloadedFile As Byte() = client.DownloadFile(serverName, CardID, fileName)
-            'Close client
-            client.Close()
+            Dim DownloadedFile As Byte() = Nothing
+            Try
+                DownloadedFile = client.DownloadFile(serverName, CardID, fileName)
+                'Close client
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
 
             If DownloadedFile.Length = 1 Then
                 Return False
@@ -83,9 +94,15 @@ Module FileTransferProcedures
             fs = IO.File.Open(appPath & "\Files\" & CardID & "_" & fileName, IO.FileMode.Create)
 
             Dim MyBinaryWriter As BinaryWriter = Nothing
-            MyBinaryWriter = New BinaryWriter(fs)
+            Try
+                MyBinaryWriter = New BinaryWriter(fs)
 
-            MyBinaryWriter.Write(DownloadedFile)
+                MyBinaryWriter.Write(DownloadedFile)
+            Catch
+                fs.Close()
+                IO.File.Delete(appPath & "\Files\" & CardID & "_" & fileName)
+                Throw
+            End Try
 
             If Not (fs Is Nothing) Then
                 fs.Close()
@@ -123,10 +140,15 @@ Module FileTransferProcedures
             'Create a client
             Dim client As New EasySellWCFServiceClient(binding, endpoint)
 
-            DownloadSuccessfull = client.UploadImage(serverName, userfile, GoodID, fileName)
+            Try
+                DownloadSuccessfull = client.UploadImage(serverName, userfile, GoodID, fileName)
 
-            'Close client
-            client.Close()
+                'Close client
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
 
         Catch ex As Exception
             MsgBox(ex.Message, vbCritical)
@@ -167,9 +189,15 @@ Module FileTransferProcedures
             'Create a client
             Dim client As New EasySellWCFServiceClient(binding, endpoint)
 
-            Dim DownloadedImage As Byte() = client.DownloadImage(serverName, GoodID, fileName)
-            'Close client
-            client.Close()
+            Dim DownloadedImage As Byte() = Nothing
+            Try
+                DownloadedImage = client.DownloadImage(serverName, GoodID, fileName)
+                'Close client
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
 
             If DownloadedImage.Length = 1 Then
                 Return False
@@ -180,9 +208,15 @@ Module FileTransferProcedures
             fs = IO.File.Open(appPath & "\Images\" & GoodID & "_" & fileName, IO.FileMode.Create)
 
             Dim MyBinaryWriter As BinaryWriter = Nothing
-            MyBinaryWriter = New BinaryWriter(fs)
+            Try
+                MyBinaryWriter = New BinaryWriter(fs)
 
-            MyBinaryWriter.Write(DownloadedImage)
+                MyBinaryWriter.Write(DownloadedImage)
+            Catch
+                fs.Close()
+                IO.File.Delete(appPath & "\Images\" & GoodID & "_" & fileName)
+                Throw
+            End Try
 
             If Not (fs Is Nothing) Then
                 fs.Close()
