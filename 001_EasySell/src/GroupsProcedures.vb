@@ -1,14 +1,14 @@
 Module GroupsProcedures
     Public Sub AddGroupToDataBase(newGroup As Varibles.group)
-        SendCommand("INSERT INTO Groups VALUES ('" & newGroup.Name & "');")
+        SendCommand("INSERT INTO Groups VALUES ('" & Replace(newGroup.Name, "'", "''") & "');")
         RefreshGroupList()
     End Sub
     Public Sub AddServiceTypeToDataBase(newServiceType As Varibles.servicetype)
-        SendCommand("INSERT INTO ServiceTypes VALUES ('" & newServiceType.Name & "');")
+        SendCommand("INSERT INTO ServiceTypes VALUES ('" & Replace(newServiceType.Name, "'", "''") & "');")
         RefreshServiceTypesList()
     End Sub
     Public Sub AddTypeToDataBase(newType As Varibles.type)
-        SendCommand("INSERT INTO Types VALUES ('" & newType.Name & "');")
+        SendCommand("INSERT INTO Types VALUES ('" & Replace(newType.Name, "'", "''") & "');")
         RefreshTypeList()
     End Sub
     Public Sub RefreshGroups()
