@@ -44,7 +44,8 @@ Namespace My
             End Get
         End Property
         
-        <Global.System.Configuration.SettingAttribute(),  _
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Configuration.SettingAttribute(),  _
          Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode")>  _
         Public Property ForeColorProperty() As Global.System.Drawing.Color
             Get
@@ -55,7 +56,8 @@ Namespace My
             End Set
         End Property
         
-        <Global.System.Configuration.SettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Configuration.SettingAttribute(),  _
          Global.System.Diagnostics.CodeAnalysis.SuppressMessageAttribute("Microsoft.Performance", "CA1811:AvoidUncalledPrivateCode"),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.ConnectionString),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Data Source=MainDatabase.db")>  _
