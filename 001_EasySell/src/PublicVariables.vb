@@ -16,9 +16,12 @@ Module TaskProcedures
         myCommand.Parameters.AddWithValue("@task", newTask.Task)
         myCommand.Parameters.AddWithValue("@remember", newTask.Remember)
         myCommand.Parameters.AddWithValue("@finished", newTask.Finished.ToString)
-        myCommand.ExecuteNonQuery()
-        myCommand.Dispose()
-        myConnection.Close()
+        Try
+            myCommand.ExecuteNonQuery()
+        Finally
+            myCommand.Dispose()
+            myConnection.Close()
+        End Try
         ' The list is rebuilt from myTasks, not from the database, so the new row appears only
         ' once it is in myTasks.
         RefreshTaskList()
@@ -81,7 +84,7 @@ Module TaskProcedures
     Sub DeleteTaskFromDataBase()
         Dim answer As MsgBoxResult
         ' Anything but Yes cancels, and nothing is deleted.
-        answer = MsgBox("Удалить выделенные задачи безвозвратно?", MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.YesNo)
+        answer = MsgBox("Удалить выделенные задачи безвозвратно?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
         If answer <> MsgBoxResult.Yes Then Exit Sub
         For Each i As Integer In frmTasks.lstTasks.SelectedIndices
             Dim myConnection As New SQLiteConnection()
@@ -92,13 +95,20 @@ Module TaskProcedures
             ' sharing that ID and DateTime are removed.
             myCommand.CommandText = String.Format("Delete From Tasks Where ID={0} AND DateTime =@dateTime;", frmTasks.lstTasks.Items.Item(i).SubItems.Item(0).Text)
             myCommand.Parameters.AddWithValue("@dateTime", frmTasks.lstTasks.Items.Item(i).Tag)
-            myCommand.ExecuteNonQuery()
-            myCommand.Dispose()
-            myConnection.Close()
+            Try
+                myCommand.ExecuteNonQuery()
+            Finally
+                myCommand.Dispose()
+                myConnection.Close()
+            End Try
         Next
-        ' After Clear, both calls below loop over an empty myTasks, so both lists come out empty
-        ' until myTasks is filled again.
-        myTasks.Clear()
+        ' Only the deleted tasks are removed from myTasks, so both calls below still see the
+        ' remaining tasks.
+        For Each i As Integer In frmTasks.lstTasks.SelectedIndices
+            For k As Integer = myTasks.Count - 1 To 0 Step -1
+                If myTasks.Item(k).ID = frmTasks.lstTasks.Items.Item(i).SubItems.Item(0).Text AndAlso myTasks.Item(k).DateTime = frmTasks.lstTasks.Items.Item(i).Tag Then myTasks.RemoveAt(k)
+            Next
+        Next
         GetActualTasks()
         ' Both calls refill frmMain.lstTasks, so the last one wins: the list shows reminders while
         ' lblActualTasks keeps today's count.
@@ -340,6 +350,7 @@ Module TenderFunctions
         ' This lets the splash screen paint before the blocking request on the UI thread.
         frmWaitSplashScreen.Show()
         My.Application.DoEvents()
+        Try
         ' The tenders are cleared before the request, so a failed request leaves myTenders empty.
         TenderObjects.myTenders.Clear()
         frmMainAuctions.lstTenders.Items.Clear()
@@ -359,13 +370,16 @@ Module TenderFunctions
         tenderRequest.UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.1; en)"
         tenderResponce = tenderRequest.GetResponse()
 
-        receiveStream = tenderResponce.GetResponseStream()
-        readStream = New StreamReader(receiveStream)
+        Try
+            receiveStream = tenderResponce.GetResponseStream()
+            readStream = New StreamReader(receiveStream)
 
-        result = readStream.ReadToEnd()
-        readStream.Close()
-        receiveStream.Close()
-        tenderResponce.Close()
+            result = readStream.ReadToEnd()
+        Finally
+            If readStream IsNot Nothing Then readStream.Close()
+            If receiveStream IsNot Nothing Then receiveStream.Close()
+            tenderResponce.Close()
+        End Try
 
         ' The first line is the page count, and each later line is one tender. The last segment
         ' after the final CR is skipped. With CRLF endings each line starts with LF, which Val in
@@ -408,7 +422,9 @@ Module TenderFunctions
         ' This assumes 50 tenders per page. On page 3 with 50 tenders, UBound is 51, so the label
         ' reads "101-150/" followed by the page count.
         frmMainAuctions.lblTenderCounter.Text = ((TenderObjects.currentPage * 50) - 50 + 1).ToString + "-" + ((TenderObjects.currentPage * 50) - 50 + UBound(strArray) - 2 + 1).ToString + "/" + pageCount
-        frmWaitSplashScreen.Close()
+        Finally
+            frmWaitSplashScreen.Close()
+        End Try
         For i As Integer = 0 To frmMainAuctions.lstTenders.Columns.Count - 1
             ' -2 sizes each column to its header text, and the last column fills the remaining
             ' width. This is done after all rows are added.

@@ -27,7 +27,6 @@ Public Class frmMainAuctions
         Try
             GetTenders()
         Catch ex As Exception
-            frmWaitSplashScreen.Close()
             lstTenders.Visible = True
             MsgBox("Не удалось получить список тендеров: " & ex.Message, MsgBoxStyle.Exclamation)
         End Try

@@ -29,24 +29,6 @@ Public Class frmTasks
 
     Private Sub btnDelete_Click(sender As System.Object, e As System.EventArgs) Handles btnDelete.Click
         DeleteTaskFromDataBase()
-
-        'DeleteTaskFromDataBase clears myTasks: re-read the tasks from the local database
-        myTasks.Clear()
-        Dim sqlDataSet As New DataSet()
-        Dim sqlDataAdapter As New Data.SQLite.SQLiteDataAdapter("SELECT * FROM Tasks;", "Data Source=" & appPath & "\sells.krm;")
-        sqlDataAdapter.Fill(sqlDataSet)
-        For i As Integer = 0 To sqlDataSet.Tables(0).Rows.Count - 1
-            Dim newTask As New task
-            With newTask
-                .ID = sqlDataSet.Tables(0).Rows(i)(0).ToString
-                .DateTime = sqlDataSet.Tables(0).Rows(i)(1).ToString
-                .Type = sqlDataSet.Tables(0).Rows(i)(2).ToString
-                .Task = sqlDataSet.Tables(0).Rows(i)(3).ToString
-                .Remember = sqlDataSet.Tables(0).Rows(i)(4).ToString
-                .Finished = (sqlDataSet.Tables(0).Rows(i)(5).ToString = "True")
-            End With
-            myTasks.Add(newTask)
-        Next
         RefreshTaskList()
     End Sub
 
