@@ -13,7 +13,7 @@ Module RSS
         Try
 
             Dim request As WebRequest = WebRequest.Create(rssURL)
-            Dim response As WebResponse = request.GetResponse()
+            Using response As WebResponse = request.GetResponse()
             Dim str As Stream = response.GetResponseStream()
 
             Dim xml As New Xml.XmlDocument
@@ -62,6 +62,7 @@ Module RSS
                 End If
 
             Next 'переходим к следующему узлу
+            End Using
 
         Catch ex As Exception
             ' Any network or XML failure is logged and ends the loop; items added before the
@@ -76,8 +77,8 @@ Module RSS
         Else
             ' Only &quot and &nbsp are replaced, before tags are removed; other entities stay as
             ' they are.
-            HTML = Replace(HTML, "&quot", Chr(34))
-            HTML = Replace(HTML, "&nbsp", " ")
+            HTML = Regex.Replace(HTML, "&quot;?", """")
+            HTML = Regex.Replace(HTML, "&nbsp;?", " ")
             Return Regex.Replace(HTML, "<[^>]*>", "")
         End If
     End Function
