@@ -90,16 +90,18 @@ Module ReportProcedures
                 report.SetParameterValue(paramsNames(i), paramsValues(i))
             End If
         Next
-        If Not preview Then
-            report.PrintSettings.ShowDialog = False
-            report.Prepare()
-            report.PrintPrepared()
+        Try
+            If Not preview Then
+                report.PrintSettings.ShowDialog = False
+                report.Prepare()
+                report.PrintPrepared()
+            Else
+                report.Prepare()
+                report.Show()
+            End If
+        Finally
             report.Dispose()
-        Else
-            report.Prepare()
-            report.Show()
-            report.Dispose()
-        End If
+        End Try
 
     End Sub
 
