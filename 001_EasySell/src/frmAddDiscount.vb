@@ -56,6 +56,9 @@ Public Class frmAddDiscount
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+        If lstGoodsServices.SelectedIndices.Count = 0 OrElse EaTextBox1.Text.Trim = "" Then
+            Exit Sub
+        End If
         Dim newDiscount As New discounts
         With newDiscount
             ' Val reads only a dot as the decimal separator and stops at a comma, so "2,5" would
