@@ -87,8 +87,13 @@ Public Class frmAddUser
             chkServiceSellEdit.Checked = False
             chkSellsEdit.Checked = False
         End If
-        Me.Height = 232
-        Panel1.Visible = False
+        If chkAdministration.Checked OrElse Not CheckBox1.Checked Then
+            Me.Height = 232
+            Panel1.Visible = False
+        Else
+            Me.Height = 483
+            Panel1.Visible = True
+        End If
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
