@@ -6,6 +6,7 @@ Imports System.Net.Security
 Public Class frmDownloadReports
 
    Dim downloadcompleted As Boolean
+   Dim downloadfailed As Boolean
    Public totalSize As Long
     Public downloadedBytes As Long
    Public percentage As Integer
@@ -43,6 +44,8 @@ Public Class frmDownloadReports
          My.Application.DoEvents()
       Loop
 
+      If downloadfailed Then Exit Sub
+
       FileNumb = FreeFile()
       cursize = 0
       ReDim Preserve file(cursize)
@@ -56,7 +59,7 @@ Public Class frmDownloadReports
 
       lstReports.Items.Clear()
 
-      For x = 0 To UBound(file)
+      For x = 0 To cursize - 1
          fil = file(x).Split("#")
 
          Dim str1 As String = My.Computer.FileSystem.GetName(fil(0))
@@ -82,6 +85,7 @@ Public Class frmDownloadReports
 		ElseIf Not e.Error Is Nothing Then
 			MsgBox("В процессе синхронизации произошла ошибка." & vbCrLf & e.Error.Message & vbCrLf & Varibles.URL, MsgBoxStyle.Exclamation)
 		End If
+		downloadfailed = e.Cancelled OrElse e.Error IsNot Nothing
 		downloadcompleted = True
 	End Sub
 
@@ -143,6 +147,11 @@ Public Class frmDownloadReports
                Do While downloadcompleted = False
                   My.Application.DoEvents()
                Loop
+
+               If downloadfailed Then
+                  Me.Enabled = True
+                  Exit Sub
+               End If
             End If
          Next
 
