@@ -57,7 +57,7 @@ Public Class frmEditReports
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim Report As New FastReport.Report
+        Using Report As New FastReport.Report
         ' The dialog stays hidden while the designer is open and closes afterwards. With no
         ' selection, the loops do nothing and the dialog simply closes.
         Me.Hide()
@@ -84,6 +84,7 @@ Public Class frmEditReports
                 Report.Design(True)
             Next
         End If
+        End Using
         Me.Close()
     End Sub
 
