@@ -13,7 +13,7 @@ Public Class frmEndlessProgress
     ''' percentage must stay within the bar's 0 to 100 range.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        lblStatus.Text = PubURL
+        If PubURL IsNot Nothing Then lblStatus.Text = PubURL
         ProgressBar1.Value = percentage
     End Sub
 
