@@ -179,8 +179,9 @@ Public Class frmGood
                 lFailová_délka += 1
             End While
             fIn.Close()
-        Catch IOSE As IOException
+        Catch IOSE As Exception
             ' On a read error the row just added is removed and nothing is uploaded.
+            If fIn IsNot Nothing Then fIn.Close()
             IO.File.AppendAllText(appPath & "\log.txt", "[" & Now().ToString & "] " & "Add Image Exception: " & IOSE.Message & vbNewLine, Encoding.UTF8)
             MsgBox("Не удалось прочитать файл!", MsgBoxStyle.Critical)
             lstAttachments.Items(lstAttachments.Items.Count - 1).Remove()
@@ -213,7 +214,7 @@ Public Class frmGood
     End Sub
 
     Private Sub btnDeleteDocument_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteDocument.Click
-        Dim answer As MsgBoxResult = MsgBox("Удалить выделенные изображения безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.Critical)
+        Dim answer As MsgBoxResult = MsgBox("Удалить выделенные изображения безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If answer <> MsgBoxResult.Yes Then Exit Sub
 
         ' Removing an item changes SelectedIndices and breaks the For Each, so the scan restarts
@@ -274,7 +275,8 @@ Public Class frmGood
                 lFailová_délka += 1
             End While
             fIn.Close()
-        Catch IOSE As IOException
+        Catch IOSE As Exception
+            If fIn IsNot Nothing Then fIn.Close()
             IO.File.AppendAllText(appPath & "\log.txt", "[" & Now().ToString & "] " & "Add Image Exception: " & IOSE.Message & vbNewLine, Encoding.UTF8)
             MsgBox("Не удалось прочитать файл!", MsgBoxStyle.Critical)
             lstAttachments.Items(lstAttachments.Items.Count - 1).Remove()
