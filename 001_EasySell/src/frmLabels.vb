@@ -106,14 +106,7 @@ Public Class frmLabels
 
                 strC = strR
 
-                strC = strC.Replace("GoodName", UCase(frmMainStore.lstGoods.Items(iSelRep).SubItems(1).Text))
-                strC = strC.Replace("Price", (frmMainStore.lstGoods.Items(iSelRep).SubItems(3).Text))
-                strC = strC.Replace("Dimension", frmMainStore.lstGoods.Items(iSelRep).SubItems(5).Text)
-                strC = strC.Replace("Supplier", frmMainStore.lstGoods.Items(iSelRep).SubItems(7).Text)
-                strC = strC.Replace("Company", myOrganizationCredits.TradeName)
-                strC = strC.Replace("Department", frmMainStore.lstGoods.Items(iSelRep).SubItems(9).Text)
-                strC = strC.Replace("Group", frmMainStore.lstGoods.Items(iSelRep).SubItems(6).Text)
-                strC = strC.Replace("Date", DateTime.Now.ToShortDateString)
+                strC = FillLabel(strC, iSelRep)
 
                 strTab = "style=""" 'присвоение меток ячейки таблицы
 
@@ -139,14 +132,7 @@ Public Class frmLabels
 
                 strC = strR
 
-                strC = strC.Replace("GoodName", UCase(frmMainStore.lstGoods.Items(iSelRep).SubItems(1).Text))
-                strC = strC.Replace("Price", (frmMainStore.lstGoods.Items(iSelRep).SubItems(3).Text))
-                strC = strC.Replace("Dimension", frmMainStore.lstGoods.Items(iSelRep).SubItems(5).Text)
-                strC = strC.Replace("Supplier", frmMainStore.lstGoods.Items(iSelRep).SubItems(7).Text)
-                strC = strC.Replace("Company", myOrganizationCredits.TradeName)
-                strC = strC.Replace("Department", frmMainStore.lstGoods.Items(iSelRep).SubItems(9).Text)
-                strC = strC.Replace("Group", frmMainStore.lstGoods.Items(iSelRep).SubItems(6).Text)
-                strC = strC.Replace("Date", DateTime.Now.ToShortDateString)
+                strC = FillLabel(strC, iSelRep)
 
                 strTab = "style=""" 'присвоение меток ячейки таблицы
 
@@ -198,6 +184,19 @@ Public Class frmLabels
         WebBrowser1.Document.Write(strD)
 
     End Sub
+
+    Private Function FillLabel(ByVal strT As String, ByVal iItem As Integer) As String
+        Dim d As New System.Collections.Generic.Dictionary(Of String, String)
+        d("GoodName") = UCase(frmMainStore.lstGoods.Items(iItem).SubItems(1).Text)
+        d("Price") = frmMainStore.lstGoods.Items(iItem).SubItems(3).Text
+        d("Dimension") = frmMainStore.lstGoods.Items(iItem).SubItems(5).Text
+        d("Supplier") = frmMainStore.lstGoods.Items(iItem).SubItems(7).Text
+        d("Company") = myOrganizationCredits.TradeName
+        d("Department") = frmMainStore.lstGoods.Items(iItem).SubItems(9).Text
+        d("Group") = frmMainStore.lstGoods.Items(iItem).SubItems(6).Text
+        d("Date") = DateTime.Now.ToShortDateString
+        Return System.Text.RegularExpressions.Regex.Replace(strT, "GoodName|Price|Dimension|Supplier|Company|Department|Group|Date", Function(m As System.Text.RegularExpressions.Match) d(m.Value))
+    End Function
 
     Private Sub EaTextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EaTextBox1.TextChanged
         Call RefreshLabels()
