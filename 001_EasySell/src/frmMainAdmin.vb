@@ -87,6 +87,7 @@ Public Class frmMainAdmin
 
             Dim result_del As String
             result_del = ws_del.DeleteDataBase(serverName)
+            ws_del.Close()
 
             If result_del = "0" Then
                 MsgBox("Операция удаления текущей базы данных выполнена успешно.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
@@ -107,6 +108,7 @@ Public Class frmMainAdmin
 
             Dim result As String
             result = ws.CreateDataBase(serverName)
+            ws.Close()
 
             If result = "0" Then
                 MsgBox("Операция создания новой базы данных выполнена успешно. Обязательно выполните обновление базы данных.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
@@ -128,8 +130,8 @@ Public Class frmMainAdmin
         ws.Endpoint.Address = endpointAddress
 
         Dim result As String
-        result = ws.CreateDataBase(serverName)
         result = ws.BackUpDataBase(serverName)
+        ws.Close()
 
         If result = "0" Then
             MsgBox("Операция выполнена успешно.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
@@ -200,6 +202,7 @@ Public Class frmMainAdmin
 
                     Dim result As String
                     result = ws.UpgradeDataBase(serverName)
+                    ws.Close()
 
                     If result = "0" Then
                         MsgBox("Операция выполнена успешно.", MsgBoxStyle.OkOnly + MsgBoxStyle.Information)
