@@ -37,9 +37,7 @@ Public Class frmPrivatePersonCard
             End With
             newCard.Attachment = ""
 
-            If Me.Text = "Новый контакт" Then
-                myContacts.Add(newContact)
-            End If
+            myContacts.Add(newContact)
 
             AddPrivatePersonCardToDataBase(newCard, newContact)
             myCards.Add(newCard)
