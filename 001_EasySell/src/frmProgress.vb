@@ -34,7 +34,7 @@ Public Class frmProgress
             Else
                 percentage = 100
             End If
-            ' Lets an abort click set stopsearch, which is checked once per item before waiting.
+            ' Lets an abort click set stopsearch, which is checked before and while waiting.
             My.Application.DoEvents()
             if stopsearch then
                 Close()
@@ -44,6 +44,10 @@ Public Class frmProgress
             ' An empty Tag means this item's search has not finished yet.
             Do While string.IsNullOrEmpty(frmSearchImages.lstGoods.Items(i).Tag)
                 My.Application.DoEvents()
+                If stopsearch Then
+                    Close()
+                    Exit Sub
+                End If
             Loop
             res = frmSearchImages.lstGoods.Items(i).Tag
             ' The text "Nothing" or a blank result means no image was found.
