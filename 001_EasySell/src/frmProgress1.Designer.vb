@@ -108,7 +108,7 @@ Partial Class frmProgress
         Me.ProgressBar1.Location = New System.Drawing.Point(12, 50)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(437, 23)
-        Me.ProgressBar1.Style = System.Windows.Forms.ProgressBarStyle.Marquee
+        Me.ProgressBar1.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.ProgressBar1.TabIndex = 34
         '
         'Button1
