@@ -23,6 +23,11 @@ Public Class frmReportWizard
                     My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\MyReports")
                 End If
 
+                If EaTextBox1.Text.Trim() = "" OrElse EaTextBox1.Text.IndexOfAny(System.IO.Path.GetInvalidFileNameChars()) >= 0 Then
+                    MsgBox("Недопустимое имя файла.", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
+
                 ' This check runs before anything is written, so an existing report keeps its
                 ' .frx, .type and .desc files. Only the .frx name is tested.
                 If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath & "\MyReports\" & EaTextBox1.Text & ".frx") Then
@@ -91,6 +96,7 @@ Public Class frmReportWizard
                 ' Design(True) opens the FastReport designer modally, so the wizard closes only
                 ' after the user leaves the designer.
                 lReport.Design(True)
+                lReport.Dispose()
 
                 Me.Close()
 
