@@ -51,6 +51,7 @@ Public Class frmSearchImages
         ' The form is disabled so the DoEvents calls below cannot start a second save.
         Enabled = False
         frmEndlessProgress.Show()
+        Try
         Dim selectedGood As Integer
         Dim imgUrl As String
         Dim imageNameGenerated As String
@@ -87,8 +88,13 @@ Public Class frmSearchImages
                 End If
             Next
         Next
-        Enabled = True
-        frmEndlessProgress.Hide()
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Return
+        Finally
+            Enabled = True
+            frmEndlessProgress.Hide()
+        End Try
         Close()
     End Sub
 
