@@ -155,6 +155,7 @@ Public Class frmTemplateDesigner
                     ext = "jpeg"
                 Case Else
                     MsgBox("Формат файла не поддерживается.", MsgBoxStyle.Exclamation)
+                    Image1.Dispose()
                     Exit Sub
             End Select
 
@@ -162,6 +163,7 @@ Public Class frmTemplateDesigner
             ' separate image file. The base64 text is about 4/3 the size of the encoded bytes, so
             ' a 30000-byte PNG adds about 40000 characters to the template.
             Dim imager As String = "data:image/" & ext & ";base64," & ImageToBase64(Image1, imgformat)
+            Image1.Dispose()
 
             Clipboard.Clear()
             ' The image snippet resource must contain the [SRC] and [ALT] markers. If a marker is
