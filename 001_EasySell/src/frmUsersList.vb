@@ -74,7 +74,7 @@ Public Class frmUsersList
 
     Private Sub btnDeleteUser_Click(sender As Object, e As EventArgs) Handles btnDeleteUser.Click
 
-        Dim result As MsgBoxResult = MsgBox("Удалить выделенного пользователя?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, Nothing)
+        Dim result As MsgBoxResult = MsgBox("Удалить выделенного пользователя?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Nothing)
         If result = MsgBoxResult.No Then Exit Sub
         Dim selectedItemIndex As Integer
         For Each selectedItemIndex In lstUsersList.SelectedIndices
