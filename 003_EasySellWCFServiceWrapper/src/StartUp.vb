@@ -40,6 +40,7 @@ Module StartUp
         'Есть только один мьютекс в системе, под именем "Global\EasySellServer"
 
         System.Windows.Forms.Application.Run(frm)
+        GC.KeepAlive(mtx)
 
     End Sub
 
