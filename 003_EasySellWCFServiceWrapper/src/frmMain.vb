@@ -15,11 +15,17 @@ Public Class frmMain
     Public port As String = "7832"
 
     Sub RunAtStartup(ApplicationName As String, ApplicationPath As String)
-        Dim run As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
-        With run
-            .OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
-            .SetValue(ApplicationName, ApplicationPath)
-        End With
+        Try
+            Using run As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run")
+                With run
+                    Using runKey As Microsoft.Win32.RegistryKey = .OpenSubKey("SOFTWARE\Microsoft\Windows\CurrentVersion\Run", True)
+                    End Using
+                    .SetValue(ApplicationName, ApplicationPath)
+                End With
+            End Using
+        Catch ex As UnauthorizedAccessException
+        Catch ex As System.Security.SecurityException
+        End Try
     End Sub
 
     Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
