@@ -31,7 +31,7 @@ Public Class frmMain
                 If My.Computer.FileSystem.FileExists(My.Application.Info.DirectoryPath + "\" + My.Computer.FileSystem.GetName(URL) + "_") Then My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + "\" + My.Computer.FileSystem.GetName(URL) + "_")
                 downloadcompleted = False
                 wc = New WebClient
-                ' Отключаем проверку сертификатов, поскольку на сервере с ними проблемы.
+                ' Устанавливаем проверку сертификатов сервера.
                 System.Net.ServicePointManager.ServerCertificateValidationCallback = New System.Net.Security.RemoteCertificateValidationCallback(AddressOf CertificateValidationCallBack)
                 AddHandler wc.DownloadProgressChanged, AddressOf OnDownloadProgressChanged
                 AddHandler wc.DownloadFileCompleted, AddressOf OnFileDownloadCompleted
@@ -132,11 +132,12 @@ Public Class frmMain
             My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath + My.Computer.FileSystem.GetName(URL))
         ElseIf Not e.Error Is Nothing Then
             MsgBox("В процессе синхронизации произошла ошибка." + vbNewLine + e.Error.Message + vbNewLine + URL, MsgBoxStyle.Exclamation)
+            End
         End If
         downloadcompleted = True
     End Sub
     Function CertificateValidationCallBack(ByVal sender As Object, ByVal certificate As System.Security.Cryptography.X509Certificates.X509Certificate, ByVal chain As System.Security.Cryptography.X509Certificates.X509Chain, ByVal sslPolicyErrors As System.Net.Security.SslPolicyErrors) As Boolean
-        Return True
+        Return sslPolicyErrors = System.Net.Security.SslPolicyErrors.None
     End Function
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
