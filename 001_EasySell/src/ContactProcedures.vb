@@ -75,7 +75,7 @@ Module ContactProcedures
     ''' </summary>
     Public Sub DeleteContactFromDataBase()
         ' Any answer other than Yes returns before anything is deleted.
-        Select Case MsgBox("Удалить выделенные контакты безвозвратно?", vbQuestion + vbCritical + vbYesNo)
+        Select Case MsgBox("Удалить выделенные контакты безвозвратно?", vbQuestion + vbYesNo)
             Case MsgBoxResult.Yes
             Case Else : Exit Sub
         End Select

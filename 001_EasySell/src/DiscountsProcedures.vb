@@ -26,7 +26,7 @@ Module DiscountsProcedures
     ''' </summary>
     Public Sub DeleteDiscountFromDataBase()
         ' Any answer other than Yes returns without deleting.
-        Select Case MsgBox("Удалить выделенные скидки безвозвратно?", vbQuestion + vbCritical + vbYesNo)
+        Select Case MsgBox("Удалить выделенные скидки безвозвратно?", vbQuestion + vbYesNo)
             Case MsgBoxResult.Yes
             Case Else : Exit Sub
         End Select

@@ -131,7 +131,7 @@ Module GoodsProcedures
     End Sub
 
     Public Sub DeleteServiceFromDataBase()
-        Dim result As MsgBoxResult = MsgBox("Удалить выделенные услуги безвозвратно?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        Dim result As MsgBoxResult = MsgBox("Удалить выделенные услуги безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If result = MsgBoxResult.Yes Then
             For Each Goodindex As Integer In frmMain.lstServices.SelectedIndices
                 SendCommand(String.Format("Delete From Services Where ID={0};", frmMain.lstServices.Items(Goodindex).SubItems(0).Text))
@@ -142,7 +142,7 @@ Module GoodsProcedures
         RefreshServiceList()
     End Sub
     Public Sub DeleteGoodFromDataBase()
-        Dim result As MsgBoxResult = MsgBox("Удалить выделенные товары безвозвратно?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        Dim result As MsgBoxResult = MsgBox("Удалить выделенные товары безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If result = MsgBoxResult.Yes Then
             For Each Goodindex As Integer In frmMainStore.lstGoods.SelectedIndices
                 SendCommand(String.Format("Delete From Goods Where ID={0};", frmMainStore.lstGoods.Items(Goodindex).SubItems(0).Text))

@@ -293,7 +293,7 @@ ttt:
         OpenDataBase()
     End Sub
     Sub DeleteCardFromDataBase()
-        Dim answer As MsgBoxResult = MsgBox("Удалить выделенные контакты безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question)
+        Dim answer As MsgBoxResult = MsgBox("Удалить выделенные контакты безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If answer <> MsgBoxResult.Yes Then Exit Sub
 
 

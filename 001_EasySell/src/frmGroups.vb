@@ -69,7 +69,7 @@ Public Class frmGroups
 
 
         Dim Reply As MsgBoxResult
-        Reply = MsgBox("Удалить выделенную группу безвозвратно?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        Reply = MsgBox("Удалить выделенную группу безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If Reply = MsgBoxResult.No Then Exit Sub
 
         If String.IsNullOrWhiteSpace(SelectedName) Then Exit Sub

@@ -82,7 +82,7 @@ Partial Public Class frmMain
         Dim selectedTask As Integer
         Dim myCommand As SQLite.SQLiteCommand
         Dim myConnection As SQLite.SQLiteConnection
-        If MsgBox("Удалить выделенные задачи безвозвратно?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
+        If MsgBox("Удалить выделенные задачи безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Question) <> MsgBoxResult.Yes Then Exit Sub
 
         For Each selectedTask In lstTasks.SelectedIndices
             myConnection = New SQLiteConnection
@@ -312,7 +312,7 @@ Partial Public Class frmMain
     ''' The tray icon is hidden before closing so it does not stay in the notification area.
     ''' </summary>
     Private Sub mnuQuitApp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuitApp.Click
-        Dim answer As MsgBoxResult = MsgBox("Вы не сможете получать уведомления о задачах если выйдите из приложения. Закрыть приложение?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        Dim answer As MsgBoxResult = MsgBox("Вы не сможете получать уведомления о задачах если выйдите из приложения. Закрыть приложение?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If answer = MsgBoxResult.Yes Then
             icoEasySell.Visible = False
             frmStartUp.Close()

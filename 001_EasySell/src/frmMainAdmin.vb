@@ -19,7 +19,7 @@ Public Class frmMainAdmin
 
     Private Sub frmMainAdmin_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim EndApp As MsgBoxResult
-        EndApp = MsgBox("Вы действительно хотите закрыть приложение?", 4 + 16 + 32)
+        EndApp = MsgBox("Вы действительно хотите закрыть приложение?", 4 + 32)
         If EndApp = MsgBoxResult.No Then
             e.Cancel = True
         Else
@@ -74,7 +74,7 @@ Public Class frmMainAdmin
 
     Private Sub mnuCreateNewDataBase_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCreateNewDataBase.Click
         Dim CreateNewDB As MsgBoxResult
-        CreateNewDB = MsgBox("При создании новой базы данных вся информация будет удалена! Рекомендуется сделать резервную копию перед продолжением. Вы действительно хотите создать новую дазу данных?", 4 + 16 + 32)
+        CreateNewDB = MsgBox("При создании новой базы данных вся информация будет удалена! Рекомендуется сделать резервную копию перед продолжением. Вы действительно хотите создать новую дазу данных?", 4 + 32)
         If CreateNewDB = MsgBoxResult.Yes Then
             Dim basicBut_del As New BasicHttpBinding()
             basicBut_del.Security.Mode = BasicHttpSecurityMode.None

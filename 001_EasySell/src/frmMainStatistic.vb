@@ -9,7 +9,7 @@ Public Class frmMainStatistic
 
     Private Sub frmMainStatistic_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Dim EndApp As MsgBoxResult
-        EndApp = MsgBox("Вы действительно хотите закрыть приложение?", 4 + 16 + 32)
+        EndApp = MsgBox("Вы действительно хотите закрыть приложение?", 4 + 32)
         If EndApp = MsgBoxResult.No Then
             e.Cancel = True
         Else

@@ -171,7 +171,7 @@ Public Class frmOrganizationCard
 
     Private Sub btnDeleteDocument_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteDocument.Click
         If MsgBox("Удалить выделенные вложения безвозвратно?", MsgBoxStyle.YesNo + _
-           MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+           MsgBoxStyle.Question) = MsgBoxResult.Yes Then
 
             Dim removed As Boolean
             ' Removes one selected row per pass and then starts the enumeration again, because

@@ -66,7 +66,7 @@ Public Class frmRSS
     End Sub
 
     Private Sub btnDeleteRSS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteRSS.Click
-        Dim r As MsgBoxResult = MsgBox("Удалить выделенную новостную ленту?", MsgBoxStyle.Critical Or MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
+        Dim r As MsgBoxResult = MsgBox("Удалить выделенную новостную ленту?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question)
         If r = MsgBoxResult.No Then Exit Sub
 
         Dim indx As Integer

@@ -39,7 +39,7 @@ Public Class frmRestoreDataDase
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         Try
             Me.Hide()
-            Dim result As MsgBoxResult = MsgBox("При восстановлении базы данных из резервной копии вся информация в текущей базе данных будет утрачена! Рекомендуется сделать резервную копию перед продолжением. Вы действительно хотите восстановить базу данных из копии?", MsgBoxStyle.Question + MsgBoxStyle.YesNo + MsgBoxStyle.Critical)
+            Dim result As MsgBoxResult = MsgBox("При восстановлении базы данных из резервной копии вся информация в текущей базе данных будет утрачена! Рекомендуется сделать резервную копию перед продолжением. Вы действительно хотите восстановить базу данных из копии?", MsgBoxStyle.Question + MsgBoxStyle.YesNo)
             If result = MsgBoxResult.Yes Then
                 Dim _result As String
 

@@ -57,7 +57,7 @@ Public Class frmTypes
     Private Sub btnDeleteGroup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteGroup.Click
         Dim GroupName As String = ""
         Dim Button As MsgBoxResult
-        Button = MsgBox("Удалить выделенные группы безвозвратно?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo + MsgBoxStyle.Question)
+        Button = MsgBox("Удалить выделенные группы безвозвратно?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
         If Button = MsgBoxResult.No Then Exit Sub
         For Each Index As Integer In lstGroups.SelectedIndices
             GroupName = lstGroups.Items(Index).SubItems(0).Text
