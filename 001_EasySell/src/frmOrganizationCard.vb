@@ -144,7 +144,8 @@ Public Class frmOrganizationCard
                 streamLength = streamLength + 1
             End While
             fStreamReader.Close()
-        Catch ex As IO.IOException
+        Catch ex As Exception
+            If fStreamReader IsNot Nothing Then fStreamReader.Close()
             File.AppendAllText(appPath & "\log.txt", _
                                   "[" & Now.ToString & "]" & " Add Document Exception: " & ex.Message & vbCrLf, Encoding.UTF8)
             MsgBox("Не удалось прочитать файл!", MsgBoxStyle.Critical)
