@@ -22,6 +22,7 @@ Public Class frmRestoreDataDase
         'Создаем прокси-клиент
         Dim pr2 = New EasySellWCFService.EasySellWCFServiceClient(binding2, endpointAddress2)
         _AvailableBackUps = pr2.GetAvailableBackUps(Varibles.serverName)
+        pr2.Close()
 
         _Split = Split(_AvailableBackUps, "@")
         For i = 0 To UBound(_Split)
@@ -58,6 +59,7 @@ Public Class frmRestoreDataDase
                 pr2.Endpoint.Address = endpointAddress2
 
                 _result = pr2.RestoreDataBase(Varibles.serverName, lstBackUpFiles.SelectedItem.ToString())
+                pr2.Close()
 
 
                 If _result = "0" Then
