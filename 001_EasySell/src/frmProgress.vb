@@ -10,7 +10,7 @@ Public Class frmProgress
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        lblStatus.Text = PubURL
+        If PubURL IsNot Nothing Then lblStatus.Text = PubURL
         ProgressBar1.Value = percentage
     End Sub
 
