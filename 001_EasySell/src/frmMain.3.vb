@@ -98,9 +98,12 @@ Partial Public Class frmMain
             myCommand.Parameters.AddWithValue("@DateTime", Convert.ToString(lstTasks.Items(selectedTask).Tag))
             myCommand.Parameters.AddWithValue("@Task", lstTasks.Items(selectedTask).SubItems(3).Text)
             myCommand.Parameters.AddWithValue("@Type", lstTasks.Items(selectedTask).SubItems(4).Text)
-            myCommand.ExecuteNonQuery()
-            myCommand.Dispose()
-            myConnection.Close()
+            Try
+                myCommand.ExecuteNonQuery()
+            Finally
+                myCommand.Dispose()
+                myConnection.Close()
+            End Try
         Next selectedTask
 
         ' These lists are emptied before OpenDataBase rebuilds them from the file.
