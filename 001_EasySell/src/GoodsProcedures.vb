@@ -2,30 +2,30 @@ Module GoodsProcedures
     Public Sub AddGoodToDataBase(newGood As Varibles.good)
         Dim good As Varibles.good = newGood
         SendCommand("INSERT INTO Goods VALUES (NULL, '" & _
-                      good.Name & "', '" & _
+                      SqlText(good.Name) & "', '" & _
                       good.Price & "', '" & _
                       good.SellPrice & "', '" & _
-                      good.Dimension & "', '" & _
-                      good.Type & "', '" & _
-                      good.Provider & "', '" & _
+                      SqlText(good.Dimension) & "', '" & _
+                      SqlText(good.Type) & "', '" & _
+                      SqlText(good.Provider) & "', '" & _
                       good.Quantity & "', '" & _
-                      good.URL & "', '" & _
-                      good.Store & "', '" & _
-                      good.Attachment & "', '" & _
-                      good.Artikel & "', '" & _
-                      good.Description & "');")
+                      SqlText(good.URL) & "', '" & _
+                      SqlText(good.Store) & "', '" & _
+                      SqlText(good.Attachment) & "', '" & _
+                      SqlText(good.Artikel) & "', '" & _
+                      SqlText(good.Description) & "');")
         good = Nothing
         RefreshGoodList()
     End Sub
     Public Sub AddServiceToDataBase(newService As Varibles.service)
         Dim service As Varibles.service = newService
         SendCommand("INSERT INTO Services VALUES (NULL, '" & _
-                      service.Name & "', '" & _
+                      SqlText(service.Name) & "', '" & _
                       service.Price & "', '" & _
                       service.Time & "', '" & _
-                      service.Type & "', '" & _
-                      service.Store & "', '" & _
-                      service.Resources & "');")
+                      SqlText(service.Type) & "', '" & _
+                      SqlText(service.Store) & "', '" & _
+                      SqlText(service.Resources) & "');")
         service = Nothing
         RefreshServiceList()
     End Sub
@@ -154,18 +154,18 @@ Module GoodsProcedures
     End Sub
     Public Sub UpdateGoodInDataBase(newGoods As Varibles.good)
         Dim good As Varibles.good = newGoods
-        SendCommand("UPDATE Goods SET Name='" & good.Name & "', " & _
+        SendCommand("UPDATE Goods SET Name='" & SqlText(good.Name) & "', " & _
                     "Price='" & good.Price & "', " & _
                     "SellPrice='" & good.SellPrice & "', " & _
-                    "Dimension='" & good.Dimension & "', " & _
-                    "Type='" & good.Type & "', " & _
-                    "Provider='" & good.Provider & "', " & _
+                    "Dimension='" & SqlText(good.Dimension) & "', " & _
+                    "Type='" & SqlText(good.Type) & "', " & _
+                    "Provider='" & SqlText(good.Provider) & "', " & _
                     "Quantity='" & good.Quantity & "', " & _
-                    "URL='" & good.URL & "', " & _
-                    "Store='" & good.Store & "', " & _
-                    "Attachment='" & good.Attachment & "', " & _
-                    "Artikel='" & good.Artikel & "', " & _
-                    "Description='" & good.Description & "' " & _
+                    "URL='" & SqlText(good.URL) & "', " & _
+                    "Store='" & SqlText(good.Store) & "', " & _
+                    "Attachment='" & SqlText(good.Attachment) & "', " & _
+                    "Artikel='" & SqlText(good.Artikel) & "', " & _
+                    "Description='" & SqlText(good.Description) & "' " & _
                     "WHERE ID=" & good.ID.ToString & ";")
         good = Nothing
     End Sub
@@ -173,12 +173,12 @@ Module GoodsProcedures
     Public Sub UpdateServiceInDataBase(newService As Varibles.service)
         Dim service As Varibles.service = newService
         SendCommand("UPDATE Services SET " & _
-                    "Name='" & service.Name & "', " & _
+                    "Name='" & SqlText(service.Name) & "', " & _
                     "Price='" & service.Price & "', " & _
                     "Time='" & service.Time & "', " & _
-                    "Type='" & service.Type & "', " & _
-                    "Store='" & service.Store & "', " & _
-                    "Resources='" & service.Resources & "' " & _
+                    "Type='" & SqlText(service.Type) & "', " & _
+                    "Store='" & SqlText(service.Store) & "', " & _
+                    "Resources='" & SqlText(service.Resources) & "' " & _
                     "WHERE ID=" & service.ID.ToString & ";")
         service = Nothing
     End Sub
