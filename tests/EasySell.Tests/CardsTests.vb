@@ -155,10 +155,14 @@ Public Class CardsTests
                                                   c.btnAddDocument.PerformClick()
                                                   c.lstAttachments.Items(0).Selected = True
                                                   c.btnViewDocument.PerformClick()
+                                                  'The same document again: the server refuses it, and the program goes on
+                                                  AnswerFileDialog(c.OpenFileDialog1, doc)
+                                                  c.btnAddDocument.PerformClick()
                                                   c.btnOK.PerformClick()
                                               End Sub)
             f.btnEditCard.PerformClick()
             Assert.Equal("ivanov", skypeShown)
+            Assert.Contains("Во время загрузки файла на сервер произошла ошибка.", UI.Messages)
             Dim name As String = Path.GetFileName(doc)
             Assert.Equal("Договор поставки", IO.File.ReadAllText(Path.Combine(session.Server.Dir, "Files", "sells.krm", id & "_" & name)))
             Assert.Equal(IO.File.ReadAllBytes(doc), IO.File.ReadAllBytes(appPath & "\Files\" & id & "_" & name))
@@ -235,13 +239,16 @@ Public Class CardsTests
                                         g.btnAddGroup.PerformClick()
                                         g.txtName.Text = "Розница"
                                         g.btnOK.PerformClick()
+                                        g.btnAddGroup.PerformClick()
+                                        g.txtName.Text = "Магазин 'Уют'"
+                                        g.btnOK.PerformClick()
                                         g.lstGroups.Items(0).Selected = True
                                         g.btnDeleteGroup.PerformClick()
                                         g.btnOK.PerformClick()
                                     End Sub)
             f.btnGroups.PerformClick()
             answers.Stop()
-            Assert.Equal("Розница", Query(file, "SELECT group_concat(Name) FROM Groups;"))
+            Assert.Equal("Розница,Магазин 'Уют'", Query(file, "SELECT group_concat(Name) FROM Groups;"))
 
             'Quick search selects the companies found
             f.ToolStripTextBox1.Text = "лют"

@@ -333,6 +333,8 @@ Public Class SellsTests
                                             SellsUI.AnswerYes()
                                             f.btnDelete.PerformClick()
                                             Assert.Equal({"Позвонить", "Встретиться"}, SellsUI.Column(f.lstTasks, 3))
+                                            'The main window's reminders keep the remaining task
+                                            Assert.Equal({"Встретиться"}, SellsUI.Column(main.lstTasks, 3))
                                             Assert.Equal({early.ToShortDateString(), later.ToShortDateString()}, SellsUI.Column(f.lstTasks, 1))
                                             f.btnClose.PerformClick()
                                         End Sub)

@@ -69,6 +69,30 @@ Public Class UpdaterTests
     End Sub
 
     <Fact>
+    Public Sub FailedDownloadKeepsTheOldRepositoryAndStartsNothing()
+        Dim port As Integer = FreePort()
+        Dim dir As String = UpdaterFolder(port)
+        Dim baseUrl As String = "http://127.0.0.1:" & port & "/Downloads/EasySell/Updates/Client/"
+        Dim oldRepository As String = baseUrl & "a.txt#1" & vbCrLf
+        File.WriteAllText(Path.Combine(dir, "repository.upd"), oldRepository)
+        File.WriteAllText(Path.Combine(dir, "App.exe"), "#!/bin/sh" & vbLf & "touch """ & dir & "/started""" & vbLf)
+        Process.Start("chmod", "+x """ & Path.Combine(dir, "App.exe") & """").WaitForExit()
+        'The new a.txt is listed but missing on the server
+        Dim files As New Dictionary(Of String, String) From {{"/Downloads/EasySell/Updates/Client/repository.upd", baseUrl & "a.txt#2" & vbCrLf}}
+        Using listener As HttpListener = Serve(port, files)
+            Dim updater As Process = StartMono(dir, "UpdateSoftware.exe", "/Downloads_EasySell_Updates_Client")
+            Try
+                TypeInto(WaitForWindow("UpdateSoftware"), "{Return}")
+                Assert.True(updater.WaitForExit(30000))
+            Finally
+                StopProcess(updater)
+            End Try
+        End Using
+        Assert.Equal(oldRepository, File.ReadAllText(Path.Combine(dir, "repository.upd")))
+        Assert.False(File.Exists(Path.Combine(dir, "started")))
+    End Sub
+
+    <Fact>
     Public Sub MissingLocalRepositoryShowsTheErrorMessage()
         Dim port As Integer = FreePort()
         Dim dir As String = UpdaterFolder(port)
