@@ -164,10 +164,10 @@ Public Class frmGood
 
         Dim rByte As Integer
         Dim fIn As FileStream
-        Dim lFailová_délka As Long
+        Dim streamLength As Long
         Dim fileBuffer() As Byte
 
-        lFailová_délka = 0
+        streamLength = 0
         Try
             fIn = System.IO.File.OpenRead(filePath)
             ' The buffer is exactly the file length. Bytes are read one at a time until ReadByte
@@ -175,14 +175,14 @@ Public Class frmGood
             ReDim fileBuffer(fIn.Length - 1)
             While rByte <> -1
                 rByte = fIn.ReadByte
-                If rByte <> -1 Then fileBuffer(lFailová_délka) = CType(rByte, Byte)
-                lFailová_délka += 1
+                If rByte <> -1 Then fileBuffer(streamLength) = CType(rByte, Byte)
+                streamLength += 1
             End While
             fIn.Close()
-        Catch IOSE As Exception
+        Catch ex As Exception
             ' On a read error the row just added is removed and nothing is uploaded.
             If fIn IsNot Nothing Then fIn.Close()
-            IO.File.AppendAllText(appPath & "\log.txt", "[" & Now().ToString & "] " & "Add Image Exception: " & IOSE.Message & vbNewLine, Encoding.UTF8)
+            IO.File.AppendAllText(appPath & "\log.txt", "[" & Now().ToString & "] " & "Add Image Exception: " & ex.Message & vbNewLine, Encoding.UTF8)
             MsgBox("Не удалось прочитать файл!", MsgBoxStyle.Critical)
             lstAttachments.Items(lstAttachments.Items.Count - 1).Remove()
             Exit Sub
@@ -262,22 +262,22 @@ Public Class frmGood
 
         Dim rByte As Integer
         Dim fIn As FileStream
-        Dim lFailová_délka As Long
+        Dim streamLength As Long
         Dim fileBuffer() As Byte
 
-        lFailová_délka = 0
+        streamLength = 0
         Try
             fIn = System.IO.File.OpenRead(filePath)
             ReDim fileBuffer(fIn.Length - 1)
             While rByte <> -1
                 rByte = fIn.ReadByte
-                If rByte <> -1 Then fileBuffer(lFailová_délka) = CType(rByte, Byte)
-                lFailová_délka += 1
+                If rByte <> -1 Then fileBuffer(streamLength) = CType(rByte, Byte)
+                streamLength += 1
             End While
             fIn.Close()
-        Catch IOSE As Exception
+        Catch ex As Exception
             If fIn IsNot Nothing Then fIn.Close()
-            IO.File.AppendAllText(appPath & "\log.txt", "[" & Now().ToString & "] " & "Add Image Exception: " & IOSE.Message & vbNewLine, Encoding.UTF8)
+            IO.File.AppendAllText(appPath & "\log.txt", "[" & Now().ToString & "] " & "Add Image Exception: " & ex.Message & vbNewLine, Encoding.UTF8)
             MsgBox("Не удалось прочитать файл!", MsgBoxStyle.Critical)
             lstAttachments.Items(lstAttachments.Items.Count - 1).Remove()
             Exit Sub
