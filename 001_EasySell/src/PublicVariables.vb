@@ -351,77 +351,77 @@ Module TenderFunctions
         frmWaitSplashScreen.Show()
         My.Application.DoEvents()
         Try
-        ' The tenders are cleared before the request, so a failed request leaves myTenders empty.
-        TenderObjects.myTenders.Clear()
-        frmMainAuctions.lstTenders.Items.Clear()
-        Dim strArray() As String
-        Dim pageCount As String
-        Dim result As String
-        Dim tenderRequest As HttpWebRequest
-        Dim tenderResponce As HttpWebResponse
-        Dim receiveStream As Stream
-        Dim readStream As StreamReader
-        ' The filter is appended unchanged, so it must already be URL-safe.
-        Dim URL As String = TenderObjects.ServerURL + "/service/gettenders.ashx?login=login&pass=pass&filter=" + TenderObjects.filter + "&page=" + TenderObjects.currentPage.ToString
-        tenderRequest = WebRequest.Create(URL)
-        ' The timeout is 60 s. GetResponse throws on timeout or on an error status.
-        tenderRequest.Timeout = 60000
-        tenderRequest.Method = "GET"
-        tenderRequest.UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.1; en)"
-        tenderResponce = tenderRequest.GetResponse()
+            ' The tenders are cleared before the request, so a failed request leaves myTenders empty.
+            TenderObjects.myTenders.Clear()
+            frmMainAuctions.lstTenders.Items.Clear()
+            Dim strArray() As String
+            Dim pageCount As String
+            Dim result As String
+            Dim tenderRequest As HttpWebRequest
+            Dim tenderResponce As HttpWebResponse
+            Dim receiveStream As Stream
+            Dim readStream As StreamReader
+            ' The filter is appended unchanged, so it must already be URL-safe.
+            Dim URL As String = TenderObjects.ServerURL + "/service/gettenders.ashx?login=login&pass=pass&filter=" + TenderObjects.filter + "&page=" + TenderObjects.currentPage.ToString
+            tenderRequest = WebRequest.Create(URL)
+            ' The timeout is 60 s. GetResponse throws on timeout or on an error status.
+            tenderRequest.Timeout = 60000
+            tenderRequest.Method = "GET"
+            tenderRequest.UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.1; en)"
+            tenderResponce = tenderRequest.GetResponse()
 
-        Try
-            receiveStream = tenderResponce.GetResponseStream()
-            readStream = New StreamReader(receiveStream)
+            Try
+                receiveStream = tenderResponce.GetResponseStream()
+                readStream = New StreamReader(receiveStream)
 
-            result = readStream.ReadToEnd()
-        Finally
-            If readStream IsNot Nothing Then readStream.Close()
-            If receiveStream IsNot Nothing Then receiveStream.Close()
-            tenderResponce.Close()
-        End Try
+                result = readStream.ReadToEnd()
+            Finally
+                If readStream IsNot Nothing Then readStream.Close()
+                If receiveStream IsNot Nothing Then receiveStream.Close()
+                tenderResponce.Close()
+            End Try
 
-        ' The first line is the page count, and each later line is one tender. The last segment
-        ' after the final CR is skipped. With CRLF endings each line starts with LF, which Val in
-        ' fields(0) ignores.
-        strArray = result.Split(vbCr)
-        pageCount = strArray(0)
-        For i As Integer = 1 To UBound(strArray) - 1
-            ' Fields in order: ID, ExternalID, site, Name, Address, StartPrice, Organization,
-            ' three dates, Status, Details, URL, Category. A line with fewer than 14 fields
-            ' throws.
-            Dim fields() As String = Split(strArray(i), "#")
-            Dim newTender As New TenderObjects.tender
-            newTender.ID = Val(fields(0))
-            newTender.ExternalID = fields(1)
-            newTender.TenderSiteID = Val(fields(2))
-            newTender.Name = fields(3)
-            newTender.Address = fields(4)
-            ' Val reads only '.' as the decimal point, so "1234,56" becomes 1234.56.
-            newTender.StartPrice = Val(fields(5).Replace(",", "."))
-            newTender.Organization = fields(6)
-            newTender.PublishDate = fields(7)
-            newTender.RegistrationEndDate = fields(8)
-            newTender.AuctionDate = fields(9)
-            newTender.Status = fields(10)
-            newTender.Details = fields(11)
-            newTender.URL = fields(12)
-            newTender.Category = fields(13)
-            TenderObjects.myTenders.Add(newTender)
-            ' The first row clears and hides the list, and the last row colours and shows it. With
-            ' a single tender, i = 1 is also last, so last is True.
-            Select Case i
-                Case 1
-                    Call AddTenderToListView(newTender, True, i = UBound(strArray) - 1, frmMainAuctions.lstTenders)
-                Case UBound(strArray) - 1
-                    Call AddTenderToListView(newTender, False, True, frmMainAuctions.lstTenders)
-                Case Else
-                    Call AddTenderToListView(newTender, False, False, frmMainAuctions.lstTenders)
-            End Select
-        Next
-        ' This assumes 50 tenders per page. On page 3 with 50 tenders, UBound is 51, so the label
-        ' reads "101-150/" followed by the page count.
-        frmMainAuctions.lblTenderCounter.Text = ((TenderObjects.currentPage * 50) - 50 + 1).ToString + "-" + ((TenderObjects.currentPage * 50) - 50 + UBound(strArray) - 2 + 1).ToString + "/" + pageCount
+            ' The first line is the page count, and each later line is one tender. The last segment
+            ' after the final CR is skipped. With CRLF endings each line starts with LF, which Val in
+            ' fields(0) ignores.
+            strArray = result.Split(vbCr)
+            pageCount = strArray(0)
+            For i As Integer = 1 To UBound(strArray) - 1
+                ' Fields in order: ID, ExternalID, site, Name, Address, StartPrice, Organization,
+                ' three dates, Status, Details, URL, Category. A line with fewer than 14 fields
+                ' throws.
+                Dim fields() As String = Split(strArray(i), "#")
+                Dim newTender As New TenderObjects.tender
+                newTender.ID = Val(fields(0))
+                newTender.ExternalID = fields(1)
+                newTender.TenderSiteID = Val(fields(2))
+                newTender.Name = fields(3)
+                newTender.Address = fields(4)
+                ' Val reads only '.' as the decimal point, so "1234,56" becomes 1234.56.
+                newTender.StartPrice = Val(fields(5).Replace(",", "."))
+                newTender.Organization = fields(6)
+                newTender.PublishDate = fields(7)
+                newTender.RegistrationEndDate = fields(8)
+                newTender.AuctionDate = fields(9)
+                newTender.Status = fields(10)
+                newTender.Details = fields(11)
+                newTender.URL = fields(12)
+                newTender.Category = fields(13)
+                TenderObjects.myTenders.Add(newTender)
+                ' The first row clears and hides the list, and the last row colours and shows it. With
+                ' a single tender, i = 1 is also last, so last is True.
+                Select Case i
+                    Case 1
+                        Call AddTenderToListView(newTender, True, i = UBound(strArray) - 1, frmMainAuctions.lstTenders)
+                    Case UBound(strArray) - 1
+                        Call AddTenderToListView(newTender, False, True, frmMainAuctions.lstTenders)
+                    Case Else
+                        Call AddTenderToListView(newTender, False, False, frmMainAuctions.lstTenders)
+                End Select
+            Next
+            ' This assumes 50 tenders per page. On page 3 with 50 tenders, UBound is 51, so the label
+            ' reads "101-150/" followed by the page count.
+            frmMainAuctions.lblTenderCounter.Text = ((TenderObjects.currentPage * 50) - 50 + 1).ToString + "-" + ((TenderObjects.currentPage * 50) - 50 + UBound(strArray) - 2 + 1).ToString + "/" + pageCount
         Finally
             frmWaitSplashScreen.Close()
         End Try

@@ -14,54 +14,54 @@ Module RSS
 
             Dim request As WebRequest = WebRequest.Create(rssURL)
             Using response As WebResponse = request.GetResponse()
-            Dim str As Stream = response.GetResponseStream()
+                Dim str As Stream = response.GetResponseStream()
 
-            Dim xml As New Xml.XmlDocument
-            xml.Load(str)
+                Dim xml As New Xml.XmlDocument
+                xml.Load(str)
 
-            Dim itmNodeList As XmlNodeList = xml.SelectNodes("rss/channel/item")
+                Dim itmNodeList As XmlNodeList = xml.SelectNodes("rss/channel/item")
 
-            Dim Title As String = ""
-            Dim Link As String = ""
-            Dim Description As String = "" 'пустая нода
+                Dim Title As String = ""
+                Dim Link As String = ""
+                Dim Description As String = "" 'пустая нода
 
-            Dim i As Integer
-            For i = 0 To itmNodeList.Count - 1 'циклом пробегаем по узлам
-                Dim temp As XmlNode = itmNodeList.Item(i).SelectSingleNode("title")
-                If temp IsNot Nothing Then 'если нода не пустая
-                    Title = temp.InnerText 'получаем содержимое
-                Else
-                    Title = ""
-                End If
+                Dim i As Integer
+                For i = 0 To itmNodeList.Count - 1 'циклом пробегаем по узлам
+                    Dim temp As XmlNode = itmNodeList.Item(i).SelectSingleNode("title")
+                    If temp IsNot Nothing Then 'если нода не пустая
+                        Title = temp.InnerText 'получаем содержимое
+                    Else
+                        Title = ""
+                    End If
 
-                temp = itmNodeList.Item(i).SelectSingleNode("link")
-                If temp IsNot Nothing Then
-                    Link = temp.InnerText
-                Else
-                    Link = ""
-                End If
+                    temp = itmNodeList.Item(i).SelectSingleNode("link")
+                    If temp IsNot Nothing Then
+                        Link = temp.InnerText
+                    Else
+                        Link = ""
+                    End If
 
-                temp = itmNodeList.Item(i).SelectSingleNode("description")
-                If temp IsNot Nothing Then
-                    Description = temp.InnerText
-                Else
-                    Description = ""
-                End If
+                    temp = itmNodeList.Item(i).SelectSingleNode("description")
+                    If temp IsNot Nothing Then
+                        Description = temp.InnerText
+                    Else
+                        Description = ""
+                    End If
 
-                ' Items with no description or an empty one are skipped, even if they have a title
-                ' and link.
-                If Description <> "" Then
-                    Dim newRssContent = New rsscontent
-                    With newRssContent
-                        .Description = StripTags(Description) 'здесь есть тег, очищаем
-                        .Title = Title
-                        .Link = Link
-                    End With
+                    ' Items with no description or an empty one are skipped, even if they have a title
+                    ' and link.
+                    If Description <> "" Then
+                        Dim newRssContent = New rsscontent
+                        With newRssContent
+                            .Description = StripTags(Description) 'здесь есть тег, очищаем
+                            .Title = Title
+                            .Link = Link
+                        End With
 
-                    myRSSContent.Add(newRssContent) 'накидываем в коллекцию
-                End If
+                        myRSSContent.Add(newRssContent) 'накидываем в коллекцию
+                    End If
 
-            Next 'переходим к следующему узлу
+                Next 'переходим к следующему узлу
             End Using
 
         Catch ex As Exception

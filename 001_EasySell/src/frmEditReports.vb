@@ -58,32 +58,32 @@ Public Class frmEditReports
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Using Report As New FastReport.Report
-        ' The dialog stays hidden while the designer is open and closes afterwards. With no
-        ' selection, the loops do nothing and the dialog simply closes.
-        Me.Hide()
-        'Открываем стандартные отчеты
-        If TabControl1.SelectedIndex = 0 Then
-            Dim FileName As String
-            Dim intIndex As Integer
-            ' MultiSelect is off, so at most one template is opened.
-            For Each intIndex In lstReports.SelectedIndices
-                ' Column 0 holds the display name, and column 1 holds the file name used for
-                ' loading.
-                FileName = lstReports.Items(intIndex).SubItems(1).Text
-                Report.Load(My.Application.Info.DirectoryPath & "\Reports\" & FileName)
-                Report.Design(True)
-            Next
-        End If
-        'Открываем мои отчеты
-        If TabControl1.SelectedIndex = 1 Then
-            Dim FileName As String
-            Dim intIndex As Integer
-            For Each intIndex In lstMyReports.SelectedIndices
-                FileName = lstMyReports.Items(intIndex).SubItems(0).Text
-                Report.Load(My.Application.Info.DirectoryPath & "\MyReports\" & FileName)
-                Report.Design(True)
-            Next
-        End If
+            ' The dialog stays hidden while the designer is open and closes afterwards. With no
+            ' selection, the loops do nothing and the dialog simply closes.
+            Me.Hide()
+            'Открываем стандартные отчеты
+            If TabControl1.SelectedIndex = 0 Then
+                Dim FileName As String
+                Dim intIndex As Integer
+                ' MultiSelect is off, so at most one template is opened.
+                For Each intIndex In lstReports.SelectedIndices
+                    ' Column 0 holds the display name, and column 1 holds the file name used for
+                    ' loading.
+                    FileName = lstReports.Items(intIndex).SubItems(1).Text
+                    Report.Load(My.Application.Info.DirectoryPath & "\Reports\" & FileName)
+                    Report.Design(True)
+                Next
+            End If
+            'Открываем мои отчеты
+            If TabControl1.SelectedIndex = 1 Then
+                Dim FileName As String
+                Dim intIndex As Integer
+                For Each intIndex In lstMyReports.SelectedIndices
+                    FileName = lstMyReports.Items(intIndex).SubItems(0).Text
+                    Report.Load(My.Application.Info.DirectoryPath & "\MyReports\" & FileName)
+                    Report.Design(True)
+                Next
+            End If
         End Using
         Me.Close()
     End Sub

@@ -52,42 +52,42 @@ Public Class frmSearchImages
         Enabled = False
         frmEndlessProgress.Show()
         Try
-        Dim selectedGood As Integer
-        Dim imgUrl As String
-        Dim imageNameGenerated As String
-        Dim queryGood As Varibles.good
-        Dim currFile As EasySellWCFService.UserFile
-        Dim i As Integer
-        For selectedGood = 0 To lstGoods.Items.Count - 1
-            imgUrl = lstGoods.Items(selectedGood).Tag
-            ' Only rows never selected have an empty Tag. Rows marked "Nothing" pass here and are
-            ' normally dropped at the stream check below, because that path cannot be opened.
-            If String.IsNullOrEmpty(imgUrl) Then Continue For
-            selectedGoodID = Val(lstGoods.Items(selectedGood).SubItems(0).Text)
-            currFile = New EasySellWCFService.UserFile
-            currFile.UserFileName = My.Computer.FileSystem.GetName(imgUrl)
-            currFile.UserFileStream = ReadBinFile(imgUrl)
-            If currFile.UserFileStream Is Nothing Then Continue For
-            My.Application.DoEvents()
-            imageNameGenerated = My.Computer.FileSystem.GetName(imgUrl)
-            FileTransferProcedures.UploadImage(currFile, selectedGoodID, imageNameGenerated)
-            My.Application.DoEvents()
-            queryGood = New Varibles.good()
-            ' Only the first product with this ID is updated. If none matches, the image is still
-            ' uploaded but no attachment is recorded.
-            For i = 0 To myGoods.Count - 1
-                If myGoods(i).ID = selectedGoodID Then
-                    queryGood = myGoods(i)
-                    My.Application.DoEvents()
-                    ' Each upload appends one "<current time>#<image name>#" pair, so earlier
-                    ' attachments stay in the string.
-                    queryGood.Attachment = queryGood.Attachment & Now.ToString() & "#" & imageNameGenerated & "#"
-                    GoodsProcedures.UpdateGoodInDataBase(queryGood)
-                    My.Application.DoEvents()
-                    Exit For
-                End If
+            Dim selectedGood As Integer
+            Dim imgUrl As String
+            Dim imageNameGenerated As String
+            Dim queryGood As Varibles.good
+            Dim currFile As EasySellWCFService.UserFile
+            Dim i As Integer
+            For selectedGood = 0 To lstGoods.Items.Count - 1
+                imgUrl = lstGoods.Items(selectedGood).Tag
+                ' Only rows never selected have an empty Tag. Rows marked "Nothing" pass here and are
+                ' normally dropped at the stream check below, because that path cannot be opened.
+                If String.IsNullOrEmpty(imgUrl) Then Continue For
+                selectedGoodID = Val(lstGoods.Items(selectedGood).SubItems(0).Text)
+                currFile = New EasySellWCFService.UserFile
+                currFile.UserFileName = My.Computer.FileSystem.GetName(imgUrl)
+                currFile.UserFileStream = ReadBinFile(imgUrl)
+                If currFile.UserFileStream Is Nothing Then Continue For
+                My.Application.DoEvents()
+                imageNameGenerated = My.Computer.FileSystem.GetName(imgUrl)
+                FileTransferProcedures.UploadImage(currFile, selectedGoodID, imageNameGenerated)
+                My.Application.DoEvents()
+                queryGood = New Varibles.good()
+                ' Only the first product with this ID is updated. If none matches, the image is still
+                ' uploaded but no attachment is recorded.
+                For i = 0 To myGoods.Count - 1
+                    If myGoods(i).ID = selectedGoodID Then
+                        queryGood = myGoods(i)
+                        My.Application.DoEvents()
+                        ' Each upload appends one "<current time>#<image name>#" pair, so earlier
+                        ' attachments stay in the string.
+                        queryGood.Attachment = queryGood.Attachment & Now.ToString() & "#" & imageNameGenerated & "#"
+                        GoodsProcedures.UpdateGoodInDataBase(queryGood)
+                        My.Application.DoEvents()
+                        Exit For
+                    End If
+                Next
             Next
-        Next
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Return
