@@ -101,10 +101,8 @@ Module TaskProcedures
                 myCommand.Dispose()
                 myConnection.Close()
             End Try
-        Next
-        ' Only the deleted tasks are removed from myTasks, so both calls below still see the
-        ' remaining tasks.
-        For Each i As Integer In frmTasks.lstTasks.SelectedIndices
+            ' Only the deleted tasks leave myTasks, so both calls below still see the remaining
+            ' tasks.
             For k As Integer = myTasks.Count - 1 To 0 Step -1
                 If myTasks.Item(k).ID = frmTasks.lstTasks.Items.Item(i).SubItems.Item(0).Text AndAlso myTasks.Item(k).DateTime = frmTasks.lstTasks.Items.Item(i).Tag Then myTasks.RemoveAt(k)
             Next
