@@ -10,8 +10,14 @@ Public Class EasySellWCFService
 
 #Region "IEasySellWCFService Members"
 
+    ' A name that the client sends stays inside the service's folder: everything up to its last \ or / is dropped
+    Private Shared Function LocalName(ByVal name As String) As String
+        Return name.Substring(name.LastIndexOfAny(New Char() {"\"c, "/"c}) + 1)
+    End Function
+
     Public Function BackUpDataBase(ByVal serverName As String) As Object Implements IEasySellWCFService.BackUpDataBase
         Try
+            serverName = LocalName(serverName)
             If serverName = "EasySellWCFService" Then
                 serverName = "sells.krm"
             ElseIf (Not serverName.Contains(".krm")) Then
@@ -37,6 +43,7 @@ Public Class EasySellWCFService
         End If
         Try
 
+            serverName = LocalName(serverName)
             If serverName = "EasySellWCFService" Then
                 serverName = "sells.krm"
             ElseIf (Not serverName.Contains(".krm")) Then
@@ -190,6 +197,7 @@ Public Class EasySellWCFService
     Public Function UpgradeDataBase(ByVal serverName As String) As Object Implements IEasySellWCFService.UpgradeDataBase
         Dim lCurrentVersion As Integer
         Try
+            serverName = LocalName(serverName)
             If serverName = "EasySellWCFService" Then
                 serverName = "sells.krm"
             ElseIf (Not serverName.Contains(".krm")) Then
@@ -367,6 +375,7 @@ Public Class EasySellWCFService
 
     Public Function DeleteDataBase(ByVal serverName As String) As Object Implements IEasySellWCFService.DeleteDataBase
         Try
+            serverName = LocalName(serverName)
             If serverName = "EasySellWCFService" Then
                 serverName = "sells.krm"
             ElseIf (Not serverName.Contains(".krm")) Then
@@ -401,13 +410,14 @@ Public Class EasySellWCFService
 
     Public Function RestoreDataBase(ByVal serverName As String, ByVal fileName As String) As Object Implements IEasySellWCFService.RestoreDataBase
         Try
+            serverName = LocalName(serverName)
             If serverName = "EasySellWCFService" Then
                 serverName = "sells.krm"
             ElseIf (Not serverName.Contains(".krm")) Then
                 serverName = serverName & ".krm"
             End If
 
-            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\" & fileName, My.Application.Info.DirectoryPath & "\" & serverName, True)
+            My.Computer.FileSystem.CopyFile(My.Application.Info.DirectoryPath & "\" & LocalName(fileName), My.Application.Info.DirectoryPath & "\" & serverName, True)
             Return "0"
         Catch ex As Exception
             Return "1"
@@ -416,6 +426,7 @@ Public Class EasySellWCFService
 
     Public Function ExecuteSQLTransation(ByVal serverName As String, ByVal SQLTransaction As String) As Object Implements IEasySellWCFService.ExecuteSQLTransation
         Try
+            serverName = LocalName(serverName)
             If serverName = "EasySellWCFService" Then
                 serverName = "sells.krm"
             ElseIf (Not serverName.Contains(".krm")) Then
@@ -486,6 +497,7 @@ Public Class EasySellWCFService
 
 
     Public Function UploadFile(ByVal serverName As String, ByVal userFile As UserFile, ByVal CardID As String, ByVal fileName As String) As Object Implements IEasySellWCFService.UploadFile
+        serverName = LocalName(serverName)
         If serverName = "EasySellWCFService" Then
             serverName = "sells.krm"
         ElseIf (Not serverName.Contains(".krm")) Then
@@ -500,7 +512,7 @@ Public Class EasySellWCFService
         Dim fwriter As System.IO.BinaryWriter = Nothing
 
         Try
-            Dim imagePath As String = My.Application.Info.DirectoryPath & "\Files\" & serverName & "\" & CardID & "_" & fileName
+            Dim imagePath As String = My.Application.Info.DirectoryPath & "\Files\" & serverName & "\" & LocalName(CardID & "_" & fileName)
 
             If My.Computer.FileSystem.FileExists(imagePath) Then
                 Return False
@@ -525,6 +537,7 @@ Public Class EasySellWCFService
     End Function
 
     Public Function DownloadFile(ByVal serverName As String, ByVal CardID As String, ByVal fileName As String) As Byte() Implements IEasySellWCFService.DownloadFile
+        serverName = LocalName(serverName)
         If serverName = "EasySellWCFService" Then
             serverName = "sells.krm"
         ElseIf (Not serverName.Contains(".krm")) Then
@@ -533,7 +546,7 @@ Public Class EasySellWCFService
 
         Dim buffer(0) As Byte
         Try
-            Dim fstr As System.IO.FileStream = System.IO.File.OpenRead(My.Application.Info.DirectoryPath & "\Files\" & serverName & "\" & CardID & "_" & fileName)
+            Dim fstr As System.IO.FileStream = System.IO.File.OpenRead(My.Application.Info.DirectoryPath & "\Files\" & serverName & "\" & LocalName(CardID & "_" & fileName))
             ReDim buffer(fstr.Length - 1)
             Dim lPos As Long = 0
             Dim bytedat As Integer = 0
@@ -551,6 +564,7 @@ Public Class EasySellWCFService
     End Function
 
     Public Function UploadImage(ByVal serverName As String, ByVal userFile As UserFile, ByVal GoodID As String, ByVal fileName As String) As Object Implements IEasySellWCFService.UploadImage
+        serverName = LocalName(serverName)
         If serverName = "EasySellWCFService" Then
             serverName = "sells.krm"
         ElseIf (Not serverName.Contains(".krm")) Then
@@ -565,7 +579,7 @@ Public Class EasySellWCFService
         Dim fwriter As System.IO.BinaryWriter = Nothing
 
         Try
-            Dim imagePath As String = My.Application.Info.DirectoryPath & "\Images\" & serverName & "\" & GoodID & "_" & fileName
+            Dim imagePath As String = My.Application.Info.DirectoryPath & "\Images\" & serverName & "\" & LocalName(GoodID & "_" & fileName)
 
             If My.Computer.FileSystem.FileExists(imagePath) Then
                 Return False
@@ -590,6 +604,7 @@ Public Class EasySellWCFService
     End Function
 
     Public Function DownloadImage(ByVal serverName As String, ByVal GoodID As String, ByVal fileName As String) As Byte() Implements IEasySellWCFService.DownloadImage
+        serverName = LocalName(serverName)
         If serverName = "EasySellWCFService" Then
             serverName = "sells.krm"
         ElseIf (Not serverName.Contains(".krm")) Then
@@ -598,7 +613,7 @@ Public Class EasySellWCFService
 
         Dim buffer(0) As Byte
         Try
-            Dim fstr As System.IO.FileStream = System.IO.File.OpenRead(My.Application.Info.DirectoryPath & "\Images\" & serverName & "\" & GoodID & "_" & fileName)
+            Dim fstr As System.IO.FileStream = System.IO.File.OpenRead(My.Application.Info.DirectoryPath & "\Images\" & serverName & "\" & LocalName(GoodID & "_" & fileName))
             ReDim buffer(fstr.Length - 1)
             Dim lPos As Long = 0
             Dim bytedat As Integer = 0
@@ -618,6 +633,7 @@ Public Class EasySellWCFService
     End Function
 
     Public Function GetCurrentVersion(ByVal serverName As String) As String Implements IEasySellWCFService.GetCurrentVersion
+        serverName = LocalName(serverName)
         If serverName = "EasySellWCFService" Then
             serverName = "sells.krm"
         ElseIf (Not serverName.Contains(".krm")) Then

@@ -46,6 +46,15 @@ Public Class ServiceTests
         Assert.False(File.Exists(db))
         Assert.Equal("0", ws.RestoreDataBase("shop", backups(0)))
         Assert.Equal("Types;<TNS>до копии<IS><RS>", ws.ExecuteSQLTransation("shop", "SELECT * FROM Types;"))
+        'A database name with directory parts deletes nothing outside the service's folder
+        Dim outside As String = server.Dir.TrimEnd("/"c) & "-kept.krm"
+        File.WriteAllText(outside, "")
+        Try
+            Assert.Equal("0", ws.DeleteDataBase("../" & Path.GetFileName(outside)))
+            Assert.True(File.Exists(outside))
+        Finally
+            File.Delete(outside)
+        End Try
     End Sub
 
     <Fact>
@@ -70,6 +79,12 @@ Public Class ServiceTests
         Assert.True(CBool(ws.UploadImage("EasySellWCFService", New UserFile With {.UserFileName = "фото.png", .UserFileStream = data}, "3", "фото.png")))
         Assert.Equal(data, ws.DownloadImage("EasySellWCFService", "3", "фото.png"))
         Assert.True(File.Exists(Path.Combine(server.Dir, "Images", "sells.krm", "3_фото.png")))
+        'An ID with directory parts stays inside the folder of its database: nothing is read or written beside the service
+        File.WriteAllBytes(Path.Combine(server.Dir, "secret_x.txt"), {9, 9})
+        Assert.NotEqual({9, 9}, ws.DownloadFile("EasySellWCFService", "../../secret", "x.txt"))
+        Assert.True(CBool(ws.UploadImage("EasySellWCFService", New UserFile With {.UserFileName = "y.png", .UserFileStream = data}, "../../outside", "y.png")))
+        Assert.False(File.Exists(Path.Combine(server.Dir, "outside_y.png")))
+        Assert.Equal(data, ws.DownloadImage("EasySellWCFService", "../../outside", "y.png"))
     End Sub
 
 End Class
