@@ -88,6 +88,7 @@ Module GoodsProcedures
         End If
     End Sub
     Public Sub RefreshGoodListWithSearch(SearchString As String)
+        SearchString = SqlText(SearchString)
         frmMainStore.txtSearchGoods.Text = ""
         frmMainStore.lstGoods.Items.Clear()
         myGoods.Clear()

@@ -199,7 +199,11 @@ Partial Public Class frmMain
         Dim i As Integer
         ' The news list is rebuilt only while the RSS tab (5) is not showing, so a list the user is
         ' reading is not cleared under them.
-        If myRSSContent.Count > 0 And TabControl1.SelectedIndex <> 5 Then
+        ' The list is read from a copy, taken only while no feed thread (ThreadTask) holds it. While
+        ' one is filling it, the copy is empty and the list on screen stays as it is.
+        Dim rssItems As New List(Of rsscontent)
+        If Monitor.TryEnter(myRSSContent) Then rssItems.AddRange(myRSSContent) : Monitor.Exit(myRSSContent)
+        If rssItems.Count > 0 And TabControl1.SelectedIndex <> 5 Then
             Dim currentRSSTitle As String = ""
             Dim newRSSTitle As String = ""
             ' A change is detected by comparing all titles joined together. A new description
@@ -207,8 +211,8 @@ Partial Public Class frmMain
             For i = 0 To lstRSS.Items.Count - 1
                 currentRSSTitle = currentRSSTitle & lstRSS.Items(i).Text
             Next
-            For i = 0 To myRSSContent.Count - 1
-                newRSSTitle = newRSSTitle & myRSSContent(i).Title
+            For i = 0 To rssItems.Count - 1
+                newRSSTitle = newRSSTitle & rssItems(i).Title
             Next
             If currentRSSTitle <> newRSSTitle Then
                 Dim row As Integer
@@ -216,20 +220,22 @@ Partial Public Class frmMain
                 Dim ico As Image
                 Dim url As Uri
                 ImageList2.Images.Clear()
-                For row = 0 To myRSSContent.Count - 1
+                For row = 0 To rssItems.Count - 1
                     ' New Uri throws on a link that is not absolute, which ends this tick's
                     ' handler.
-                    url = New Uri(myRSSContent(row).Link)
+                    url = New Uri(rssItems(row).Link)
                     If url.HostNameType = UriHostNameType.Dns Then
                         ' The site's favicon is fetched for each item. Any failure is ignored, and
                         ' that item then has no image under its key.
                         Try
                             Dim webSiteURL As String = "http://" & url.Host & "/favicon.ico"
                             Dim requestsite = System.Net.WebRequest.Create(webSiteURL)
-                            Dim response = DirectCast(requestsite.GetResponse(), System.Net.HttpWebResponse)
-                            Dim responsestream = response.GetResponseStream
-                            ico = Image.FromStream(responsestream)
-                            ImageList2.Images.Add(myRSSContent(row).Link, ico)
+                            Using response = DirectCast(requestsite.GetResponse(), System.Net.HttpWebResponse)
+                                Dim responsestream = response.GetResponseStream
+                                ' A copy, so the icon does not need the stream that Using closes
+                                ico = New Bitmap(Image.FromStream(responsestream))
+                            End Using
+                            ImageList2.Images.Add(rssItems(row).Link, ico)
                         Catch ex As Exception
                         End Try
                     End If
@@ -237,8 +243,8 @@ Partial Public Class frmMain
 
                     ' The Link serves both as the image key and as the Tag that a double-click
                     ' opens.
-                    lstRSS.Items.Add(myRSSContent(row).Title, myRSSContent(row).Link).Tag = myRSSContent(row).Link
-                    lstRSS.Items(lstRSS.Items.Count - 1).SubItems.Add(myRSSContent(row).Description)
+                    lstRSS.Items.Add(rssItems(row).Title, rssItems(row).Link).Tag = rssItems(row).Link
+                    lstRSS.Items(lstRSS.Items.Count - 1).SubItems.Add(rssItems(row).Description)
                 Next row
                 ColorListviewItems(lstRSS)
             End If
@@ -357,15 +363,18 @@ Partial Public Class frmMain
     End Sub
     ''' <summary>
     ''' Runs on a background thread. myRSSContent is emptied first, and then each feed URL is passed
-    ''' to RSS.ProcessRSSItem.
+    ''' to RSS.ProcessRSSItem. The list is held for the whole run, so a run that starts while
+    ''' another one is filling it waits for it to end.
     ''' </summary>
     Public Sub ThreadTask()
         Try
             Dim i As Integer
-            myRSSContent.Clear()
-            For i = 0 To myRSSs.Count - 1
-                RSS.ProcessRSSItem(myRSSs(i).URL)
-            Next
+            SyncLock myRSSContent
+                myRSSContent.Clear()
+                For i = 0 To myRSSs.Count - 1
+                    RSS.ProcessRSSItem(myRSSs(i).URL)
+                Next
+            End SyncLock
         Catch ex As Exception
             System.IO.File.AppendAllText(appPath & "\log.txt", "[" & Now.ToString & "] RSS Exception: " & ex.Message & vbNewLine, System.Text.Encoding.UTF8)
         End Try

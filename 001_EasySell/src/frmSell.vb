@@ -264,8 +264,11 @@ Public Class frmSell
     End Sub
 
     Private Sub txtSearch_TextChanged(sender As Object, e As EventArgs) Handles txtSearch.TextChanged
-        ' Searches start at three characters. Rebuilding the list resets every quantity to "0".
+        ' Searches start at three characters. Goods with an entered quantity keep their rows at the
+        ' top of the rebuilt list, and the goods found follow with "0".
         If txtSearch.Text.Length < 3 Then Exit Sub
+        Dim enteredRows = lstGoods.Items.Cast(Of ListViewItem)().Where(Function(r) Val(r.SubItems(2).Text) <> 0).ToList()
+        Dim enteredGoods = enteredRows.Select(Function(r) myGoods(r.Index)).ToList()
         RefreshGoodListWithSearch(txtSearch.Text)
 
         Dim i = 0
@@ -277,9 +280,12 @@ Public Class frmSell
                 Exit Do
             End If
         Loop
+        myGoods.RemoveAll(Function(g) enteredGoods.Any(Function(k) k.ID = g.ID))
+        myGoods.InsertRange(0, enteredGoods)
         'Заполняем список товаров
         lstGoods.Items.Clear()
-        For i = 0 To myGoods.Count - 1
+        lstGoods.Items.AddRange(enteredRows.ToArray())
+        For i = enteredRows.Count To myGoods.Count - 1
             lstGoods.Items.Add(myGoods(i).ID)
             lstGoods.Items(lstGoods.Items.Count - 1).SubItems.Add(myGoods(i).Name)
             lstGoods.Items(lstGoods.Items.Count - 1).SubItems.Add("0")

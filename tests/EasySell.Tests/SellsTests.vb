@@ -15,6 +15,7 @@ Public Class SellsTests
     Public Sub GoodsSellLowersStockAndDeleteReturnsEachGood()
         Using s As New SellsSession()
             SeedShop(s)
+            s.Send("UPDATE Goods SET Name = 'Кофе ''Арабика''' WHERE Name = 'Кофе';")
             Dim main As frmMain = s.Open()
             main.TabControl1.SelectedIndex = 2
             SellsUI.Answer(Of frmSell)(Sub(f)
@@ -22,23 +23,29 @@ Public Class SellsTests
                                            f.btnNext.PerformClick()
                                            SellsUI.EnterQuantity(f, f.lstGoods, 0, "8")
                                            SellsUI.EnterQuantity(f, f.lstGoods, 0, "5")
+                                           'The search finds the other good by a text with a quote and keeps the line already entered
+                                           Dim messages As Timer = UI.AnswerMessages()
+                                           f.txtSearch.Text = "'Арабика'"
+                                           messages.Stop()
+                                           Assert.Empty(UI.Messages)
+                                           Assert.Equal({"Чай", "Кофе 'Арабика'"}, SellsUI.Column(f.lstGoods, 1))
                                            SellsUI.EnterQuantity(f, f.lstGoods, 1, "2")
                                            f.btnNext.PerformClick()
                                            f.btnNext.PerformClick()
                                        End Sub)
             main.btnNewSell.PerformClick()
             SellsUI.Check()
-            Assert.Equal({"Чай", "Кофе"}, SellsUI.Column(main.lstSells, 3))
+            Assert.Equal({"Чай", "Кофе 'Арабика'"}, SellsUI.Column(main.lstSells, 3))
             Assert.Equal({"5", "2"}, SellsUI.Column(main.lstSells, 8))
             Assert.Equal(5.0, s.Stock("Чай"))
-            Assert.Equal(3.0, s.Stock("Кофе"))
+            Assert.Equal(3.0, s.Stock("Кофе 'Арабика'"))
 
             main.lstSells.Items(0).Selected = True
             SellsUI.AnswerYes()
             main.btnDeleteSell.PerformClick()
             Assert.True(main.lstSells.Items.Count = 0, String.Join("|", UI.Messages))
             Assert.Equal(10.0, s.Stock("Чай"))
-            Assert.Equal(5.0, s.Stock("Кофе"))
+            Assert.Equal(5.0, s.Stock("Кофе 'Арабика'"))
         End Using
     End Sub
 
@@ -445,6 +452,7 @@ Public Class SellsTests
         Dim feed As String = "<?xml version=""1.0"" encoding=""utf-8""?><rss version=""2.0""><channel><title>Новости</title>" &
             "<item><title>Первая новость</title><link>" & site & "news/1</link><description>&lt;b&gt;Текст&lt;/b&gt; первой</description></item>" &
             "<item><title>Вторая новость</title><link>" & site & "news/2</link><description>Текст второй</description></item></channel></rss>"
+        Dim served As Integer = 0
         Using listener As New Net.HttpListener(), s As New SellsSession()
             listener.Prefixes.Add(site)
             listener.Start()
@@ -452,6 +460,8 @@ Public Class SellsTests
                                                    Try
                                                        While True
                                                            Dim context As Net.HttpListenerContext = listener.GetContext()
+                                                           Threading.Thread.Sleep(300)
+                                                           served += 1
                                                            Dim body As Byte() = Text.Encoding.UTF8.GetBytes(feed)
                                                            context.Response.ContentType = "application/rss+xml"
                                                            context.Response.OutputStream.Write(body, 0, body.Length)
@@ -473,10 +483,13 @@ Public Class SellsTests
                 SellsUI.Check()
                 Assert.Equal(site & "news.rss" & vbNewLine, File.ReadAllText(appPath & "\rss"))
 
+                'Refresh pressed twice: the second run waits for the first one, so no item is doubled
+                main.btnRefreshRSS.PerformClick()
                 main.btnRefreshRSS.PerformClick()
                 main.Timer2.Interval = 200
                 main.TabControl1.SelectedIndex = 0
-                Assert.True(UI.Until(Function() main.lstRSS.Items.Count = 2, 20))
+                Assert.True(UI.Until(Function() main.lstRSS.Items.Count = 2 AndAlso served = 2, 20))
+                Assert.False(UI.Until(Function() main.lstRSS.Items.Count <> 2, 2))
                 main.TabControl1.SelectedIndex = 5
                 Assert.Equal({"Первая новость", "Вторая новость"}, SellsUI.Column(main.lstRSS, 0))
                 main.lstRSS.Items(0).Selected = True
