@@ -1,9 +1,9 @@
 Module Charts
     Public Sub OrganizationsByGroup()
-        ' Slot 0 of Counts and Names is never filled, so Names(0) stays Nothing. In VB, Nothing =
-        ' "" is True, so cards with an empty or Nothing Group match slot 0 and are counted there.
-        ' The chart loop then labels that slot "Пусто", so the chart always has a "Пусто" series,
-        ' with value 0 when every card has a group.
+        ' Slot 0 of Counts and Names is never filled, so Names(0) stays Nothing. Cards with an
+        ' empty, whitespace-only or Nothing Group are counted there. The chart loop then labels
+        ' that slot "Пусто", so the chart always has a "Пусто" series, with value 0 when every
+        ' card has a group.
         Dim Counts(0) As Integer
         Dim Names(0) As String
         For i = 0 To myCards.Count - 1 Step 1
@@ -15,7 +15,7 @@ Module Charts
                 ' Counts and Names always grow together, so UBound(Counts) is also the last valid
                 ' index of Names.
                 For v = 0 To UBound(Counts) Step 1
-                    If myCards(i).Group = Names(v) Then
+                    If myCards(i).Group = Names(v) Or (v = 0 And String.IsNullOrWhiteSpace(myCards(i).Group)) Then
                         IsExist = True
                         Exist = v
                         Exit For
@@ -35,8 +35,6 @@ Module Charts
         Next
         frmMainStatistic.chrOrganizationsByGroups.Series.Clear()
         For i = 0 To UBound(Names) Step 1
-            ' Whitespace-only groups do not match slot 0, because "  " <> "". They keep their own
-            ' slot but get the same "Пусто" label.
             If String.IsNullOrWhiteSpace(Names(i)) Then Names(i) = "Пусто"
             frmMainStatistic.chrOrganizationsByGroups.Series.Add(Names(i))
             ' Each group becomes a separate series holding one point, so every group has its own
@@ -112,7 +110,7 @@ Module Charts
                 Dim IsExist As Boolean = False
                 Dim Exist As Integer = -1
                 For v = 0 To UBound(Counts) Step 1
-                    If myCards(i).Group = Names(v) Then
+                    If myCards(i).Group = Names(v) Or (v = 0 And String.IsNullOrWhiteSpace(myCards(i).Group)) Then
                         IsExist = True
                         Exist = v
                         Exit For
@@ -190,8 +188,8 @@ Module Charts
             Dim IsExist As Boolean = False
             Dim Exist As Integer = -1
             For v = 0 To UBound(Counts) Step 1
-                ' Goods are grouped by Type, and an empty Type falls into slot 0.
-                If myGoods(i).Type = Names(v) Then
+                ' Goods are grouped by Type, and an empty or whitespace-only Type falls into slot 0.
+                If myGoods(i).Type = Names(v) Or (v = 0 And String.IsNullOrWhiteSpace(myGoods(i).Type)) Then
                     IsExist = True
                     Exist = v
                     Exit For
@@ -298,7 +296,7 @@ Module Charts
             Dim IsExist As Boolean = False
             Dim Exist As Integer = -1
             For v = 0 To UBound(Counts) Step 1
-                If myServices(i).Type = Names(v) Then
+                If myServices(i).Type = Names(v) Or (v = 0 And String.IsNullOrWhiteSpace(myServices(i).Type)) Then
                     IsExist = True
                     Exist = v
                     Exit For
