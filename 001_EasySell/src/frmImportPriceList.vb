@@ -142,6 +142,8 @@ Public Class frmImportPriceList
             file = System.IO.File.ReadAllText(txtFileName.Text, System.Text.Encoding.GetEncoding("windows-1251"))
         Catch ex As Exception
             MsgBox("Не удалось открыть файл!", MsgBoxStyle.Exclamation)
+            Me.Close()
+            Exit Sub
         End Try
 
         Try
@@ -212,6 +214,8 @@ Public Class frmImportPriceList
             Next i
         Catch ex As Exception
             MsgBox("Во время импорта данных произошла ошибка, возможно, некоторые данные все же были импортированы.", MsgBoxStyle.Exclamation)
+            Me.Close()
+            Exit Sub
         End Try
 
 

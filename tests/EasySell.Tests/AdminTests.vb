@@ -221,18 +221,25 @@ Public Class AdminTests
             UI.AnswerMessages()
             Dim priceList As String = Path.Combine(session.Server.Dir, "price.csv")
             File.WriteAllText(priceList, "Чай;12,50;15,75;3" & vbCrLf & "Кофе;100;120,5;2,5" & vbCrLf, Text.Encoding.GetEncoding("windows-1251"))
-            UI.Answer(Of frmImportPriceList)(Sub(f)
-                                                 f.txtFileName.Text = priceList
-                                                 For Each column As String In {"Название", "Цена", "Цена продажи", "Количество"}
-                                                     f.ListBox1.SelectedItem = column
-                                                     f.Button2.PerformClick()
-                                                 Next
-                                                 UI.Until(Function() f.btnOK.Enabled)
-                                                 f.btnOK.PerformClick()
-                                             End Sub)
+            Dim import As Action(Of frmImportPriceList) = Sub(f)
+                                                              f.txtFileName.Text = priceList
+                                                              For Each column As String In {"Название", "Цена", "Цена продажи", "Количество"}
+                                                                  f.ListBox1.SelectedItem = column
+                                                                  f.Button2.PerformClick()
+                                                              Next
+                                                              UI.Until(Function() f.btnOK.Enabled)
+                                                              f.btnOK.PerformClick()
+                                                          End Sub
+            UI.Answer(import)
             OpenPanelItem(admin, "Импорт прайс-листа")
             Assert.Equal("Импорт успешно выполнен. Все товары были импортированы без привязки к филиалу.", UI.Messages.Last())
             Assert.Equal("Чай 12.5 15.75 3|Кофе 100 120.5 2.5", Query(session.Server, "SELECT Name || ' ' || Price || ' ' || SellPrice || ' ' || Quantity FROM Goods;"))
+
+            'A line with fewer fields than chosen columns stops the import: the error is the last word, not a success
+            File.WriteAllText(priceList, "Сахар;40" & vbCrLf, Text.Encoding.GetEncoding("windows-1251"))
+            UI.Answer(import)
+            OpenPanelItem(admin, "Импорт прайс-листа")
+            Assert.Equal("Во время импорта данных произошла ошибка, возможно, некоторые данные все же были импортированы.", UI.Messages.Last())
         End Using
     End Sub
 
