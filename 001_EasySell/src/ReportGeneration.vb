@@ -954,7 +954,7 @@ Module ReportGeneration
                             addressArr = Split(.Address, "#")
 
                             fieldsToText(0) = "Address"
-                            fieldsText(0) = Mid(.Address.Replace("#", ", "), 1, .Address.Length - 2)
+                            fieldsText(0) = .Address.Replace("#", ", ").TrimEnd(","c, " "c)
                             fieldsToText(1) = "Address.Address_City"
                             fieldsText(1) = addressArr(0)
                             fieldsToText(2) = "Address.Address_House"
