@@ -119,7 +119,8 @@ Public Class ClientProcessTests
         'The unchanged repository is served only at the client's path: with another argument the updater would not start the client again
         Dim repository As String = "http://127.0.0.1:" & updatePort & "/Downloads/EasySell/Updates/Client/EasySell.exe#1" & vbCrLf
         File.WriteAllText(Path.Combine(dir, "repository.upd"), repository)
-        Using server As New ServerHost(), updates As Net.HttpListener = UpdaterTests.Serve(updatePort, New Dictionary(Of String, String) From {{"/Downloads/EasySell/Updates/Client/repository.upd", repository}})
+        'The update port is taken before the server starts: its many requests while it starts could use it as their own port
+        Using updates As Net.HttpListener = UpdaterTests.Serve(updatePort, New Dictionary(Of String, String) From {{"/Downloads/EasySell/Updates/Client/repository.upd", repository}}), server As New ServerHost()
             Dim client As Process = Nothing
             Dim login As String = StartClient(client, dir)
             Try
