@@ -122,8 +122,12 @@ Public Class frmSupport
 
     Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
         ' Skipped while a message is being typed, because the reload would erase it; this also
-        ' avoids the empty-name message box.
-        If Not String.IsNullOrWhiteSpace(txtNickName.Text) And Not String.IsNullOrWhiteSpace(cmbTitle.Text) And String.IsNullOrWhiteSpace(txtProblem.Text) Then Button3_Click(sender, e)
+        ' avoids the empty-name message box. While the server can't be reached, the conversation
+        ' stays as it is and the next tick tries again.
+        Try
+            If Not String.IsNullOrWhiteSpace(txtNickName.Text) And Not String.IsNullOrWhiteSpace(cmbTitle.Text) And String.IsNullOrWhiteSpace(txtProblem.Text) Then Button3_Click(sender, e)
+        Catch ex As WebException
+        End Try
     End Sub
 
     Private Sub frmSupport_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load

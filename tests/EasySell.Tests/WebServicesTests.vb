@@ -74,6 +74,12 @@ Public Class WebServicesTests
             support.Timer1.Interval = 200
             Assert.True(UI.Until(Function() support.txtCorrespondence.Text.EndsWith("Техническая поддержка: Обновите принтер")))
             Assert.StartsWith("Я: Не печатается чек #5" & vbCrLf & "Я: Принтер: 58+80 мм" & vbCrLf, support.txtCorrespondence.Text)
+
+            ' The support server can't be reached: the ticks leave the conversation on screen
+            Dim shown As String = support.txtCorrespondence.Text
+            URL = "http://127.0.0.1:" & FreePort()
+            UI.Until(Function() False, 2)
+            Assert.Equal(shown, support.txtCorrespondence.Text)
         End Using
     End Sub
 
